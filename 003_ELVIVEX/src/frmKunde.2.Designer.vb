@@ -1,0 +1,54 @@
+Partial Class frmKunde
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtAbteilung As System.Windows.Forms.TextBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents txtMobiltelefon As System.Windows.Forms.TextBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents txtGebDat_d As System.Windows.Forms.TextBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents txtName2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents cboAnre As System.Windows.Forms.ComboBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents txtVorname As System.Windows.Forms.TextBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents txtOrt As System.Windows.Forms.TextBox
+    Friend WithEvents txtStrasse As System.Windows.Forms.TextBox
+    Friend WithEvents txtPLZ As System.Windows.Forms.TextBox
+    Friend WithEvents txtTelefon As System.Windows.Forms.TextBox
+    Friend WithEvents txtTelefon2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtFax As System.Windows.Forms.TextBox
+    Friend WithEvents txtName As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents txtCreate_d As System.Windows.Forms.TextBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents txtAdreText As System.Windows.Forms.TextBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents txtAdreDesc As System.Windows.Forms.TextBox
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents pagMachine As System.Windows.Forms.TabPage
+    Friend WithEvents btnMachBearbeiten As System.Windows.Forms.Button
+    Friend WithEvents grdMach As BriteVan.clsDatagrid
+    Friend WithEvents btnCopyAdreSpec As System.Windows.Forms.Button
+    Friend WithEvents pagAdre As System.Windows.Forms.TabPage
+    Friend WithEvents pagAdreExt As System.Windows.Forms.TabPage
+    Friend WithEvents pagDelivery As System.Windows.Forms.TabPage
+    Friend WithEvents grdDelivery As BriteVan.clsDatagrid
+    Friend WithEvents btnDelivEdit As System.Windows.Forms.Button
+    Friend WithEvents cboLand As System.Windows.Forms.ComboBox
+    Friend WithEvents pagCredit As System.Windows.Forms.TabPage
+    Friend WithEvents btnCreditEdit As System.Windows.Forms.Button
+    Friend WithEvents grdCredit As BriteVan.clsDatagrid
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents btnPrintCust As System.Windows.Forms.Button
+End Class

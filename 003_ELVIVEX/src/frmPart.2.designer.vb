@@ -1,0 +1,6 @@
+Partial Class frmPart
+    Inherits System.Windows.Forms.Form
+#Region "Windows Form Designer generated code "
+
+#End Region
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmPart
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmQuoteSales
+    Inherits System.Windows.Forms.Form
+
+End Class

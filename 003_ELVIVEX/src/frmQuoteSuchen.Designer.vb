@@ -1,0 +1,259 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmQuoteSuchen
+    Inherits System.Windows.Forms.Form
+
+    'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Wird vom Windows Form-Designer benötigt.
+    Private components As System.ComponentModel.IContainer
+
+    'Hinweis: Die folgende Prozedur ist für den Windows Form-Designer erforderlich.
+    'Das Bearbeiten ist mit dem Windows Form-Designer möglich.  
+    'Das Bearbeiten mit dem Code-Editor ist nicht möglich.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Me.grdListe = New BriteVan.clsDatagrid(Me.components)
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox
+        Me.chkOpen = New System.Windows.Forms.CheckBox
+        Me.Label3 = New System.Windows.Forms.Label
+        Me.cboAct = New BriteVan.clsComboBox
+        Me.txtProblem = New System.Windows.Forms.TextBox
+        Me.lblSO = New System.Windows.Forms.Label
+        Me.txtQuote_n = New System.Windows.Forms.TextBox
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.btnClear = New System.Windows.Forms.Button
+        Me.txtMachine = New System.Windows.Forms.TextBox
+        Me.btnSuchen = New System.Windows.Forms.Button
+        Me.Label2 = New System.Windows.Forms.Label
+        Me.btnBearbeiten = New System.Windows.Forms.Button
+        Me.btnLoeschen = New System.Windows.Forms.Button
+        Me.btnSchliessen = New System.Windows.Forms.Button
+        Me.lblTreffer = New System.Windows.Forms.Label
+        Me.btnNeu = New System.Windows.Forms.Button
+        CType(Me.grdListe, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupBox1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'grdListe
+        '
+        Me.grdListe.CaptionVisible = False
+        Me.grdListe.DataMember = ""
+        Me.grdListe.HeaderForeColor = System.Drawing.SystemColors.ControlText
+        Me.grdListe.Location = New System.Drawing.Point(8, 128)
+        Me.grdListe.Name = "grdListe"
+        Me.grdListe.ReadOnly = True
+        Me.grdListe.Size = New System.Drawing.Size(816, 496)
+        Me.grdListe.TabIndex = 13
+        Me.grdListe.TabStop = False
+        '
+        'GroupBox1
+        '
+        Me.GroupBox1.Controls.Add(Me.chkOpen)
+        Me.GroupBox1.Controls.Add(Me.Label3)
+        Me.GroupBox1.Controls.Add(Me.cboAct)
+        Me.GroupBox1.Controls.Add(Me.txtProblem)
+        Me.GroupBox1.Controls.Add(Me.lblSO)
+        Me.GroupBox1.Controls.Add(Me.txtQuote_n)
+        Me.GroupBox1.Controls.Add(Me.Label1)
+        Me.GroupBox1.Controls.Add(Me.btnClear)
+        Me.GroupBox1.Controls.Add(Me.txtMachine)
+        Me.GroupBox1.Controls.Add(Me.btnSuchen)
+        Me.GroupBox1.Controls.Add(Me.Label2)
+        Me.GroupBox1.Location = New System.Drawing.Point(8, 8)
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.Size = New System.Drawing.Size(816, 112)
+        Me.GroupBox1.TabIndex = 1
+        Me.GroupBox1.TabStop = False
+        Me.GroupBox1.Text = "Search"
+        '
+        'chkOpen
+        '
+        Me.chkOpen.Checked = True
+        Me.chkOpen.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.chkOpen.Location = New System.Drawing.Point(304, 56)
+        Me.chkOpen.Name = "chkOpen"
+        Me.chkOpen.Size = New System.Drawing.Size(136, 16)
+        Me.chkOpen.TabIndex = 6
+        Me.chkOpen.Text = "Open Quote only"
+        '
+        'Label3
+        '
+        Me.Label3.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Label3.Location = New System.Drawing.Point(304, 24)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(80, 23)
+        Me.Label3.TabIndex = 120
+        Me.Label3.Text = "Activity"
+        '
+        'cboAct
+        '
+        Me.cboAct.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed
+        Me.cboAct.DropDownWidth = 150
+        Me.cboAct.Location = New System.Drawing.Point(408, 24)
+        Me.cboAct.MaxDropDownItems = 20
+        Me.cboAct.Name = "cboAct"
+        Me.cboAct.Size = New System.Drawing.Size(48, 21)
+        Me.cboAct.TabIndex = 3
+        '
+        'txtProblem
+        '
+        Me.txtProblem.Location = New System.Drawing.Point(120, 72)
+        Me.txtProblem.MaxLength = 60
+        Me.txtProblem.Name = "txtProblem"
+        Me.txtProblem.Size = New System.Drawing.Size(168, 20)
+        Me.txtProblem.TabIndex = 5
+        '
+        'lblSO
+        '
+        Me.lblSO.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.lblSO.Location = New System.Drawing.Point(24, 72)
+        Me.lblSO.Name = "lblSO"
+        Me.lblSO.Size = New System.Drawing.Size(80, 23)
+        Me.lblSO.TabIndex = 118
+        Me.lblSO.Text = "Internal Note"
+        '
+        'txtQuote_n
+        '
+        Me.txtQuote_n.Location = New System.Drawing.Point(120, 24)
+        Me.txtQuote_n.MaxLength = 60
+        Me.txtQuote_n.Name = "txtQuote_n"
+        Me.txtQuote_n.Size = New System.Drawing.Size(168, 20)
+        Me.txtQuote_n.TabIndex = 2
+        '
+        'Label1
+        '
+        Me.Label1.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Label1.Location = New System.Drawing.Point(24, 24)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(80, 23)
+        Me.Label1.TabIndex = 21
+        Me.Label1.Text = "Quote_n"
+        '
+        'btnClear
+        '
+        Me.btnClear.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.btnClear.Location = New System.Drawing.Point(712, 48)
+        Me.btnClear.Name = "btnClear"
+        Me.btnClear.Size = New System.Drawing.Size(88, 23)
+        Me.btnClear.TabIndex = 7
+        Me.btnClear.Text = "Clear"
+        '
+        'txtMachine
+        '
+        Me.txtMachine.Location = New System.Drawing.Point(120, 48)
+        Me.txtMachine.MaxLength = 60
+        Me.txtMachine.Name = "txtMachine"
+        Me.txtMachine.Size = New System.Drawing.Size(168, 20)
+        Me.txtMachine.TabIndex = 4
+        '
+        'btnSuchen
+        '
+        Me.btnSuchen.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.btnSuchen.Location = New System.Drawing.Point(712, 80)
+        Me.btnSuchen.Name = "btnSuchen"
+        Me.btnSuchen.Size = New System.Drawing.Size(88, 23)
+        Me.btnSuchen.TabIndex = 8
+        Me.btnSuchen.Text = "Search"
+        '
+        'Label2
+        '
+        Me.Label2.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Label2.Location = New System.Drawing.Point(24, 48)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(80, 23)
+        Me.Label2.TabIndex = 19
+        Me.Label2.Text = "Machine"
+        '
+        'btnBearbeiten
+        '
+        Me.btnBearbeiten.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.btnBearbeiten.Location = New System.Drawing.Point(832, 536)
+        Me.btnBearbeiten.Name = "btnBearbeiten"
+        Me.btnBearbeiten.Size = New System.Drawing.Size(120, 23)
+        Me.btnBearbeiten.TabIndex = 10
+        Me.btnBearbeiten.Text = "Edit"
+        '
+        'btnLoeschen
+        '
+        Me.btnLoeschen.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.btnLoeschen.Location = New System.Drawing.Point(832, 568)
+        Me.btnLoeschen.Name = "btnLoeschen"
+        Me.btnLoeschen.Size = New System.Drawing.Size(120, 23)
+        Me.btnLoeschen.TabIndex = 11
+        Me.btnLoeschen.Text = "Delete"
+        '
+        'btnSchliessen
+        '
+        Me.btnSchliessen.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.btnSchliessen.Location = New System.Drawing.Point(832, 600)
+        Me.btnSchliessen.Name = "btnSchliessen"
+        Me.btnSchliessen.Size = New System.Drawing.Size(120, 23)
+        Me.btnSchliessen.TabIndex = 12
+        Me.btnSchliessen.Text = "Close"
+        '
+        'lblTreffer
+        '
+        Me.lblTreffer.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.lblTreffer.Location = New System.Drawing.Point(8, 624)
+        Me.lblTreffer.Name = "lblTreffer"
+        Me.lblTreffer.Size = New System.Drawing.Size(176, 23)
+        Me.lblTreffer.TabIndex = 20
+        Me.lblTreffer.Text = "Hits"
+        '
+        'btnNeu
+        '
+        Me.btnNeu.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.btnNeu.Location = New System.Drawing.Point(832, 504)
+        Me.btnNeu.Name = "btnNeu"
+        Me.btnNeu.Size = New System.Drawing.Size(120, 23)
+        Me.btnNeu.TabIndex = 9
+        Me.btnNeu.Text = "New"
+        '
+        'frmQuoteSuchen
+        '
+        Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
+        Me.AutoScroll = True
+        Me.ClientSize = New System.Drawing.Size(960, 661)
+        Me.Controls.Add(Me.btnNeu)
+        Me.Controls.Add(Me.lblTreffer)
+        Me.Controls.Add(Me.btnSchliessen)
+        Me.Controls.Add(Me.btnBearbeiten)
+        Me.Controls.Add(Me.btnLoeschen)
+        Me.Controls.Add(Me.GroupBox1)
+        Me.Controls.Add(Me.grdListe)
+        Me.Name = "frmQuoteSuchen"
+        Me.Text = "Quote Search"
+        Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
+        CType(Me.grdListe, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GroupBox1.ResumeLayout(False)
+        Me.GroupBox1.PerformLayout()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents btnClear As System.Windows.Forms.Button
+    Friend WithEvents btnSuchen As System.Windows.Forms.Button
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents btnBearbeiten As System.Windows.Forms.Button
+    Friend WithEvents btnLoeschen As System.Windows.Forms.Button
+    Friend WithEvents grdListe As BriteVan.clsDatagrid
+    Friend WithEvents btnSchliessen As System.Windows.Forms.Button
+    Friend WithEvents lblTreffer As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents txtQuote_n As System.Windows.Forms.TextBox
+    Friend WithEvents txtMachine As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents cboAct As BriteVan.clsComboBox
+    Friend WithEvents txtProblem As System.Windows.Forms.TextBox
+    Friend WithEvents lblSO As System.Windows.Forms.Label
+    Friend WithEvents btnNeu As System.Windows.Forms.Button
+    Friend WithEvents chkOpen As System.Windows.Forms.CheckBox
+End Class

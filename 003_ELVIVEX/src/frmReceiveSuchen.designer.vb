@@ -1,0 +1,236 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmReceiveSuchen
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Me.grdListe = New BriteVan.clsDatagrid(Me.components)
+        Me.GroupBox1 = New System.Windows.Forms.GroupBox
+        Me.Label4 = New System.Windows.Forms.Label
+        Me.Label3 = New System.Windows.Forms.Label
+        Me.cboPurch_type = New BriteVan.clsComboBox
+        Me.txtPurch_n = New System.Windows.Forms.TextBox
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.btnClear = New System.Windows.Forms.Button
+        Me.txtRec_n = New System.Windows.Forms.TextBox
+        Me.btnSuchen = New System.Windows.Forms.Button
+        Me.Label2 = New System.Windows.Forms.Label
+        Me.cboType = New System.Windows.Forms.ComboBox
+        Me.btnBearbeiten = New System.Windows.Forms.Button
+        Me.btnLoeschen = New System.Windows.Forms.Button
+        Me.btnSchliessen = New System.Windows.Forms.Button
+        Me.lblTreffer = New System.Windows.Forms.Label
+        CType(Me.grdListe, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.GroupBox1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'grdListe
+        '
+        Me.grdListe.CaptionVisible = False
+        Me.grdListe.DataMember = ""
+        Me.grdListe.HeaderForeColor = System.Drawing.SystemColors.ControlText
+        Me.grdListe.Location = New System.Drawing.Point(8, 128)
+        Me.grdListe.Name = "grdListe"
+        Me.grdListe.ReadOnly = True
+        Me.grdListe.Size = New System.Drawing.Size(816, 496)
+        Me.grdListe.TabIndex = 11
+        Me.grdListe.TabStop = False
+        '
+        'GroupBox1
+        '
+        Me.GroupBox1.Controls.Add(Me.Label4)
+        Me.GroupBox1.Controls.Add(Me.Label3)
+        Me.GroupBox1.Controls.Add(Me.cboPurch_type)
+        Me.GroupBox1.Controls.Add(Me.txtPurch_n)
+        Me.GroupBox1.Controls.Add(Me.Label1)
+        Me.GroupBox1.Controls.Add(Me.btnClear)
+        Me.GroupBox1.Controls.Add(Me.txtRec_n)
+        Me.GroupBox1.Controls.Add(Me.btnSuchen)
+        Me.GroupBox1.Controls.Add(Me.Label2)
+        Me.GroupBox1.Controls.Add(Me.cboType)
+        Me.GroupBox1.Location = New System.Drawing.Point(8, 8)
+        Me.GroupBox1.Name = "GroupBox1"
+        Me.GroupBox1.Size = New System.Drawing.Size(816, 112)
+        Me.GroupBox1.TabIndex = 1
+        Me.GroupBox1.TabStop = False
+        Me.GroupBox1.Text = "Search"
+        '
+        'Label4
+        '
+        Me.Label4.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Label4.Location = New System.Drawing.Point(296, 24)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(80, 23)
+        Me.Label4.TabIndex = 118
+        Me.Label4.Text = "Type"
+        '
+        'Label3
+        '
+        Me.Label3.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Label3.Location = New System.Drawing.Point(24, 72)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(80, 23)
+        Me.Label3.TabIndex = 116
+        Me.Label3.Text = "PurchType"
+        '
+        'cboPurch_type
+        '
+        Me.cboPurch_type.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawFixed
+        Me.cboPurch_type.DropDownWidth = 150
+        Me.cboPurch_type.Location = New System.Drawing.Point(120, 72)
+        Me.cboPurch_type.MaxDropDownItems = 20
+        Me.cboPurch_type.Name = "cboPurch_type"
+        Me.cboPurch_type.Size = New System.Drawing.Size(168, 21)
+        Me.cboPurch_type.TabIndex = 5
+        '
+        'txtPurch_n
+        '
+        Me.txtPurch_n.Location = New System.Drawing.Point(120, 24)
+        Me.txtPurch_n.MaxLength = 60
+        Me.txtPurch_n.Name = "txtPurch_n"
+        Me.txtPurch_n.Size = New System.Drawing.Size(168, 20)
+        Me.txtPurch_n.TabIndex = 2
+        Me.txtPurch_n.Text = ""
+        '
+        'Label1
+        '
+        Me.Label1.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Label1.Location = New System.Drawing.Point(24, 24)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(80, 23)
+        Me.Label1.TabIndex = 21
+        Me.Label1.Text = "Purch_n"
+        '
+        'btnClear
+        '
+        Me.btnClear.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.btnClear.Location = New System.Drawing.Point(712, 48)
+        Me.btnClear.Name = "btnClear"
+        Me.btnClear.Size = New System.Drawing.Size(88, 23)
+        Me.btnClear.TabIndex = 6
+        Me.btnClear.Text = "Clear"
+        '
+        'txtRec_n
+        '
+        Me.txtRec_n.Location = New System.Drawing.Point(120, 48)
+        Me.txtRec_n.MaxLength = 60
+        Me.txtRec_n.Name = "txtRec_n"
+        Me.txtRec_n.Size = New System.Drawing.Size(168, 20)
+        Me.txtRec_n.TabIndex = 4
+        Me.txtRec_n.Text = ""
+        '
+        'btnSuchen
+        '
+        Me.btnSuchen.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.btnSuchen.Location = New System.Drawing.Point(712, 80)
+        Me.btnSuchen.Name = "btnSuchen"
+        Me.btnSuchen.Size = New System.Drawing.Size(88, 23)
+        Me.btnSuchen.TabIndex = 7
+        Me.btnSuchen.Text = "Search"
+        '
+        'Label2
+        '
+        Me.Label2.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Label2.Location = New System.Drawing.Point(24, 48)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(80, 23)
+        Me.Label2.TabIndex = 19
+        Me.Label2.Text = "Receive No"
+        '
+        'cboType
+        '
+        Me.cboType.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cboType.Items.AddRange(New Object() {"", "Part", "XL", "Repair"})
+        Me.cboType.Location = New System.Drawing.Point(376, 24)
+        Me.cboType.Name = "cboType"
+        Me.cboType.Size = New System.Drawing.Size(168, 21)
+        Me.cboType.TabIndex = 21
+        '
+        'btnBearbeiten
+        '
+        Me.btnBearbeiten.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.btnBearbeiten.Location = New System.Drawing.Point(832, 536)
+        Me.btnBearbeiten.Name = "btnBearbeiten"
+        Me.btnBearbeiten.Size = New System.Drawing.Size(120, 23)
+        Me.btnBearbeiten.TabIndex = 8
+        Me.btnBearbeiten.Text = "Edit"
+        '
+        'btnLoeschen
+        '
+        Me.btnLoeschen.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.btnLoeschen.Location = New System.Drawing.Point(832, 568)
+        Me.btnLoeschen.Name = "btnLoeschen"
+        Me.btnLoeschen.Size = New System.Drawing.Size(120, 23)
+        Me.btnLoeschen.TabIndex = 9
+        Me.btnLoeschen.Text = "Delete"
+        '
+        'btnSchliessen
+        '
+        Me.btnSchliessen.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.btnSchliessen.Location = New System.Drawing.Point(832, 600)
+        Me.btnSchliessen.Name = "btnSchliessen"
+        Me.btnSchliessen.Size = New System.Drawing.Size(120, 23)
+        Me.btnSchliessen.TabIndex = 10
+        Me.btnSchliessen.Text = "Close"
+        '
+        'lblTreffer
+        '
+        Me.lblTreffer.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.lblTreffer.Location = New System.Drawing.Point(8, 624)
+        Me.lblTreffer.Name = "lblTreffer"
+        Me.lblTreffer.Size = New System.Drawing.Size(176, 23)
+        Me.lblTreffer.TabIndex = 20
+        Me.lblTreffer.Text = "Hits"
+        '
+        'frmReceiveSuchen
+        '
+        Me.AutoScroll = True
+        Me.AutoScaleBaseSize = New System.Drawing.Size(5, 13)
+        Me.ClientSize = New System.Drawing.Size(960, 661)
+        Me.Controls.Add(Me.lblTreffer)
+        Me.Controls.Add(Me.btnSchliessen)
+        Me.Controls.Add(Me.btnBearbeiten)
+        Me.Controls.Add(Me.btnLoeschen)
+        Me.Controls.Add(Me.GroupBox1)
+        Me.Controls.Add(Me.grdListe)
+        Me.Name = "frmReceiveSuchen"
+        Me.Text = "Search Receive"
+        Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
+        CType(Me.grdListe, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.GroupBox1.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents btnClear As System.Windows.Forms.Button
+    Friend WithEvents btnSuchen As System.Windows.Forms.Button
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents btnBearbeiten As System.Windows.Forms.Button
+    Friend WithEvents btnLoeschen As System.Windows.Forms.Button
+    Friend WithEvents grdListe As BriteVan.clsDatagrid
+    Friend WithEvents btnSchliessen As System.Windows.Forms.Button
+    Friend WithEvents lblTreffer As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents cboPurch_type As BriteVan.clsComboBox
+    Friend WithEvents txtPurch_n As System.Windows.Forms.TextBox
+    Friend WithEvents txtRec_n As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents cboType As System.Windows.Forms.ComboBox
+End Class
