@@ -5,7 +5,6 @@ namespace vbSendMail
 	/// <summary>
 	/// Ref parameter: the handler's change to the percentage is passed back.
 	/// </summary>
-	[TypeLibType(TypeLibTypeFlags.FHidden)]
 	[ComVisible(false)]
 	public delegate void __clsSendMail_ProgressEventHandler([In][Out] ref int PercentComplete);
 }

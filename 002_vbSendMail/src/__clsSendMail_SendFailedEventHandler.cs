@@ -6,6 +6,5 @@ namespace vbSendMail
 	/// The handler can replace the explanation text through the ref parameter.
 	/// </summary>
 	[ComVisible(false)]
-	[TypeLibType(TypeLibTypeFlags.FHidden)]
 	public delegate void __clsSendMail_SendFailedEventHandler([In][Out][MarshalAs(UnmanagedType.BStr)] ref string Explanation);
 }

@@ -5,7 +5,6 @@ namespace vbSendMail
 	/// <summary>
 	/// No arguments, matching DispId 1 on the source interface.
 	/// </summary>
-	[TypeLibType(TypeLibTypeFlags.FHidden)]
 	[ComVisible(false)]
 	public delegate void __clsSendMail_SendSuccesfulEventHandler();
 }

@@ -5,7 +5,6 @@ namespace vbSendMail
 	/// <summary>
 	/// Status text is a BSTR passed both ways.
 	/// </summary>
-	[TypeLibType(TypeLibTypeFlags.FHidden)]
 	[ComVisible(false)]
 	public delegate void __clsSendMail_StatusEventHandler([In][Out][MarshalAs(UnmanagedType.BStr)] ref string Status);
 }

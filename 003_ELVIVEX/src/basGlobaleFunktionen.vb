@@ -786,6 +786,10 @@ verboten:
     ''' Gauss's Easter formula. Ostern_ counts days from 1 March, so for 2024 it gives 25 + 6 - 1 =
     ''' 30, and 1 March plus 30 days is Easter Sunday, 31 March 2024.
     ''' </summary>
+    Public Function arbeitstag(ByVal dat As Date) As Boolean 'SKELETON
+        Return True
+    End Function
+
     Private Function Ostern(ByVal x As Integer) As Date
         ' Algorithmus nach Gauss (1777 - 1855)
         ' Rückgabe: Ostersonntag des Jahres x

@@ -14,6 +14,8 @@ Public Class clsMail
     ''' After this call poSendMail is Nothing and the log is closed, so a further Send_EMail cannot
     ''' run.
     ''' </summary>
+    Public Sub Connect(ByVal lstListboxLog As ListBox) 'SKELETON
+    End Sub
     Public Sub Disconnect()
         poSendMail.Disconnect()
         CloseLog()

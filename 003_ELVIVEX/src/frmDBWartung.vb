@@ -1,0 +1,3 @@
+Public Class frmDBWartung
+    Inherits Form
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class frmKunde
+    Private Sub FillMachine() 'SKELETON
+    End Sub
+End Class

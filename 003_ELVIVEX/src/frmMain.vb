@@ -1,0 +1,4 @@
+Public Class frmMain
+    Public Sub SetBenutzerrechte()
+    End Sub
+End Class

@@ -1,0 +1,5 @@
+Public Class frmNotiz
+    Inherits Form
+    Public frmListe As Object
+    Public intID, intAdreID, intProjID, intListeIndex As Integer
+End Class

@@ -1,0 +1,4 @@
+Public Class frmPartsPreisKalkChange
+    Inherits Form
+    Public intID As Integer
+End Class

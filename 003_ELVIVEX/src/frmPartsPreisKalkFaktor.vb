@@ -1,0 +1,4 @@
+Public Class frmPartsPreisKalkFaktor
+    Inherits Form
+    Public intID As Integer
+End Class

@@ -1,0 +1,22 @@
+#!/usr/bin/env bash
+# Builds every part and runs all tests under Mono: a fresh test database, and Xvfb when there is no display.
+set -euo pipefail
+cd "$(dirname "$0")"
+dotnet build ELVIVEX.slnx -nologo -v q
+PGDATABASE_APP=elvivex_test 003_ELVIVEX/db/create_db.sh "$(id -un)"
+if [ -z "${DISPLAY:-}" ]; then
+  export DISPLAY=:97
+  Xvfb :97 -screen 0 1280x1024x24 >/dev/null 2>&1 & xvfb=$!
+  trap 'kill $xvfb 2>/dev/null || true' EXIT
+  sleep 1
+fi
+runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
+out=tests/ELVIVEX.Tests/bin/Debug/net48
+rc=0
+MONO_IOMAP=all mono "$runner" "$out/ELVIVEX.Tests.dll" -parallel none -noshadow -xml "$out/results.xml" "$@" || rc=$?
+python3 - "$out/results.xml" <<'PY'
+import sys, xml.etree.ElementTree as ET
+a = ET.parse(sys.argv[1]).getroot().find('assembly')
+print(f"tests: {int(a.get('passed'))} passed, {int(a.get('failed')) + int(a.get('errors'))} failed, {a.get('skipped')} skipped")
+PY
+exit $rc
