@@ -20,22 +20,16 @@ CREATE OPERATOR + (LEFTARG = text, RIGHTARG = text, FUNCTION = textcat);
 CREATE FUNCTION ident_current(text) RETURNS bigint LANGUAGE sql STABLE AS
   'SELECT pg_sequence_last_value(pg_get_serial_sequence($1, ''id'')::regclass)';
 
-CREATE FUNCTION len(text) RETURNS integer LANGUAGE sql IMMUTABLE AS 'SELECT length(rtrim($1))';
-CREATE FUNCTION round(double precision, integer) RETURNS numeric LANGUAGE sql IMMUTABLE AS 'SELECT round($1::numeric, $2)';
-
 -- datepart/dateadd: TSql.vb quotes the unit (hour -> 'hour')
 CREATE FUNCTION tsql_unit(text) RETURNS text LANGUAGE sql IMMUTABLE AS $$
-  SELECT CASE lower($1) WHEN 'yy' THEN 'year' WHEN 'yyyy' THEN 'year' WHEN 'mm' THEN 'month' WHEN 'm' THEN 'month'
-   WHEN 'dd' THEN 'day' WHEN 'd' THEN 'day' WHEN 'hh' THEN 'hour' WHEN 'mi' THEN 'minute' WHEN 'n' THEN 'minute'
-   WHEN 'ss' THEN 'second' WHEN 's' THEN 'second' WHEN 'wk' THEN 'week' WHEN 'ww' THEN 'week' WHEN 'qq' THEN 'quarter'
-   WHEN 'dw' THEN 'dow' WHEN 'dy' THEN 'doy' ELSE lower($1) END $$;
-CREATE FUNCTION datepart(text, timestamp) RETURNS integer LANGUAGE sql IMMUTABLE AS 'SELECT date_part(tsql_unit($1), $2)::integer';
+  SELECT CASE lower($1) WHEN 'yy' THEN 'year' WHEN 'mm' THEN 'month' WHEN 'dd' THEN 'day' WHEN 'hh' THEN 'hour'
+   WHEN 'mi' THEN 'minute' WHEN 'ss' THEN 'second' ELSE lower($1) END $$;
 CREATE FUNCTION datepart(text, interval) RETURNS integer LANGUAGE sql IMMUTABLE AS 'SELECT date_part(tsql_unit($1), $2)::integer';
 CREATE FUNCTION dateadd(text, numeric, timestamp) RETURNS timestamp LANGUAGE sql IMMUTABLE AS
   'SELECT $3 + ($2 || '' '' || tsql_unit($1))::interval';
 
 -- cast(x as int) / convert(int, x): numbers are cut off, a time span (datetime - datetime) counts whole days
-CREATE FUNCTION tsql_int(double precision) RETURNS integer LANGUAGE sql IMMUTABLE AS 'SELECT trunc($1)::integer';
+CREATE FUNCTION tsql_int(numeric) RETURNS integer LANGUAGE sql IMMUTABLE AS 'SELECT trunc($1)::integer';
 CREATE FUNCTION tsql_int(text) RETURNS integer LANGUAGE sql IMMUTABLE AS 'SELECT $1::integer';
 CREATE FUNCTION tsql_int(interval) RETURNS integer LANGUAGE sql IMMUTABLE AS 'SELECT round(extract(epoch FROM $1) / 86400)::integer';
 
