@@ -124,7 +124,7 @@ Public Class frmInvoice
             strSQL = strSQL & "where ID = " & intID
             Ok = basDataAccess.ExecuteSQL(strSQL, 30)
         Else
-            strSQL = "insert into T_Invoice (Adre_ID,Invoice_n, Machine_n, Order_n, Order_Type, Activity, Shipping_n, PO, Contact, Rech_d, Print_Rem, InvoiceAdress, Payment,VAT_Num,LeitwegID,BE_ID, Others) values ("
+            strSQL = "insert into T_Invoice (Adre_ID,Invoice_n, Machine_n, Order_n, Order_Type, Activity, Shipping_n, PO, Contact, Rech_d, Print_Rem, InvoiceAdress, Payment,VAT_Num,LeitwegID,BE_ID, Others, Tax) values ("
             strSQL = strSQL & basGlobaleFunktionen.IDToDB(Invo_ID) & ", "
             strSQL = strSQL & basGlobaleFunktionen.TxtToDB(txtInvoice_n.Text) & ", "
             strSQL = strSQL & basGlobaleFunktionen.TxtToDB(txtMachine_n.Text) & ", "
