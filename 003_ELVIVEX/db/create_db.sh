@@ -21,5 +21,5 @@ run() { psql -q -X -v ON_ERROR_STOP=1 -h localhost -U "$role" -d "$db" "$@"; }
 for f in "$top/stubs/OleDb/tsql_compat.sql" "$here/schema.sql" "$here/seed.sql"; do
   [ -f "$f" ] && run -f "$f"
 done
-[ -f "$here/seed.sql" ] && run -v app_user="$app_user" -c "UPDATE T_User SET sysname = :'app_user' WHERE ID = 1" || true
+if [ -f "$here/seed.sql" ]; then echo "UPDATE T_User SET sysname = :'app_user' WHERE ID = 1;" | run -v app_user="$app_user"; fi
 echo "database $db ready for user $app_user"
