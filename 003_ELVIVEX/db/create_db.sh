@@ -16,7 +16,7 @@ DROP DATABASE IF EXISTS $db WITH (FORCE);
 DO \$\$ BEGIN IF NOT EXISTS (SELECT FROM pg_roles WHERE rolname = '$role') THEN CREATE ROLE $role LOGIN PASSWORD '$pw'; END IF; END \$\$;
 CREATE DATABASE $db OWNER $role;
 SQL
-export PGPASSWORD=$pw
+export PGPASSWORD=$pw PGOPTIONS="-c client_min_messages=warning"
 run() { psql -q -X -v ON_ERROR_STOP=1 -h localhost -U "$role" -d "$db" "$@"; }
 for f in "$top/stubs/OleDb/tsql_compat.sql" "$here/schema.sql" "$here/seed.sql"; do
   [ -f "$f" ] && run -f "$f"
