@@ -1,6 +1,3 @@
-Imports System.Configuration
-Imports System.Reflection
-
 ''' <summary>
 ''' The program's folder, version and the clients (database connection strings) named in ELVIVEX.exe.config.
 ''' </summary>
@@ -13,30 +10,30 @@ Public Class AppSettingsManager
 
     Public Shared ReadOnly Property datAppDate() As Date
         Get
-            Return IO.File.GetLastWriteTime(Assembly.GetExecutingAssembly().Location).Date
+            Return IO.File.GetLastWriteTime(System.Reflection.Assembly.GetExecutingAssembly().Location).Date
         End Get
     End Property
 
     Public Shared Function strGetVersion() As String
-        Return Assembly.GetExecutingAssembly().GetName().Version.ToString(3)
+        Return System.Reflection.Assembly.GetExecutingAssembly().GetName().Version.ToString(3)
     End Function
 
     Public Shared Function strGetVersionLong() As String
-        Return Assembly.GetExecutingAssembly().GetName().Version.ToString()
+        Return System.Reflection.Assembly.GetExecutingAssembly().GetName().Version.ToString()
     End Function
 
     ''' <summary>
     ''' Connection string of the client named strKey.
     ''' </summary>
     Public Shared Function LoadAndGetValue(ByVal strKey As String) As String
-        Dim cs As ConnectionStringSettings = ConfigurationManager.ConnectionStrings(strKey)
+        Dim cs As System.Configuration.ConnectionStringSettings = System.Configuration.ConfigurationManager.ConnectionStrings(strKey)
         If cs Is Nothing Then Return ""
         Return cs.ConnectionString
     End Function
 
     Public Shared Sub strGetList(ByVal lstIn As ListBox)
         lstIn.Items.Clear()
-        For Each cs As ConnectionStringSettings In ConfigurationManager.ConnectionStrings
+        For Each cs As System.Configuration.ConnectionStringSettings In System.Configuration.ConfigurationManager.ConnectionStrings
             If cs.ElementInformation.Source IsNot Nothing Then lstIn.Items.Add(cs.Name)
         Next
     End Sub

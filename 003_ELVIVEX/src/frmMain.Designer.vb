@@ -1,5 +1,222 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmMain
     Inherits System.Windows.Forms.Form
-    Friend WithEvents mnuStammKen1, mnuStammKen2, mnuStammKen3, mnuStammKen4, mnuStammKen5, mnuStammKen10, mnuStammKen11 As New ToolStripMenuItem
+
+    Private Sub InitializeComponent()
+        Me.MenuStrip1 = New System.Windows.Forms.MenuStrip
+        Me.mnuDatei = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuAdressen = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuMaterial = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuVerkauf = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuEinkauf = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuStamm = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuHilfe = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuArbeitsplatz = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuParameter = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuImportExcel = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuBeenden = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuDuplikate = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuDokumente = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuProjekte = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuStunden = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuTime = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuSysteme = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuPartsPreisKalk = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuLoanerPreisKalk = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuWarehouse = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuInventory = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuCount = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuScrap = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuSlowMover = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuLoanList = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuIntransit = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuSample = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuHelpdesk = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuSO = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuOrderAck = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuDeli = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuInvoice = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuCredit = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuIntrastat = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuRepair = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuOEMRepair = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuPurchase = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuPurchMinMax = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuReceive = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuCustoms = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuStammKen1 = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuStammKen2 = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuStammKen3 = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuStammKen4 = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuStammKen5 = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuStammKen10 = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuStammKen11 = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuStammAnre = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuStammKenz = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuStammKenE = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuStammMaTy = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuStammFSta = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuStammPArt = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuStammPMAr = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuStammLinks = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuStammEmailTexte = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuStammUser = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuStammUsGr = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuStammMita = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuStammWrhs = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuStammCurrency = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuStammIntrastatCountry = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuStammdatenSelect = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuAbout = New System.Windows.Forms.ToolStripMenuItem
+        Me.MenuStrip1.SuspendLayout()
+        Me.SuspendLayout()
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuDatei, Me.mnuAdressen, Me.mnuMaterial, Me.mnuVerkauf, Me.mnuEinkauf, Me.mnuStamm, Me.mnuHilfe})
+        Me.MenuStrip1.Name = "MenuStrip1"
+        Me.mnuDatei.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuArbeitsplatz, Me.mnuParameter, Me.mnuImportExcel, Me.mnuBeenden})
+        Me.mnuDatei.Text = "&File"
+        Me.mnuArbeitsplatz.Text = "Workstation phone prefix"
+        Me.mnuParameter.Text = "Parameter"
+        Me.mnuImportExcel.Text = "Excel address import"
+        Me.mnuBeenden.Text = "Exit"
+        Me.mnuAdressen.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuDuplikate, Me.mnuDokumente, Me.mnuProjekte, Me.mnuStunden, Me.mnuTime})
+        Me.mnuAdressen.Text = "&Addresses"
+        Me.mnuDuplikate.Text = "Duplicate search"
+        Me.mnuDokumente.Text = "Documents"
+        Me.mnuProjekte.Text = "Projects"
+        Me.mnuStunden.Text = "Hours"
+        Me.mnuTime.Text = "Service times"
+        Me.mnuMaterial.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuSysteme, Me.mnuPartsPreisKalk, Me.mnuLoanerPreisKalk, Me.mnuWarehouse, Me.mnuInventory, Me.mnuCount, Me.mnuScrap, Me.mnuSlowMover, Me.mnuLoanList, Me.mnuIntransit, Me.mnuSample})
+        Me.mnuMaterial.Text = "&Material"
+        Me.mnuSysteme.Text = "Systems"
+        Me.mnuPartsPreisKalk.Text = "Parts list price calculation"
+        Me.mnuLoanerPreisKalk.Text = "Loaner price calculation"
+        Me.mnuWarehouse.Text = "Warehouse stock"
+        Me.mnuInventory.Text = "Inventory list"
+        Me.mnuCount.Text = "Count list"
+        Me.mnuScrap.Text = "Scrap journal"
+        Me.mnuSlowMover.Text = "Slow mover"
+        Me.mnuLoanList.Text = "Loaner list"
+        Me.mnuIntransit.Text = "Stock transfer"
+        Me.mnuSample.Text = "Samples"
+        Me.mnuVerkauf.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuHelpdesk, Me.mnuSO, Me.mnuOrderAck, Me.mnuDeli, Me.mnuInvoice, Me.mnuCredit, Me.mnuIntrastat, Me.mnuRepair, Me.mnuOEMRepair})
+        Me.mnuVerkauf.Text = "&Sales"
+        Me.mnuHelpdesk.Text = "Helpdesk call"
+        Me.mnuSO.Text = "Service orders"
+        Me.mnuOrderAck.Text = "Order acknowledgements"
+        Me.mnuDeli.Text = "Delivery notes"
+        Me.mnuInvoice.Text = "Invoices"
+        Me.mnuCredit.Text = "Credit notes"
+        Me.mnuIntrastat.Text = "Intrastat"
+        Me.mnuRepair.Text = "Repair shipments"
+        Me.mnuOEMRepair.Text = "OEM repair list"
+        Me.mnuEinkauf.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuPurchase, Me.mnuPurchMinMax, Me.mnuReceive, Me.mnuCustoms})
+        Me.mnuEinkauf.Text = "&Purchasing"
+        Me.mnuPurchase.Text = "Purchase orders"
+        Me.mnuPurchMinMax.Text = "Reorder proposals"
+        Me.mnuReceive.Text = "Goods receipt"
+        Me.mnuCustoms.Text = "Customs clearance"
+        Me.mnuStamm.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuStammKen1, Me.mnuStammKen2, Me.mnuStammKen3, Me.mnuStammKen4, Me.mnuStammKen5, Me.mnuStammKen10, Me.mnuStammKen11, Me.mnuStammAnre, Me.mnuStammKenz, Me.mnuStammKenE, Me.mnuStammMaTy, Me.mnuStammFSta, Me.mnuStammPArt, Me.mnuStammPMAr, Me.mnuStammLinks, Me.mnuStammEmailTexte, Me.mnuStammUser, Me.mnuStammUsGr, Me.mnuStammMita, Me.mnuStammWrhs, Me.mnuStammCurrency, Me.mnuStammIntrastatCountry, Me.mnuStammdatenSelect})
+        Me.mnuStamm.Text = "&Master data"
+        Me.mnuStammKen1.Text = "Ken1"
+        Me.mnuStammKen2.Text = "Ken2"
+        Me.mnuStammKen3.Text = "Ken3"
+        Me.mnuStammKen4.Text = "Ken4"
+        Me.mnuStammKen5.Text = "Ken5"
+        Me.mnuStammKen10.Text = "Ken10"
+        Me.mnuStammKen11.Text = "Ken11"
+        Me.mnuStammAnre.Text = "Salutations"
+        Me.mnuStammKenz.Text = "Criteria"
+        Me.mnuStammKenE.Text = "E-mail criteria"
+        Me.mnuStammMaTy.Text = "Machine types"
+        Me.mnuStammFSta.Text = "Quote status"
+        Me.mnuStammPArt.Text = "Project types"
+        Me.mnuStammPMAr.Text = "Project work types"
+        Me.mnuStammLinks.Text = "Links"
+        Me.mnuStammEmailTexte.Text = "E-mail texts"
+        Me.mnuStammUser.Text = "Users"
+        Me.mnuStammUsGr.Text = "User groups"
+        Me.mnuStammMita.Text = "Employees"
+        Me.mnuStammWrhs.Text = "Warehouses"
+        Me.mnuStammCurrency.Text = "Currencies"
+        Me.mnuStammIntrastatCountry.Text = "Intrastat countries"
+        Me.mnuStammdatenSelect.Text = "Master data lists"
+        Me.mnuHilfe.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuAbout})
+        Me.mnuHilfe.Text = "&?"
+        Me.mnuAbout.Text = "About"
+        Me.ClientSize = New System.Drawing.Size(1024, 740)
+        Me.Controls.Add(Me.MenuStrip1)
+        Me.IsMdiContainer = True
+        Me.MainMenuStrip = Me.MenuStrip1
+        Me.Name = "frmMain"
+        Me.Text = "ELVIVEX"
+        Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
+        Me.MenuStrip1.ResumeLayout(False)
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+    End Sub
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents mnuDatei As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAdressen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMaterial As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuVerkauf As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuEinkauf As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStamm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHilfe As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuArbeitsplatz As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuParameter As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuImportExcel As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuBeenden As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDuplikate As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDokumente As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuProjekte As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStunden As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuTime As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSysteme As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPartsPreisKalk As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuLoanerPreisKalk As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuWarehouse As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuInventory As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCount As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuScrap As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSlowMover As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuLoanList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuIntransit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSample As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuHelpdesk As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSO As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOrderAck As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDeli As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuInvoice As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCredit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuIntrastat As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRepair As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOEMRepair As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPurchase As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPurchMinMax As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuReceive As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCustoms As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStammKen1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStammKen2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStammKen3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStammKen4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStammKen5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStammKen10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStammKen11 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStammAnre As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStammKenz As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStammKenE As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStammMaTy As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStammFSta As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStammPArt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStammPMAr As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStammLinks As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStammEmailTexte As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStammUser As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStammUsGr As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStammMita As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStammWrhs As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStammCurrency As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStammIntrastatCountry As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStammdatenSelect As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAbout As System.Windows.Forms.ToolStripMenuItem
 End Class
