@@ -4,8 +4,10 @@
 ''' </summary>
 Public Class DbFunctionTests
     Public Sub New()
-        If basDataAccess.g_conDB Is Nothing OrElse basDataAccess.g_conDB.State <> ConnectionState.Open Then
-            basDataAccess.g_conDB = New OleDb.OleDbConnection(AppSettingsManager.LoadAndGetValue("ELVIVEX"))
+        ' The OleDb stand-in's classes bear System.Data's names, so the connection is made as g_conDB's own type.
+        If basDataAccess.g_conDB Is Nothing Then
+            basDataAccess.g_conDB = Activator.CreateInstance(GetType(basDataAccess).GetField("g_conDB").FieldType)
+            basDataAccess.g_conDB.ConnectionString = AppSettingsManager.LoadAndGetValue("ELVIVEX")
             basDataAccess.g_conDB.Open()
         End If
     End Sub
