@@ -45,7 +45,7 @@ Namespace Global.System.Data.OleDb
             If m.Success Then s = m.Groups(1).Value & Text.RegularExpressions.Regex.Replace(m.Groups(2).Value, "(?:\b\w+\.)?\b(\w+)\b",
                 Function(o) Text.RegularExpressions.Regex.Match(m.Groups(1).Value & " " & o.Groups(1).Value & " as " & o.Groups(1).Value,
                     "(?<![\w.])" & o.Groups(1).Value & "\s+as\s+(""[^""]*""|\w+)", rxI).Groups(1).Value)
-            Return EmptyToZero(s, npg)
+            Return ColumnValues(s, npg)
         End Function
 
         Private Function Kind(m As Text.RegularExpressions.Match) As Char
@@ -139,10 +139,10 @@ Namespace Global.System.Data.OleDb
             Return "(" & x & ")::" & strType
         End Function
 
-        ' INSERT INTO T (a, b) SELECT/VALUES (x, ''): SQL Server reads '' as 0 for a number column
-        Private Function EmptyToZero(s As String, npg As Npgsql.NpgsqlConnection) As String
+        ' INSERT INTO T (a, b) SELECT/VALUES (x, ''): as on SQL Server, '' is 0 in a number column and -1 is 1 in a bit column
+        Private Function ColumnValues(s As String, npg As Npgsql.NpgsqlConnection) As String
             Dim m = Text.RegularExpressions.Regex.Match(s, "^(\s*insert\s+into\s+(\w+)\s*\(([^)]*)\)\s*(?:select|values\s*\())(.*)$", rxI)
-            If Not m.Success OrElse Not m.Groups(4).Value.Contains("''") Then Return s
+            If Not m.Success OrElse Not Text.RegularExpressions.Regex.IsMatch(m.Groups(4).Value, "''|-1\b") Then Return s
             Dim strCols = m.Groups(3).Value.Split(","c), t = rxTok.Matches(m.Groups(4).Value).Cast(Of Text.RegularExpressions.Match).ToList
             Dim items As New List(Of String) From {""}, d = 0, e = 0
             For e = 0 To t.Count - 1
@@ -152,11 +152,14 @@ Namespace Global.System.Data.OleDb
                 If d = 0 AndAlso t(e).Value = "," Then items.Add("") Else items(items.Count - 1) &= t(e).Value
             Next
             For k = 0 To Math.Min(items.Count, strCols.Length) - 1
-                If Text.RegularExpressions.Regex.IsMatch(items(k), "^\s*\(?''\)?\s*(as\s+\w+\s*)?$", rxI) Then
-                    Using cmd As New Npgsql.NpgsqlCommand("SELECT numeric_precision FROM information_schema.columns WHERE table_name = lower(@t) AND column_name = lower(@c)", npg)
+                Dim v = Text.RegularExpressions.Regex.Match(items(k), "^\s*\(?(''|-1)\)?\s*(as\s+\w+\s*)?$", rxI)
+                If v.Success Then
+                    Using cmd As New Npgsql.NpgsqlCommand("SELECT CASE WHEN @v AND numeric_precision > 0 THEN ' 0 ' WHEN domain_name = 'bit01' THEN ' 1 ' END " &
+                                                          "FROM information_schema.columns WHERE table_name = lower(@t) AND column_name = lower(@c)", npg)
+                        cmd.Parameters.AddWithValue("v", v.Groups(1).Value = "''")
                         cmd.Parameters.AddWithValue("t", m.Groups(2).Value)
                         cmd.Parameters.AddWithValue("c", strCols(k).Trim)
-                        If Not IsDBNull(If(cmd.ExecuteScalar, DBNull.Value)) Then items(k) = " 0 "
+                        items(k) = If(TryCast(cmd.ExecuteScalar, String), items(k))
                     End Using
                 End If
             Next

@@ -127,7 +127,7 @@ Public Class OleDbTests
     End Sub
 
     <Fact>
-    Public Sub Translate_StatementForms_DateformatDeleteTopProcedureUnionEmptyNumber()
+    Public Sub Translate_StatementForms_DeleteTopProcedureUnionInsertValues()
         Dim intID = NewAdresse("Form")
         ExecuteSQL("insert into T_Notiz (Adre_ID, Datum_d, Notiz) values (" & intID & ", '02.03.2024', 'alt')")
         ExecuteSQL("insert into T_Notiz (Adre_ID, Datum_d, Notiz) values (" & intID & ", '01.04.2024', 'neu')")
@@ -140,5 +140,7 @@ Public Class OleDbTests
         ExecuteSQL("insert into T_Quote (Quote_n, Status) values ('Q-1', 'offen')")
         Assert.True(ExecuteSQL("INSERT INTO T_ORDER (Order_n,Mach_ID,Quote_n,Status,DT) SELECT 'A-1',T_Machine.Id,T_Quote.Quote_n,T_Quote.Status,('') as DT FROM T_Quote left join T_Machine on 1=0 WHERE T_Quote.ID = " & GetWert("SELECT IDENT_CURRENT('T_Quote')")))
         Assert.Equal("0", GetWert("select DT from T_Order where Order_n='a-1'"))
+        Assert.True(ExecuteSQL("insert into T_Deli (Deli_n, Type, REF_Type, Finished) select 4711, 'Rep','PIH', -1"))
+        Assert.Equal("1", GetWert("select Finished from T_Deli where Deli_n=4711"))
     End Sub
 End Class
