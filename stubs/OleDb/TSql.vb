@@ -168,6 +168,9 @@ Namespace Global.System.Data.OleDb
 
         Friend Sub Spell(strSQL As String, tbl As DataTable)
             Dim dicName As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
+            For Each m As Text.RegularExpressions.Match In Text.RegularExpressions.Regex.Matches(strSQL, "\bas\s+(\w+)", rxI) ' aliases first
+                If Not dicName.ContainsKey(m.Groups(1).Value) Then dicName(m.Groups(1).Value) = m.Groups(1).Value
+            Next
             For Each m As Text.RegularExpressions.Match In rxTok.Matches(strSQL & " " & strStarColumns)
                 If m.Groups("i").Success AndAlso Not dicName.ContainsKey(m.Value) Then dicName(m.Value) = m.Value
                 If m.Groups("b").Success Then dicName(m.Value.Trim("["c, "]"c)) = m.Value.Trim("["c, "]"c)
