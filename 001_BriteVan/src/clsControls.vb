@@ -3,8 +3,3 @@ Public Class clsToolBarButton
         None
     End Enum
 End Class
-Public Module basGlobaleFunktionen
-    Public Function TxtToDB(ByVal strIn As String) As String
-        Return strIn
-    End Function
-End Module

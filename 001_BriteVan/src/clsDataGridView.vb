@@ -48,11 +48,16 @@ Public Class clsDataGridView
     End Sub
 
     Private Sub mnuExportXL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuExportXL.Click
-        Dim strdata(,) As Object
+        ExportXL(Me.GetData)
+    End Sub
+
+    ''' <summary>
+    ''' Writes headers and rows (as GetData gives them) into a new Excel workbook; clsDatagrid uses it too.
+    ''' </summary>
+    Friend Shared Sub ExportXL(ByVal strdata(,) As Object)
         Dim xlobj As Object
         Dim xlwb As Object
         Dim xlSheet As Object
-        strdata = Me.GetData
 
         ' Excel is late bound, so it must be installed. Excel is made visible so the user can see
         ' and keep the new workbook.
@@ -102,7 +107,7 @@ Public Class clsDataGridView
     ''' Builds a quoted header line and one quoted line per row, each ending in CRLF. CSV separates
     ''' fields with a semicolon and every other format with a tab.
     ''' </summary>
-    Public Sub Export(ByVal DetailsTable As DataTable, ByVal FormatType As ExportFormat, ByVal FileName As String)
+    Public Shared Sub Export(ByVal DetailsTable As DataTable, ByVal FormatType As ExportFormat, ByVal FileName As String)
         ' Create the main content 
         Dim sValue As String
         For ii As Integer = 0 To DetailsTable.Columns.Count - 1
@@ -329,15 +334,21 @@ Public Class clsDataGridView
     End Enum
 
     Private Sub mnuCountDS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCountDS.Click
-        ' The cast expects DataSource to be a DataSet. Only its first table is counted.
-        MsgBox(CType(Me.DataSource, DataSet).Tables(0).Rows.Count & " Rows")
+        ' FillGrid binds a DataTable to this grid.
+        MsgBox(CType(Me.DataSource, DataTable).Rows.Count & " Rows")
     End Sub
 
     Private Sub mnuZoomitem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuZoomitem.Click
+        ' FormattedValue gives the cell text as displayed.
+        Zoom(Me.CurrentCell.FormattedValue)
+    End Sub
+
+    ''' <summary>
+    ''' The zoom form is modeless, so several can be open at once; clsDatagrid uses it too.
+    ''' </summary>
+    Friend Shared Sub Zoom(ByVal strText As String)
         Dim fZoom As New frmZoom
-        ' FormattedValue gives the cell text as displayed. The zoom form is modeless, so several
-        ' can be open at once.
-        fZoom.txtZoom.Text = Me.CurrentCell.FormattedValue
+        fZoom.txtZoom.Text = strText
         fZoom.Show()
     End Sub
 

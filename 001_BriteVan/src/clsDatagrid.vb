@@ -1,9 +1,12 @@
 ''' <summary>
-''' Data grid that ELVIVEX fills from SQL; strGetSelID lists the selected rows' keys.
+''' Data grid that ELVIVEX fills from SQL; strGetSelID lists the selected rows' keys. Its right-click
+''' menu is the one of clsDataGridView, working on the bound table.
 ''' </summary>
 Public Class clsDatagrid
     Inherits System.Windows.Forms.DataGrid
     Public strSQLCom, strCon, strDateFormat As String
+    Private WithEvents mnuExportXL As New MenuItem("Export Excel"), mnuExportcsv As New MenuItem("Export csv"), mnuExportZW As New MenuItem("Export Clipboard"), mnuCountDS As New MenuItem("Count Rows"), mnuZoomitem As New MenuItem("Zoom item")
+    Private mnuContext As New ContextMenu(New MenuItem() {mnuExportXL, mnuExportcsv, mnuExportZW, mnuCountDS, mnuZoomitem})
 
     Public Sub New(ByVal Container As System.ComponentModel.IContainer)
         MyClass.New()
@@ -14,7 +17,62 @@ Public Class clsDatagrid
         MyBase.New()
     End Sub
 
+    ''' <summary>
+    ''' Values of column intCol of the selected rows, joined by commas for an SQL IN list, e.g.
+    ''' "4,9"; no selected row gives "".
+    ''' </summary>
     Public Function strGetSelID(ByVal intCol As Integer) As String
-        Return ""
+        Dim strIDs As String = ""
+        For intRow As Integer = 0 To BindingContext(DataSource, DataMember).Count - 1
+            If IsSelected(intRow) Then strIDs &= IIf(strIDs = "", "", ",") & Item(intRow, intCol).ToString
+        Next
+        Return strIDs
     End Function
+
+    ''' <summary>
+    ''' The table that FillGrid binds: DataMember of the DataSet.
+    ''' </summary>
+    Private Function dtGetTable() As DataTable
+        Return CType(DataSource, DataSet).Tables(DataMember)
+    End Function
+
+    Private Sub clsDatagrid_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseUp
+        If e.Button = Windows.Forms.MouseButtons.Right Then
+            mnuContext.Show(Me, e.Location)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Headers in row 0, the bound table's rows below, as clsDataGridView.GetData gives them.
+    ''' </summary>
+    Private Sub mnuExportXL_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuExportXL.Click
+        Dim dtTable As DataTable = dtGetTable()
+        Dim dtaArray(dtTable.Rows.Count, dtTable.Columns.Count - 1) As Object
+        For i As Integer = 0 To dtTable.Columns.Count - 1
+            dtaArray(0, i) = dtTable.Columns(i).ColumnName
+            For ii As Integer = 0 To dtTable.Rows.Count - 1
+                dtaArray(ii + 1, i) = dtTable.Rows(ii)(i)
+            Next
+        Next
+        clsDataGridView.ExportXL(dtaArray)
+    End Sub
+
+    Private Sub mnuExportcsv_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuExportcsv.Click
+        Dim strPath As New SaveFileDialog
+        If strPath.ShowDialog = Windows.Forms.DialogResult.OK Then
+            clsDataGridView.Export(dtGetTable, clsDataGridView.ExportFormat.CSV, strPath.FileName)
+        End If
+    End Sub
+
+    Private Sub mnuExportZW_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuExportZW.Click
+        clsDataGridView.Export(dtGetTable, clsDataGridView.ExportFormat.Clipboard, "")
+    End Sub
+
+    Private Sub mnuCountDS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuCountDS.Click
+        MsgBox(dtGetTable.Rows.Count & " Rows")
+    End Sub
+
+    Private Sub mnuZoomitem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuZoomitem.Click
+        clsDataGridView.Zoom(Me(CurrentCell).ToString)
+    End Sub
 End Class
