@@ -8,8 +8,8 @@ Public Class CheckedComboBox
     Public ValueSeparator As String = ", "
     Public CheckedItems As New List(Of CCBoxItem)
     Private WithEvents lstCheck As New CheckedListBox With {.BorderStyle = BorderStyle.None, .IntegralHeight = False}
-    Private hostListe As New ToolStripControlHost(lstCheck) With {.AutoSize = False, .Margin = Padding.Empty, .Padding = Padding.Empty}
-    Private tsdListe As New ToolStripDropDown With {.Padding = Padding.Empty}
+    Private hostListe As New ToolStripControlHost(lstCheck) With {.AutoSize = False, .ControlAlign = ContentAlignment.TopLeft, .Margin = Padding.Empty, .Padding = Padding.Empty}
+    Private tsdListe As New ToolStripDropDown With {.Padding = Padding.Empty, .AutoSize = False}
 
     Public Sub New()
         tsdListe.Items.Add(hostListe)
@@ -50,10 +50,12 @@ Public Class CheckedComboBox
         MyBase.OnDropDown(e)
         lstCheck.CheckOnClick = CheckOnClick
         lstCheck.DisplayMember = DisplayMember
+        lstCheck.Font = Font
         For intI As Integer = 0 To lstCheck.Items.Count - 1
             lstCheck.SetItemChecked(intI, CheckedItems.Contains(lstCheck.Items(intI)))
         Next
         hostListe.Size = New Size(DropDownWidth, Math.Min(Math.Max(lstCheck.Items.Count, 1), MaxDropDownItems) * lstCheck.ItemHeight + 4)
+        tsdListe.Size = hostListe.Size
         tsdListe.Show(Me, 0, Height)
     End Sub
 
