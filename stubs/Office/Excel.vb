@@ -1,7 +1,7 @@
 ' Stand-in for Microsoft Excel's automation object (ProgId Excel.Application), with the members that
 ' frmImportExcel, basGlobaleFunktionen.ExpSQLExcel (and its callers) and BriteVan's grid export call.
-' Workbooks are real .xlsx files, read and written through MiniExcel: Workbooks.Open reads the first sheet,
-' Workbooks.Add makes a new workbook that is saved as Mappe_<time>.xlsx beside the program once it is filled.
+' Workbooks are real files: Workbooks.Open reads the first sheet of an .xlsx or .xls through ExcelDataReader,
+' Workbooks.Add makes a new workbook that MiniExcel saves as Mappe_<time>.xlsx beside the program once it is filled.
 Namespace Stubs.Excel
     <ProgId("Excel.Application")>
     Public Class Application
@@ -54,18 +54,18 @@ Namespace Stubs.Excel
             Return Aktivieren(New Workbook(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Mappe_" & Format(Now, "yyyyMMdd_HHmmss_fff") & ".xlsx")))
         End Function
 
-        ''' <summary>Reads the first sheet; row n of the file is row n of the sheet, its columns A, B, ... are 1, 2, ...</summary>
+        ''' <summary>Reads the first sheet of an .xlsx or .xls file: its row n, column m is Cells(n, m).</summary>
         Public Function Open(ByVal Filename As String) As Workbook
             Dim wb As New Workbook(Filename)
             Dim intRow As Integer
-            For Each dicRow As IDictionary(Of String, Object) In MiniExcelLibs.MiniExcel.Query(Filename)
-                intRow += 1
-                Dim intCol As Integer = 0
-                For Each kv As KeyValuePair(Of String, Object) In dicRow
-                    intCol += 1
-                    If kv.Value IsNot Nothing Then wb.Sheet.dicZellen(New Point(intCol, intRow)) = kv.Value
-                Next
-            Next
+            Using st As IO.Stream = IO.File.OpenRead(Filename), rdr As ExcelDataReader.IExcelDataReader = ExcelDataReader.ExcelReaderFactory.CreateReader(st)
+                Do While rdr.Read()
+                    intRow += 1
+                    For intCol As Integer = 1 To rdr.FieldCount
+                        If rdr.GetValue(intCol - 1) IsNot Nothing Then wb.Sheet.dicZellen(New Point(intCol, intRow)) = rdr.GetValue(intCol - 1)
+                    Next
+                Loop
+            End Using
             Protokoll("Excel.log", "Workbooks.Open " & Filename)
             Return Aktivieren(wb)
         End Function

@@ -5,7 +5,7 @@
 Namespace Global.System.Diagnostics
     Friend Class Process
         Public Shared Function Start(ByVal fileName As String) As Process
-            Shell("""" & AppDomain.CurrentDomain.BaseDirectory & "xdg-open"" """ & fileName & """", AppWinStyle.NormalFocus)
+            Shell("""" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "xdg-open") & """ """ & fileName & """", AppWinStyle.NormalFocus)
             Return Nothing
         End Function
     End Class
