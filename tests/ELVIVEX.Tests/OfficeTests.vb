@@ -15,10 +15,30 @@ Public Class OfficeTests
     End Sub
 
     Private Shared Sub OpenDB()
+        ' The OleDb stand-in's classes bear System.Data's names, so the connection is made as g_conDB's own type.
         If basDataAccess.g_conDB Is Nothing Then
-            basDataAccess.g_conDB = New OleDb.OleDbConnection(AppSettingsManager.LoadAndGetValue("ELVIVEX"))
+            basDataAccess.g_conDB = Activator.CreateInstance(GetType(basDataAccess).GetField("g_conDB").FieldType)
+            basDataAccess.g_conDB.ConnectionString = AppSettingsManager.LoadAndGetValue("ELVIVEX")
             basDataAccess.g_conDB.Open()
         End If
+    End Sub
+
+    ' New SQL of the tests takes its values as parameters, through a command of g_conDB's own OleDb.
+    Private Shared Sub ExecuteMitParametern(ByVal strSQL As String, ByVal ParamArray objWerte() As Object)
+        Dim cmd As Object = Activator.CreateInstance(basDataAccess.g_conDB.GetType.Assembly.GetType("System.Data.OleDb.OleDbCommand"), strSQL, basDataAccess.g_conDB)
+        For Each objWert As Object In objWerte
+            cmd.Parameters.Add("p", 0).Value = objWert
+        Next
+        cmd.ExecuteNonQuery()
+    End Sub
+
+    ' Picks a new tag of type Ken1 as the user does: the type, leaving its field (Validating loads its tags), the tag.
+    Private Shared Sub KennzeichenWaehlen(ByVal cboKenType As ComboBox, ByVal cboKenSel As ComboBox)
+        Dim strTag As String = "T" & Guid.NewGuid.ToString("N").Substring(0, 10)
+        ExecuteMitParametern("insert into T_MasterData (Type_ID, GLong, GShort) select ID, ?, ? from T_MasterType where PrgType = 'Ken1'", strTag, strTag)
+        cboKenType.SelectedValue = CInt(basDataAccess.GetWert("select ID from T_MasterType where PrgType = 'Ken1'"))
+        GetType(Control).GetMethod("OnValidating", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(cboKenType, {New ComponentModel.CancelEventArgs})
+        cboKenSel.SelectedIndex = cboKenSel.FindStringExact(strTag)
     End Sub
 
     ' Name and PLZ of the addresses in strOrt, e.g. "Alpha GmbH 01067|Beta AG 80331".
@@ -49,7 +69,7 @@ Public Class OfficeTests
         frm.cboFName.SelectedItem = "00 Firma"
         frm.cboFPLZ.SelectedItem = "01 PLZ"
         frm.cboFOrt.SelectedItem = "02 Ort"
-        frm.cboKenSel.SelectedIndex = 0
+        KennzeichenWaehlen(frm.cboKenType, frm.cboKenSel)
         MitMsgBox(Sub() frm.btnStart.PerformClick())
         frm.Close()
         Assert.Equal("Alpha GmbH 01067|Beta AG 80331", strAdressen(strOrt))
@@ -60,11 +80,7 @@ Public Class OfficeTests
         OpenDB()
         Dim strOrt As String = "X" & Guid.NewGuid.ToString("N").Substring(0, 10)
         For Each strWerte() As String In {New String() {"Gamma KG", "01099"}, New String() {"Delta OHG", "80333"}}
-            Dim cmd As New OleDb.OleDbCommand("insert into T_Adresse (Anre_ID, Name, PLZ, Ort, Inaktiv) select ID, ?, ?, ?, 0 from T_MasterData where GLong = 'Firma'", basDataAccess.g_conDB)
-            cmd.Parameters.AddWithValue("Name", strWerte(0))
-            cmd.Parameters.AddWithValue("PLZ", strWerte(1))
-            cmd.Parameters.AddWithValue("Ort", strOrt)
-            cmd.ExecuteNonQuery()
+            ExecuteMitParametern("insert into T_Adresse (Anre_ID, Name, PLZ, Ort, Inaktiv) select ID, ?, ?, ?, 0 from T_MasterData where GLong = 'Firma'", strWerte(0), strWerte(1), strOrt)
         Next
         Dim frm As New frmKundeSuchen
         frm.Show()
@@ -86,7 +102,7 @@ Public Class OfficeTests
         Dim frm As New frmOutlookImport
         frm.Show()
         frm.trvOTL.SelectedNode = frm.trvOTL.Nodes(0).Nodes(0)
-        frm.cboKenSel.SelectedIndex = 0
+        KennzeichenWaehlen(frm.cboKenType, frm.cboKenSel)
         MitMsgBox(Sub() frm.btnStart.PerformClick())
         frm.Close()
         Assert.Equal("Adam Adler 80331|Zora Zeller 01067", strAdressen(strOrt))
