@@ -9,6 +9,7 @@ Namespace Stubs.Excel
         Public ActiveWorkbook As Workbook
         Public ActiveCell As Range
         Public Visible As Boolean
+        Private blnUserControl As Boolean
 
         Public ReadOnly Property ActiveSheet As Worksheet
             Get
@@ -19,9 +20,10 @@ Namespace Stubs.Excel
         ''' <summary>Handing Excel to the user ends the program's work on the workbook: it is saved then.</summary>
         Public Property UserControl As Boolean
             Get
-                Return True
+                Return blnUserControl
             End Get
             Set(ByVal value As Boolean)
+                blnUserControl = value
                 If value Then ActiveWorkbook.Save()
             End Set
         End Property
