@@ -116,11 +116,11 @@ Public Class frmCustom
         End If
     End Sub
 
-    Private Sub txtCustoms_d_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtCustoms_d_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtCustoms_d.Validating
         blnDate(txtCustoms_d, e)
     End Sub
 
-    Private Sub txtVEN_d_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtVEN_d_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtVEN_d.Validating
         blnDate(txtVEN_d, e)
     End Sub
 

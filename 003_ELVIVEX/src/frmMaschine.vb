@@ -11,15 +11,15 @@ Public Class frmMaschine
     Public intInvoID As Integer
     Public intCoInID As Integer
 
-    Private Sub txtWARR_END_d_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtWARR_END_d_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtWARR_END_d.Validating
         blnDate(txtWARR_END_d, e)
     End Sub
 
-    Private Sub txtContractStart_d_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtContractStart_d_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtContractStart_d.Validating
         blnDate(txtContractStart_d, e)
     End Sub
 
-    Private Sub txtContractEnd_d_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtContractEnd_d_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtContractEnd_d.Validating
         blnDate(txtContractEnd_d, e)
     End Sub
 
@@ -813,7 +813,7 @@ Public Class frmMaschine
         End If
     End Sub
 
-    Private Sub txtSystemID_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtSystemID_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtSystemID.Validating
         blnNumeric(txtSystemID, e)
     End Sub
 

@@ -11,11 +11,11 @@ Public Class frmMitarbeiter
     Public strType As String
     Public frmListe As Windows.Forms.Form
 
-    Private Sub txtEinstellungs_d_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtEinstellungs_d_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtEinstellungs_d.Validating
         blnDate(txtEinstellungs_d, e)
     End Sub
 
-    Private Sub txtLeasing_d_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtLeasing_d_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtLeasing_d.Validating
         blnDate(txtLeasing_d, e)
     End Sub
 

@@ -7,10 +7,10 @@ Partial Public Class frmOrder
     ''' e is passed on so the date check can cancel leaving the box while the text is not a valid
     ''' date.
     ''' </summary>
-    Private Sub txtTermin_d_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtTermin_d_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtTermin_d.Validating
         blnDate(txtTermin_d, e)
     End Sub
-    Private Sub txtDatein_d_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtDatein_d_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtDatein_d.Validating
         blnDate(txtDatein_d, e)
     End Sub
 

@@ -263,7 +263,7 @@ Public Class frmOrderDet
             txtCostEur.Text = GetWert("select dbo.GetCost(" & intPartID & ")")
         End If
     End Sub
-    Private Sub txtESt_Ship_d_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtESt_Ship_d_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtESt_Ship_d.Validating
         blnDate(txtESt_Ship_d, e)
     End Sub
 

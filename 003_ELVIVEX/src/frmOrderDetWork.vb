@@ -8,33 +8,33 @@ Public Class frmOrderDetWork
     Public intSampID As Integer
     Public frmListe As frmOrder
 
-    Private Sub txtdatein_d_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtdatein_d_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtdatein_d.Validating
         basGlobaleFunktionen.blnDate(txtdatein_d, e)
     End Sub
 
-    Private Sub txtdateout_d_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtdateout_d_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtdateout_d.Validating
         basGlobaleFunktionen.blnDate(txtdateout_d, e)
     End Sub
 
 
-    Private Sub txtdatestart_d_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtdatestart_d_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtdatestart_d.Validating
         basGlobaleFunktionen.blnDate(txtdatestart_d, e)
     End Sub
 
 
-    Private Sub txtfromCust_d_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtfromCust_d_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtfromCust_d.Validating
         basGlobaleFunktionen.blnDate(txtfromCust_d, e)
     End Sub
 
-    Private Sub txttoCust_d_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txttoCust_d_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txttoCust_d.Validating
         basGlobaleFunktionen.blnDate(txttoCust_d, e)
     End Sub
 
-    Private Sub txtOEM_in_d_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtOEM_in_d_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtOEM_in_d.Validating
         basGlobaleFunktionen.blnDate(txtOEM_in_d, e)
     End Sub
 
-    Private Sub txtOEM_out_d_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtOEM_out_d_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtOEM_out_d.Validating
         basGlobaleFunktionen.blnDate(txtOEM_out_d, e)
     End Sub
 

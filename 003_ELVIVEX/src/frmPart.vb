@@ -1,23 +1,23 @@
 Partial Public Class frmPart
     Inherits System.Windows.Forms.Form
 
-    Private Sub txtListP_d_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtListP_d_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtListP_d.Validating
         Call blnDate(txtListP_d, e)
     End Sub
 
-    Private Sub txtExchangeP_d_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtExchangeP_d_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtExchangeP_d.Validating
         Call blnDate(txtExchangeP_d, e)
     End Sub
 
-    Private Sub txtLoanerP_d_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtLoanerP_d_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtLoanerP_d.Validating
         Call blnDate(txtLoanerP_d, e)
     End Sub
 
-    Private Sub txtRepairP_d_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtRepairP_d_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtRepairP_d.Validating
         Call blnDate(txtRepairP_d, e)
     End Sub
 
-    Private Sub txtContractP_d_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtContractP_d_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtContractP_d.Validating
         Call blnDate(txtContractP_d, e)
     End Sub
 

@@ -166,7 +166,7 @@ Public Class frmPurchase
 
     End Sub
 
-    Private Sub grdListe_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub grdListe_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdListe.DoubleClick
         btnBearbeiten.PerformClick()
 
     End Sub

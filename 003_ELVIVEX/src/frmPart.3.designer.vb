@@ -1,4 +1,0 @@
-Partial Class frmPart
-    Inherits System.Windows.Forms.Form
-
-End Class

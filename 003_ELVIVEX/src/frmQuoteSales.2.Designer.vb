@@ -1,4 +1,0 @@
-Partial Class frmQuoteSales
-    Inherits System.Windows.Forms.Form
-
-End Class
