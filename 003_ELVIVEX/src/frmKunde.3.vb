@@ -1,4 +1,0 @@
-Partial Public Class frmKunde
-    Private Sub FillMachine() 'SKELETON
-    End Sub
-End Class
