@@ -18,7 +18,8 @@ Public Class KundeTests
 
     Private Shared Sub OpenDB()
         If basDataAccess.g_conDB Is Nothing Then
-            basDataAccess.g_conDB = New OleDb.OleDbConnection(AppSettingsManager.LoadAndGetValue("ELVIVEX"))
+            basDataAccess.g_conDB = Activator.CreateInstance(GetType(basDataAccess).GetField("g_conDB").FieldType)
+            basDataAccess.g_conDB.ConnectionString = AppSettingsManager.LoadAndGetValue("ELVIVEX")
             basDataAccess.g_conDB.Open()
         End If
     End Sub
