@@ -150,7 +150,6 @@ Module basDataAccess
             Exit Sub
         End Try
         'Daten an das Grid binden.
-        grdGrid.DataBindings.Add("", dasDB, "Inhalt")
         grdGrid.DataSource = dasDB.Tables(0)
 
     End Sub
