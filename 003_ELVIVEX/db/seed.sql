@@ -7,7 +7,7 @@ INSERT INTO t_parameter (prgvalue, value) VALUES
   ('Vers', '1.0.0'), ('DBWa', '31.12.2099'), ('Setp', ''),
   ('MwSt', '19'), ('Curr', 'EUR'), ('Wrhs', 'Main'), ('QuoL', '''Main'''), ('InvN', '0'), ('KmPa', '0.30'),
   ('FNam', ''), ('FStr', ''), ('FPlz', ''), ('FOrt', ''), ('FUst', ''), ('FIba', ''), ('FBic', ''), ('StNr', ''),
-  ('Deli', ''), ('Invo', ''), ('SVen', ''), ('RVen', ''), ('VOrt', ''), ('XEmp', ''), ('FakX', ''),
+  ('Deli', ''), ('Invo', ''), ('SVen', 'Service'), ('RVen', 'Service'), ('VOrt', ''), ('XEmp', ''), ('FakX', ''),
   ('TLan', '+49'), ('TOrt', ''), ('TSLa', ''), ('TSOr', ''),
   ('MSer', 'localhost'), ('MUse', ''), ('MPas', ''), ('LSvr', ''), ('LUsr', ''), ('LPwd', ''), ('LDB', ''),
   ('RPub', 'localhost'), ('RPDB', 'elvivex'), ('RPca', 'ELVIVEX'), ('RDis', 'localhost'),
@@ -71,6 +71,8 @@ INSERT INTO t_masterdata (type_id, gshort, glong, zusatz, sort, prgvalue, aktiv)
 INSERT INTO t_textbau_typ (prgtype) VALUES ('ReSe'), ('ReSa'), ('SCTe'), ('QuTe');
 INSERT INTO t_currency (currency, exrate) VALUES ('EUR', 1);
 INSERT INTO t_warehouse (warehouse, description) VALUES ('Main', 'Hauptlager');
+-- The vendor that parameters SVen and RVen name (purchase and repair preselect it).
+INSERT INTO t_vendor (vendor_n, currency, discount) VALUES ('Service', 'EUR', 0);
 
 -- Rights (Kurz) that blnGetRecht checks: R read, RW read and write, A/Ex/C may use.
 INSERT INTO t_rechte (kurz, gruppe, beschreibung, inaktiv)
