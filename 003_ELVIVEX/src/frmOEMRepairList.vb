@@ -70,7 +70,7 @@ Public Class frmOEMRepairList
         If txtRef_n.Text <> "" Then
             ' Doubling single quotes keeps a quote typed in the box from ending the SQL literal
             ' early.
-            strSQL_Where = strSQL_Where + "and Ref_n like '%" & Replace(txtRef_n.Text, "'", "''") & "%' "
+            strSQL_Where = strSQL_Where + "and T_DELI.Ref_n like '%" & Replace(txtRef_n.Text, "'", "''") & "%' "
         End If
 
         If txtItem_n.Text <> "" Then

@@ -60,7 +60,7 @@ Public Class frmPartSuchen
         End If
 
         If cboVendor.Text <> "" Then
-            strSql = strSql & "and Vend_ID =" & cboVendor.SelectedValue
+            strSql = strSql & "and T_Part.Vend_ID =" & cboVendor.SelectedValue
         End If
 
         If txtDescDetail.Text <> "" Then
