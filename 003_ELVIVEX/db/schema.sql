@@ -29,7 +29,7 @@ CREATE TABLE t_adresse (
     gebtag_d                 timestamp(3),
     inaktiv                  bit01,
     info                     citext,
-    infomail                 citext,
+    infomail                 bit01,
     internet                 citext,
     ke10_id                  integer,
     ke11_id                  integer,
