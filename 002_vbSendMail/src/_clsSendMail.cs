@@ -30,16 +30,11 @@ namespace vbSendMail
 		[DispId(1745027079)]
 		void set_POP3Host([In][Out][MarshalAs(UnmanagedType.BStr)] ref string p0);
 
+		/// <summary>
+		/// A property, so that the program can set it as one.
+		/// </summary>
 		[DispId(1745027078)]
-		[MethodImpl(MethodImplOptions.InternalCall)]
-		[SpecialName]
-		[return: MarshalAs(UnmanagedType.BStr)]
-		string get_SMTPHost();
-
-		[MethodImpl(MethodImplOptions.InternalCall)]
-		[DispId(1745027078)]
-		[SpecialName]
-		void set_SMTPHost([In][Out][MarshalAs(UnmanagedType.BStr)] ref string p0);
+		string SMTPHost { [return: MarshalAs(UnmanagedType.BStr)] get; [param: MarshalAs(UnmanagedType.BStr)] set; }
 
 		[DispId(1610809377)]
 		[MethodImpl(MethodImplOptions.InternalCall)]
@@ -103,5 +98,20 @@ namespace vbSendMail
 		[return: MarshalAs(UnmanagedType.BStr)]
 		[MethodImpl(MethodImplOptions.InternalCall)]
 		string DecodeBase64String([In][MarshalAs(UnmanagedType.BStr)] string str2Decode);
+
+		/// <summary>
+		/// The properties the program sets for a mail; their DispIds are not known here, so none is given.
+		/// </summary>
+		string UserName { get; set; }
+		string Password { get; set; }
+		string from { get; set; }
+		string FromDisplayName { get; set; }
+		string Recipient { get; set; }
+		string RecipientDisplayName { get; set; }
+		string CcRecipient { get; set; }
+		string CcDisplayName { get; set; }
+		string Subject { get; set; }
+		string Message { get; set; }
+		string Attachment { get; set; }
 	}
 }

@@ -17,9 +17,10 @@ namespace vbSendMail
 	}
 
 	/// <summary>
-	/// Class interface of the component: its methods and its events.
+	/// Class interface of the component: its methods and its events. Like every coclass interface it
+	/// carries the Guid of its default interface, _clsSendMail; New on it makes clsSendMailClass.
 	/// </summary>
-	[Guid("01B9C3A4-2E59-4E6D-9A14-8C0E8A6F7D21")]
+	[Guid("110B4262-7DD1-4E87-8501-781C8BD2D995")]
 	[CoClass(typeof(clsSendMailClass))]
 	[ComImport]
 	public interface clsSendMail : _clsSendMail, __clsSendMail_Event

@@ -103,9 +103,5 @@ namespace vbSendMail
 		[DispId(1610809393)]
 		[return: MarshalAs(UnmanagedType.BStr)]
 		public virtual extern string DecodeBase64String([In][MarshalAs(UnmanagedType.BStr)] string str2Decode);
-			public virtual extern event __clsSendMail_SendSuccesfulEventHandler SendSuccesful;
-		public virtual extern event __clsSendMail_SendFailedEventHandler SendFailed;
-		public virtual extern event __clsSendMail_StatusEventHandler Status;
-		public virtual extern event __clsSendMail_ProgressEventHandler Progress;
 	}
 }

@@ -341,9 +341,9 @@ Partial Module basGlobaleFunktionen
     End Function
 
     Public Function strGetAppPath() As String
-        Dim strPath As String = System.Reflection.Assembly.GetEntryAssembly().Location()
-        ' Folder of the running executable, without a trailing backslash.
-        Return Left$(strPath, InStrRev(strPath, "\") - 1)
+        Dim strPath As String = System.Reflection.Assembly.GetExecutingAssembly().Location()
+        ' Folder of the running executable, without a trailing separator.
+        Return System.IO.Path.GetDirectoryName(strPath)
     End Function
 
     ''' <summary>

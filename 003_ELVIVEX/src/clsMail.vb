@@ -10,12 +10,20 @@ Public Class clsMail
     Dim blnSendOK As Boolean
     Dim swFile As StreamWriter
 
+    Public Sub Connect(ByVal lstListboxLog As ListBox)
+        OpenLog(lstListboxLog)
+        poSendMail = New vbSendMail.clsSendMail
+        With poSendMail
+            .SMTPHost = strGetParameter("MSer")
+            .UserName = strGetParameter("MUse")
+            .Password = strGetParameter("MPas")
+            .Connect()
+        End With
+    End Sub
     ''' <summary>
     ''' After this call poSendMail is Nothing and the log is closed, so a further Send_EMail cannot
     ''' run.
     ''' </summary>
-    Public Sub Connect(ByVal lstListboxLog As ListBox) 'SKELETON
-    End Sub
     Public Sub Disconnect()
         poSendMail.Disconnect()
         CloseLog()
