@@ -36,7 +36,7 @@ namespace vbSendMail
 
 		public bool Connect()
 		{
-			string[] hostPort = SMTPHost.Split(':');
+			string[] hostPort = (SMTPHost ?? "").Split(':');
 			smtp = new SmtpClient(hostPort[0], hostPort.Length > 1 ? int.Parse(hostPort[1]) : 25);
 			if (!string.IsNullOrEmpty(UserName))
 				smtp.Credentials = new NetworkCredential(UserName, Password);
