@@ -11,15 +11,15 @@ Public Class MailTests
     Private ReadOnly strDir As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "elvivex_mail_" & Guid.NewGuid().ToString("N"))).FullName
     Private ReadOnly strAnhang1 As String = Path.Combine(strDir, "Angebot.txt")
     Private ReadOnly strAnhang2 As String = Path.Combine(strDir, "Preisliste.txt")
-    Private ReadOnly prcSmtp As Process
+    Private ReadOnly intSmtpPid As Integer
     Private ReadOnly lstLog As New ListBox
 
     Public Sub New()
         File.WriteAllText(strAnhang1, "Angebot 4711")
         File.WriteAllText(strAnhang2, "Preisliste 2026")
         If basDataAccess.g_conDB Is Nothing Then
-            Dim strConn As String = Configuration.ConfigurationManager.ConnectionStrings("ELVIVEX").ConnectionString
-            basDataAccess.g_conDB = Activator.CreateInstance(GetType(basDataAccess).GetField("g_conDB").FieldType, strConn)
+            basDataAccess.g_conDB = Activator.CreateInstance(GetType(basDataAccess).GetField("g_conDB").FieldType)
+            basDataAccess.g_conDB.ConnectionString = AppSettingsManager.LoadAndGetValue("ELVIVEX")
             basDataAccess.g_conDB.Open()
         End If
         Dim lsnFree As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
@@ -33,7 +33,7 @@ Public Class MailTests
         basDataAccess.SaveParameterForm(frmPara)
         basGlobaleFunktionen.objMail = Nothing
 
-        prcSmtp = Process.Start("/usr/bin/python3", "-m aiosmtpd -n -l 127.0.0.1:" & intPort & " -c aiosmtpd.handlers.Mailbox " & strDir & "/maildir")
+        intSmtpPid = Shell("/usr/bin/python3 -m aiosmtpd -n -l 127.0.0.1:" & intPort & " -c aiosmtpd.handlers.Mailbox " & strDir & "/maildir", AppWinStyle.Hide)
         For intI As Integer = 1 To 100
             Try
                 Using New Net.Sockets.TcpClient("127.0.0.1", intPort)
@@ -46,8 +46,7 @@ Public Class MailTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        prcSmtp.Kill()
-        prcSmtp.WaitForExit()
+        Shell("kill " & intSmtpPid, AppWinStyle.Hide, True)
         Directory.Delete(strDir, True)
     End Sub
 
