@@ -1,0 +1,63 @@
+Imports ELVIVEX
+
+Public Class ReportTests
+    ' Runs a job and closes each modal message box it shows, keeping their texts (Mono's message box keeps its text in msgbox_text).
+    Private Shared Function strMeldungen(ByVal actAktion As Action) As String
+        Dim lstTexte As New List(Of String)
+        Dim tmrZu As New Timer With {.Interval = 200}
+        AddHandler tmrZu.Tick, Sub()
+                                   For Each frmOffen As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                       If frmOffen.Modal Then
+                                           Dim fldText = frmOffen.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                           lstTexte.Add(If(fldText Is Nothing, frmOffen.Text, fldText.GetValue(frmOffen)))
+                                           frmOffen.Close()
+                                       End If
+                                   Next
+                               End Sub
+        tmrZu.Start()
+        actAktion()
+        tmrZu.Dispose()
+        Return String.Join("|", lstTexte)
+    End Function
+
+    Private Shared Sub OpenDB()
+        ' The OleDb stand-in's classes bear System.Data's names, so the connection is made as g_conDB's own type.
+        If basDataAccess.g_conDB Is Nothing Then
+            basDataAccess.g_conDB = Activator.CreateInstance(GetType(basDataAccess).GetField("g_conDB").FieldType)
+            basDataAccess.g_conDB.ConnectionString = AppSettingsManager.LoadAndGetValue("ELVIVEX")
+            basDataAccess.g_conDB.Open()
+        End If
+        basDataAccess.llaReport = New combit.ListLabel11.ListLabel
+    End Sub
+
+    ' New SQL of the tests takes its values as parameters; returns the new row's ID.
+    Private Shared Function intEinfuegen(ByVal strTabelle As String, ByVal strSpalten As String, ByVal ParamArray objWerte() As Object) As Integer
+        Dim cmd As Object = Activator.CreateInstance(basDataAccess.g_conDB.GetType.Assembly.GetType("System.Data.OleDb.OleDbCommand"),
+            "insert into " & strTabelle & " (" & strSpalten & ") values (" & String.Join(",", objWerte.Select(Function(o) "?")) & ")", basDataAccess.g_conDB)
+        For Each objWert As Object In objWerte
+            cmd.Parameters.Add("p", 0).Value = objWert
+        Next
+        cmd.ExecuteNonQuery()
+        Return CInt(basDataAccess.GetWert("SELECT IDENT_CURRENT('" & strTabelle & "')"))
+    End Function
+
+    ' The text the report stand-in kept for a layout.
+    Private Shared Function strBericht(ByVal strLayout As String) As String
+        Return IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Reports", strLayout & ".txt"))
+    End Function
+
+    <Fact>
+    Public Sub Rechnung_DrucktKopfUndZeilen()
+        OpenDB()
+        Dim intRech As Integer = intEinfuegen("T_Invoice", "Invoice_n, InvoiceAdress, PO, Booked", "R-7001", "Kunde AG" & vbLf & "Köln", "PO-1", 1)
+        intEinfuegen("T_Invoice_Det", "Invo_ID, Pos, Item_n, ItemDesc, Qty, Price", intRech, 1, "P-100", "Pumpe", 2, 10.5)
+        intEinfuegen("T_Invoice_Det", "Invo_ID, Pos, Item_n, ItemDesc, Qty, Price", intRech, 2, "P-200", "Ventil", 1, 3)
+        Dim frm As New frmInvoice With {.intID = intRech}
+        frm.chkBooked.Checked = True
+        Assert.Equal("Invoice is already booked !!! Changed Data will not be saved !!!", strMeldungen(Sub() frm.PrintInvoice("Invoice.lst")))
+        Dim strText As String = strBericht("Invoice")
+        Assert.Contains("Invoice_n=R-7001", strText)
+        Assert.Contains("GESAMT=24", strText)
+        Assert.Matches("Detail: .*ItemDesc=Pumpe.*\n.*Detail: .*ItemDesc=Ventil", strText)
+    End Sub
+End Class
