@@ -60,4 +60,19 @@ Public Class ReportTests
         Assert.Contains("GESAMT=24", strText)
         Assert.Matches("Detail: .*ItemDesc=Pumpe.*\n.*Detail: .*ItemDesc=Ventil", strText)
     End Sub
+
+    <Fact>
+    Public Sub Lieferschein_DrucktZeilenNachDemSpeichern()
+        OpenDB()
+        Dim intDeli As Integer = intEinfuegen("T_Deli", "Type, Machine_n, Deli_n, ShipAdress", "Deli", "M-4711", 8001, "Werk Nord")
+        intEinfuegen("T_Deli_Det", "Deli_ID, Pos, Item_n, ItemDesc, QtyOrder, QtyShiped, QtyBackOrd", intDeli, 1, "P-300", "Filtersatz", 3, 2, 1)
+        Dim frm As New frmDeli With {.intID = intDeli}
+        frm.Show()
+        frm.txtContact.Text = "Frau Weber"
+        Assert.Equal("", strMeldungen(Sub() frm.btnDelNote.PerformClick()))
+        frm.Close()
+        Dim strText As String = strBericht("Delivery")
+        Assert.Contains("Contact=Frau Weber", strText)
+        Assert.Matches("Detail: .*ARTIKEL=P-300; ACTIV=; BEZ=Filtersatz; ORDERED=3; SHIPPED=2; BACKORDERED=1", strText)
+    End Sub
 End Class
