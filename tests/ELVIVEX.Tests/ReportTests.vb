@@ -20,12 +20,10 @@ Public Class ReportTests
         Return String.Join("|", lstTexte)
     End Function
 
+    ' The program's own start: connection, decimal separator, client name.
     Private Shared Sub OpenDB()
-        ' The OleDb stand-in's classes bear System.Data's names, so the connection is made as g_conDB's own type.
-        If basDataAccess.g_conDB Is Nothing Then
-            basDataAccess.g_conDB = Activator.CreateInstance(GetType(basDataAccess).GetField("g_conDB").FieldType)
-            basDataAccess.g_conDB.ConnectionString = AppSettingsManager.LoadAndGetValue("ELVIVEX")
-            basDataAccess.g_conDB.Open()
+        If basDataAccess.g_conDB Is Nothing OrElse String.IsNullOrEmpty(basGlobaleFunktionen.g_DezTrenn) Then
+            basDataAccess.OpenDB(New frmMain With {.IsMdiContainer = True}, "ELVIVEX")
         End If
         basDataAccess.llaReport = New combit.ListLabel11.ListLabel
     End Sub
@@ -74,5 +72,25 @@ Public Class ReportTests
         Dim strText As String = strBericht("Delivery")
         Assert.Contains("Contact=Frau Weber", strText)
         Assert.Matches("Detail: .*ARTIKEL=P-300; ACTIV=; BEZ=Filtersatz; ORDERED=3; SHIPPED=2; BACKORDERED=1", strText)
+    End Sub
+
+    <Fact>
+    Public Sub Angebot_DrucktZeilenMitLaufenderSumme()
+        OpenDB()
+        Dim intAdre As Integer = intEinfuegen("T_Adresse", "Name, Ort", "Angebotskunde GmbH", "Ulm")
+        intEinfuegen("T_Machine", "Machine_n, Adre_ID", "M-9001", intAdre)
+        Dim intQuote As Integer = intEinfuegen("T_Quote", "Quote_n, Adre_ID, Machine_n, Activity, Discount, ExRate, Currency", "Q-9001", intAdre, "M-9001", "S", 0.9, 1, "EUR")
+        intEinfuegen("T_Quote_Det", "Quot_ID, Pos, ItemDesc, Qty, Price, Markup", intQuote, 1, "Wartung", 2, 50, 1.1)
+        intEinfuegen("T_Quote_Det", "Quot_ID, Pos, ItemDesc, Qty, Price, Markup", intQuote, 2, "Anfahrt", 1, 50, 1)
+        Dim frm As New frmQuote With {.intID = intQuote}
+        strMeldungen(Sub()
+                         frm.Show()
+                         Application.DoEvents()
+                         frm.btnPrint.PerformClick()
+                         frm.Close()
+                     End Sub)
+        Dim strText As String = strBericht("Quote")
+        Assert.Contains("Quote_n=Q-9001", strText)
+        Assert.Matches("Detail: .*ItemDesc=Wartung;.*sum=99\b.*\n.*Detail: .*ItemDesc=Anfahrt;.*sum=144\b", strText)
     End Sub
 End Class
