@@ -93,4 +93,32 @@ Public Class ReportTests
         Assert.Contains("Quote_n=Q-9001", strText)
         Assert.Matches("Detail: .*ItemDesc=Wartung;.*sum=99\b.*\n.*Detail: .*ItemDesc=Anfahrt;.*sum=144\b", strText)
     End Sub
+
+    ' Report "41 Loaner Status" of frmStatistik for the loaners whose Place is like strPlace.
+    Private Shared Function strLeihgeraeteDrucken(ByVal strPlace As String) As String
+        Dim frm As New frmStatistik
+        frm.Show()
+        frm.lstReport.SelectedItem = "41 Loaner Status"
+        frm.txtWarehouse.Text = strPlace
+        strLeihgeraeteDrucken = strMeldungen(Sub() frm.btnDrucken.PerformClick())
+        frm.Close()
+    End Function
+
+    <Fact>
+    Public Sub Statistik_DrucktNurDieGefiltertenLeihgeraete()
+        OpenDB()
+        Dim intPart As Integer = intEinfuegen("T_Part", "Part_n, ItemDesc", "LG-1", "Leihpumpe")
+        intEinfuegen("T_Warehouse_Loan", "Part_ID, Loan_n, SN, Bin, Place", intPart, "L-501", "SN-501", "B2", "Lager Süd")
+        intEinfuegen("T_Warehouse_Loan", "Part_ID, Loan_n, SN, Bin, Place", intPart, "L-502", "SN-502", "B1", "Kunde")
+        Assert.Equal("", strLeihgeraeteDrucken("Lager S%"))
+        Dim strText As String = strBericht("LoanerStatusRENRIVAN")
+        Assert.Contains("Part_n=LG-1; LOAN_n=L-501; SN=SN-501", strText)
+        Assert.DoesNotContain("L-502", strText)
+    End Sub
+
+    <Fact>
+    Public Sub Statistik_OhneTrefferMeldetKeineSuchergebnisse()
+        OpenDB()
+        Assert.Equal("Keine Suchergebnisse!", strLeihgeraeteDrucken("Nirgendwo"))
+    End Sub
 End Class
