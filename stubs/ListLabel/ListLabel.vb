@@ -84,7 +84,7 @@ Namespace combit.ListLabel11
         Private Sub AppendRow(ByVal sb As StringBuilder, ByVal row As DataRow, ByVal strIndent As String)
             Dim lstWerte As New List(Of String)
             For Each col As DataColumn In row.Table.Columns
-                lstWerte.Add(col.ColumnName & "=" & Convert.ToString(row(col)).Replace(vbCr, "").Replace(vbLf, " / "))
+                lstWerte.Add(col.ColumnName & "=" & Convert.ToString(row(col)).Replace(vbCrLf, " / ").Replace(vbCr, " / ").Replace(vbLf, " / "))
             Next
             sb.AppendLine(strIndent & row.Table.TableName & ": " & String.Join("; ", lstWerte))
             For Each rel As DataRelation In row.Table.ChildRelations

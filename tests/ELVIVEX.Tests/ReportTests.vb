@@ -121,4 +121,22 @@ Public Class ReportTests
         OpenDB()
         Assert.Equal("Keine Suchergebnisse!", strLeihgeraeteDrucken("Nirgendwo"))
     End Sub
+
+    <Fact>
+    Public Sub Serviceauftrag_SchreibtDenBerichtAlsPDF()
+        OpenDB()
+        Dim intAdre As Integer = intEinfuegen("T_Adresse", "Name, Ort", "Servicekunde KG", "Bonn")
+        Dim intMach As Integer = intEinfuegen("T_Machine", "Machine_n, System, Adre_ID", "M-SR1", "SYS 5", intAdre)
+        Dim intPart As Integer = intEinfuegen("T_Part", "Part_n, ItemDesc", "CMP-7", "Steuerplatine")
+        Dim intOrder As Integer = intEinfuegen("T_Order", "Order_n, Order_Type, Activity, Mach_ID", "SO-4711", "S", "S", intMach)
+        intEinfuegen("T_Order_Det_Work", "Orde_ID, Part_ID, ItemDesc, Problem, Solution", intOrder, intPart, "Platine", "Kein Strom", "Sicherung getauscht")
+        Dim strPDF As String = IO.Path.Combine(AppSettingsManager.AppPath, "SR_SO-4711_M-SR1.pdf")
+        IO.File.Delete(strPDF)
+        Dim frm As New frmSO With {.intID = intOrder}
+        frm.Show()
+        Assert.Equal("", strMeldungen(Sub() frm.btnServiceOrder.PerformClick()))
+        frm.Close()
+        Assert.StartsWith("%PDF-", IO.File.ReadAllText(strPDF))
+        Assert.Contains("(    Detail: ID=1; Orde_ID=" & intOrder & "; Component=CMP-7; ItemDesc=Platine; SN=; Problem=Kein Strom", IO.File.ReadAllText(strPDF))
+    End Sub
 End Class
