@@ -139,4 +139,14 @@ Public Class ReportTests
         Assert.StartsWith("%PDF-", IO.File.ReadAllText(strPDF))
         Assert.Contains("(    Detail: ID=1; Orde_ID=" & intOrder & "; Component=CMP-7; ItemDesc=Platine; SN=; Problem=Kein Strom", IO.File.ReadAllText(strPDF))
     End Sub
+
+    <Fact>
+    Public Sub Replikation_LaeuftBis100Prozent()
+        OpenDB()
+        Dim frm As New frmReplikation
+        frm.Show()
+        Assert.Equal("Synchronize done", strMeldungen(Sub() frm.Button1.PerformClick()))
+        Assert.Equal(100, frm.prgStatus.Value)
+        Assert.Equal("Merge of ELVIVEX completed", frm.lblStatus.Text)
+    End Sub
 End Class
