@@ -27,12 +27,12 @@ Namespace combit.ListLabel11
         Public AutoDestination As LlPrintMode
         Public AutoMasterMode As LlAutoMasterMode
         Public DataSource As Object
-        Public DataMember As String
+        Private mstrDataMember As String
         Public ExportOptions As New Dictionary(Of String, String)
 
         Public Sub SetDataBinding(ByVal dataSource As Object, ByVal dataMember As String)
             Me.DataSource = dataSource
-            Me.DataMember = dataMember
+            mstrDataMember = dataMember
         End Sub
 
         Public Sub Design()
@@ -59,7 +59,7 @@ Namespace combit.ListLabel11
         Private Function WriteRecord(ByVal strMode As String) As String
             Dim sb As New StringBuilder
             sb.AppendLine(strMode & " " & strLayout() & " (layout " & AutoDesignerFile & ")")
-            sb.AppendLine("Destination: " & AutoDestination.ToString() & ", master mode: " & AutoMasterMode.ToString() & ", data member: " & DataMember)
+            sb.AppendLine("Destination: " & AutoDestination.ToString() & ", master mode: " & AutoMasterMode.ToString() & ", data member: " & mstrDataMember)
             For Each kvp As KeyValuePair(Of String, String) In ExportOptions
                 sb.AppendLine("Option " & kvp.Key & " = " & kvp.Value)
             Next
