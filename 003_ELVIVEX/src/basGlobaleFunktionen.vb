@@ -783,13 +783,28 @@ verboten:
     End Function
 
     ''' <summary>
-    ''' Gauss's Easter formula. Ostern_ counts days from 1 March, so for 2024 it gives 25 + 6 - 1 =
-    ''' 30, and 1 March plus 30 days is Easter Sunday, 31 March 2024.
+    ''' A working day is Monday to Friday except the nationwide German holidays: New Year, 1 May,
+    ''' 3 October, 25 and 26 December, and Good Friday, Easter Monday, Ascension Day and Whit
+    ''' Monday, which follow Easter Sunday.
     ''' </summary>
-    Public Function arbeitstag(ByVal dat As Date) As Boolean 'SKELETON
+    Public Function arbeitstag(ByVal dat As Date) As Boolean
+        ' gibt true zurueck, wenn dat kein Wochenende und kein Feiertag ist
+        If dat.DayOfWeek = DayOfWeek.Saturday Or dat.DayOfWeek = DayOfWeek.Sunday Then Return False
+        Select Case Format(dat, "ddMM")
+            Case "0101", "0105", "0310", "2512", "2612"
+                Return False
+        End Select
+        Select Case DateDiff(DateInterval.Day, Ostern(dat.Year), dat.Date)
+            Case -2, 1, 39, 50
+                Return False
+        End Select
         Return True
     End Function
 
+    ''' <summary>
+    ''' Gauss's Easter formula. Ostern_ counts days from 1 March, so for 2024 it gives 25 + 6 - 1 =
+    ''' 30, and 1 March plus 30 days is Easter Sunday, 31 March 2024.
+    ''' </summary>
     Private Function Ostern(ByVal x As Integer) As Date
         ' Algorithmus nach Gauss (1777 - 1855)
         ' Rückgabe: Ostersonntag des Jahres x
