@@ -123,6 +123,7 @@ Public Class frmStunden
         frmNew.Location = Me.MdiParent.Location
         frmNew.strType = "Sales"
         If frmNew.ShowDialog = System.Windows.Forms.DialogResult.OK Then
+            SaveProjectStunden(frmNew)
         End If
     End Sub
 
