@@ -10,7 +10,7 @@ Public Class frmStundenProjekt
     Public frmListe As Object
 
     Private Sub frmStundenProjekt_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        cboTyp.DataSource = GetDataSetC("Select T_MasterData.ID,T_MasterData.GLong from T_MasterData inner join T_MasterType on T_MasterData.Type_ID=T_MasterType.ID where T_MasterType.PrgType='TimT' and T_MasterData.Aktiv = 1 order by 2").Tables(0)
+        cboTyp.DataSource = GetDataSetC("Select T_MasterData.ID,T_MasterData.GLong from T_MasterData inner join T_MasterType on T_MasterData.Type_ID=T_MasterType.ID where T_MasterType.PrgType='StTy' and T_MasterData.Aktiv = 1 order by 2").Tables(0)
         cboTyp.DisplayMember = "GLong"
         cboTyp.ValueMember = "ID"
 
@@ -41,7 +41,7 @@ Public Class frmStundenProjekt
             Case "Tel"
                 strSQL = "Select ID,Machine_n from T_Machine order by Machine_n"
             Case "Other"
-                strSQL = "Select T_MasterData.ID,T_MasterData.GLong from T_MasterData inner join T_MasterType on T_MasterData.Type_ID=T_MasterType.ID where T_MasterType.PrgType='TimO' order by 2"
+                strSQL = "Select T_MasterData.ID,T_MasterData.GLong from T_MasterData inner join T_MasterType on T_MasterData.Type_ID=T_MasterType.ID where T_MasterType.PrgType='StOt' order by 2"
             Case Else
                 strSQL = "Select ID,Projekt from T_Projekt order by Projekt"
         End Select

@@ -1,0 +1,108 @@
+Imports ELVIVEX
+
+''' <summary>
+''' The dialogs and forms callers open (issue 8), each through its caller's own code, and arbeitstag.
+''' The program runs in German (dates as dd.mm.yyyy); the test database comes from test.sh.
+''' </summary>
+Public Class FormsTests
+    Implements IDisposable
+    Private ReadOnly frmParent As Form
+
+    Public Sub New()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        frmParent = New Form With {.IsMdiContainer = True}
+        frmParent.Show()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        frmParent.Close()
+    End Sub
+
+    Private Shared Sub OpenDB()
+        If basDataAccess.g_conDB IsNot Nothing Then Exit Sub
+        basDataAccess.g_conDB = New OleDb.OleDbConnection(Configuration.ConfigurationManager.ConnectionStrings("ELVIVEX").ConnectionString)
+        basDataAccess.g_conDB.Open()
+        basDataAccess.ExecuteSQL("SET DATEFORMAT dmy")
+    End Sub
+
+    Private Shared Function NewID(ByVal strInsert As String, ByVal strTable As String) As Integer
+        basDataAccess.ExecuteSQL(strInsert)
+        Return CInt(basDataAccess.GetWert("SELECT IDENT_CURRENT('" & strTable & "')"))
+    End Function
+
+    ''' <summary>Acts on the modal dialog of type T once it is up (ShowDialog runs the message loop).</summary>
+    Private Shared Sub OnDialog(Of T As Form)(ByVal act As Action(Of T))
+        Dim tmr As New Timer With {.Interval = 50}
+        AddHandler tmr.Tick, Sub()
+                                 For Each frm As Form In Application.OpenForms
+                                     If TypeOf frm Is T AndAlso frm.Visible Then
+                                         tmr.Stop()
+                                         act(CType(frm, T))
+                                         Exit For
+                                     End If
+                                 Next
+                             End Sub
+        tmr.Start()
+    End Sub
+
+    Private Function Child(Of T As Form)() As T
+        Return frmParent.MdiChildren.OfType(Of T)().Last()
+    End Function
+
+    <Fact>
+    Public Sub Arbeitstag_WeekdayWeekendAndEasterHoliday()
+        Assert.True(basGlobaleFunktionen.arbeitstag(#3/27/2024#))    ' Wednesday
+        Assert.False(basGlobaleFunktionen.arbeitstag(#3/30/2024#))   ' Saturday
+        Assert.False(basGlobaleFunktionen.arbeitstag(#4/1/2024#))    ' Easter Monday
+    End Sub
+
+    <Fact>
+    Public Sub HoursOnProject_FromDaySheet_ShowInItsGrid()
+        OpenDB()
+        Dim intProj As Integer = NewID("insert into T_Projekt (Projekt,Inaktiv) values ('P-Hours',0)", "T_Projekt")
+        Dim frm As New frmStunden With {.MdiParent = frmParent}
+        frm.Show()
+        OnDialog(Of frmStundenProjekt)(Sub(d)
+                                            d.cboProj.SelectedValue = intProj
+                                            d.txtStunden.Text = "2,5"
+                                            d.txtBeschreibung.Text = "Hours on P-Hours"
+                                            d.btnSpeichern.PerformClick()
+                                        End Sub)
+        frm.btnStdNeu.PerformClick()
+        Dim tbl As DataTable = CType(frm.grdStunden.DataSource, DataSet).Tables(0)
+        Assert.Contains(tbl.Rows.Cast(Of DataRow)(), Function(r) r("Beschreibung").ToString = "Hours on P-Hours" And r("Projekt").ToString = "P-Hours")
+    End Sub
+
+    <Fact>
+    Public Sub NoteSavedFromReminderList_ShowsThere()
+        OpenDB()
+        Dim intAdre As Integer = NewID("insert into T_Adresse (Name) values ('Reminder Ltd')", "T_Adresse")
+        basDataAccess.ExecuteSQL("insert into T_Notiz (User_ID,UVon_ID,Datum_d,Wiedervorlage_d,Notiz,Adre_ID,Erledigt) values (" & basGlobaleFunktionen.intGetUserID() & "," & basGlobaleFunktionen.intGetUserID() & ",getdate(),getdate(),'call back'," & intAdre & ",0)")
+        Dim frm As New frmWiedervorlage With {.MdiParent = frmParent}
+        frm.Show()
+        Dim intRow As Integer = CType(frm.grdNotiz.DataSource, DataSet).Tables(0).Rows.Cast(Of DataRow)().ToList().FindIndex(Function(r) r("Adre_ID") = intAdre)
+        frm.grdNotiz.CurrentRowIndex = intRow
+        frm.btnBearbeiten.PerformClick()
+        Dim frmN As frmNotiz = Child(Of frmNotiz)()
+        frmN.txtNotiz.Text = "called back, offer sent"
+        frmN.btnSpeichern.PerformClick()
+        Assert.Contains(CType(frm.grdNotiz.DataSource, DataSet).Tables(0).Rows.Cast(Of DataRow)(), Function(r) r("Notiz").ToString = "called back, offer sent")
+    End Sub
+
+    <Fact>
+    Public Sub ListPrice_ChangesThroughChangeDialog()
+        OpenDB()
+        Dim intPart As Integer = NewID("insert into T_Part (Part_n,ItemDesc,CostFC,Factor,Listprice,ListP_c) values ('LP-1','List price part',100,1.5,10,0)", "T_Part")
+        basDataAccess.ExecuteSQL("insert into T_Warehouse_Part (Part_ID,Qty) values (" & intPart & ",1)")
+        Dim frm As New frmPartsPreisKalk With {.MdiParent = frmParent}
+        frm.Show()
+        frm.Alle.PerformClick()
+        frm.grdListe.CurrentRowIndex = CType(frm.grdListe.DataSource, DataSet).Tables(0).Rows.Cast(Of DataRow)().ToList().FindIndex(Function(r) r("ID") = intPart)
+        OnDialog(Of frmPartsPreisKalkChange)(Sub(d)
+                                                  d.txtListprice.Text = "149,90"
+                                                  d.btnSpeichern.PerformClick()
+                                              End Sub)
+        frm.btnChange.PerformClick()
+        Assert.Equal(149.9, CDbl(basDataAccess.GetWert("select Listprice from T_Part where ID=" & intPart)))
+    End Sub
+End Class
