@@ -389,7 +389,7 @@ Module basDataAccess
         If TypeOf ctlItem Is ComboBox Then
             If dasDB.Tables(0).Columns.Contains(Mid(ctlItem.Name, 4) & "_ID") Then
                 If dasDB.Tables(0).Rows(0).Item(Mid(ctlItem.Name, 4) & "_ID").ToString <> "" Then
-                    CType(ctlItem, ComboBox).SelectedValue = dasDB.Tables(0).Rows(0).Item(Mid(ctlItem.Name, 4) & "_ID").ToString
+                    CType(ctlItem, ComboBox).SelectedValue = dasDB.Tables(0).Rows(0).Item(Mid(ctlItem.Name, 4) & "_ID")
                 End If
             ElseIf dasDB.Tables(0).Columns.Contains(Mid(ctlItem.Name, 4)) Then
                 If CType(ctlItem, ComboBox).Items.Contains(dasDB.Tables(0).Rows(0).Item(Mid(ctlItem.Name, 4)).ToString) Then

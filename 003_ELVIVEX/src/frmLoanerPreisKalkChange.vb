@@ -28,7 +28,7 @@ Public Class frmLoanerPreisKalkChange
     Private Sub btnSpeichern_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSpeichern.Click
         If Not IsNumeric(txtPrice.Text) Then Beep() : Exit Sub
         Dim cmdCommand As New OleDb.OleDbCommand(Replace("Update T_PART set ExchangePrice=?,ExchangeP_d=getdate(),ExchangeP_U=? where ID=?", "Exchange", strRLE), g_conDB)
-        cmdCommand.Parameters.Add("p1", OleDb.OleDbType.Double).Value = CDbl(txtPrice.Text)
+        cmdCommand.Parameters.Add("p1", OleDb.OleDbType.Currency).Value = CDbl(txtPrice.Text)
         cmdCommand.Parameters.Add("p2", OleDb.OleDbType.VarWChar).Value = GetWert("select UserShort from T_User where Id =" & intGetUserID())
         cmdCommand.Parameters.Add("p3", OleDb.OleDbType.Integer).Value = intID
         cmdCommand.ExecuteNonQuery()

@@ -25,12 +25,13 @@ Public Class frmNotiz
     End Sub
 
     Private Sub btnSpeichern_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSpeichern.Click
-        Dim cmdCommand As New OleDb.OleDbCommand("", g_conDB)
+        Dim strSQL As String
         If intID <> 0 Then
-            cmdCommand.CommandText = "Update T_Notiz set User_ID=?,Wiedervorlage_d=?,Notiz=?,Erledigt=? where ID=?"
+            strSQL = "Update T_Notiz set User_ID=?,Wiedervorlage_d=?,Notiz=?,Erledigt=? where ID=?"
         Else
-            cmdCommand.CommandText = "insert into T_Notiz (User_ID,Wiedervorlage_d,Notiz,Erledigt,UVon_ID,Datum_d,Adre_ID,Proj_ID) values (?,?,?,?,?,?,?,?)"
+            strSQL = "insert into T_Notiz (User_ID,Wiedervorlage_d,Notiz,Erledigt,UVon_ID,Datum_d,Adre_ID,Proj_ID) values (?,?,?,?,?,?,?,?)"
         End If
+        Dim cmdCommand As New OleDb.OleDbCommand(strSQL, g_conDB)
         cmdCommand.Parameters.Add("p1", OleDb.OleDbType.Integer).Value = cboUser.SelectedValue
         cmdCommand.Parameters.Add("p2", OleDb.OleDbType.Date).Value = If(IsDate(txtWiedervorlage_d.Text), CObj(CDate(txtWiedervorlage_d.Text)), DBNull.Value)
         cmdCommand.Parameters.Add("p3", OleDb.OleDbType.VarWChar).Value = txtNotiz.Text

@@ -21,7 +21,7 @@ Public Class frmPartsPreisKalkChange
     Private Sub btnSpeichern_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSpeichern.Click
         If Not IsNumeric(txtListprice.Text) Then Beep() : Exit Sub
         Dim cmdCommand As New OleDb.OleDbCommand("Update T_PART set Listprice=?,ListP_d=getdate(),ListP_U=? where ID=?", g_conDB)
-        cmdCommand.Parameters.Add("p1", OleDb.OleDbType.Double).Value = CDbl(txtListprice.Text)
+        cmdCommand.Parameters.Add("p1", OleDb.OleDbType.Currency).Value = CDbl(txtListprice.Text)
         cmdCommand.Parameters.Add("p2", OleDb.OleDbType.VarWChar).Value = GetWert("select UserShort from T_User where Id =" & intGetUserID())
         cmdCommand.Parameters.Add("p3", OleDb.OleDbType.Integer).Value = intID
         cmdCommand.ExecuteNonQuery()

@@ -16,7 +16,7 @@ Public Class frmPartsPreisKalkFaktor
     Private Sub btnSpeichern_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSpeichern.Click
         If Not IsNumeric(txtFactor.Text) Then Beep() : Exit Sub
         Dim cmdCommand As New OleDb.OleDbCommand("Update T_ParamPriceCalc set Factor=?,Description=? where ID=?", g_conDB)
-        cmdCommand.Parameters.Add("p1", OleDb.OleDbType.Double).Value = CDbl(txtFactor.Text)
+        cmdCommand.Parameters.Add("p1", OleDb.OleDbType.Currency).Value = CDbl(txtFactor.Text)
         cmdCommand.Parameters.Add("p2", OleDb.OleDbType.VarWChar).Value = txtDescription.Text
         cmdCommand.Parameters.Add("p3", OleDb.OleDbType.Integer).Value = intID
         cmdCommand.ExecuteNonQuery()

@@ -54,11 +54,11 @@ Public Class frmStundenProjekt
     End Sub
 
     Private Sub txtVon_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtVon.Validating
-        blnTime(txtVon, e)
+        If txtVon.Text <> "" Then blnTime(txtVon, e)
     End Sub
 
     Private Sub txtBis_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtBis.Validating
-        blnTime(txtBis, e)
+        If txtBis.Text <> "" Then blnTime(txtBis, e)
     End Sub
 
     Private Sub txtVon_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtVon.Validated, txtBis.Validated
@@ -90,19 +90,20 @@ Public Class frmStundenProjekt
         ' A new row asked for as a dialog is inserted by the caller (frmStunden.SaveProjectStunden).
         If Me.Modal And intID = 0 Then Return True
 
-        Dim cmdCommand As New OleDb.OleDbCommand("", g_conDB)
+        Dim strSQL As String
         If intID <> 0 Then
-            cmdCommand.CommandText = "Update T_ProjektStunden set Proj_ID=?,Typ_ID=?,Tag=?,Von=?,Bis=?,Beschreibung=?,Stunden=? where ID=?"
+            strSQL = "Update T_ProjektStunden set Proj_ID=?,Typ_ID=?,Tag=?,Von=?,Bis=?,Beschreibung=?,Stunden=? where ID=?"
         Else
-            cmdCommand.CommandText = "insert into T_ProjektStunden (Proj_ID,Typ_ID,Tag,Von,Bis,Beschreibung,Stunden,Type,User_ID,WOrd_ID,SysC_ID,Activity,Booked) values (?,?,?,?,?,?,?,?,?,?,?,?,0)"
+            strSQL = "insert into T_ProjektStunden (Proj_ID,Typ_ID,Tag,Von,Bis,Beschreibung,Stunden,Type,User_ID,WOrd_ID,SysC_ID,Activity,Booked) values (?,?,?,?,?,?,?,?,?,?,?,?,0)"
         End If
+        Dim cmdCommand As New OleDb.OleDbCommand(strSQL, g_conDB)
         cmdCommand.Parameters.Add("p1", OleDb.OleDbType.Integer).Value = IDOrNull(cboProj.SelectedValue)
         cmdCommand.Parameters.Add("p2", OleDb.OleDbType.Integer).Value = IDOrNull(cboTyp.SelectedValue)
         cmdCommand.Parameters.Add("p3", OleDb.OleDbType.Date).Value = txtTag.Value.Date
         cmdCommand.Parameters.Add("p4", OleDb.OleDbType.Date).Value = TimeOrNull(txtVon)
         cmdCommand.Parameters.Add("p5", OleDb.OleDbType.Date).Value = TimeOrNull(txtBis)
         cmdCommand.Parameters.Add("p6", OleDb.OleDbType.VarWChar).Value = txtBeschreibung.Text
-        cmdCommand.Parameters.Add("p7", OleDb.OleDbType.Double).Value = CDbl(txtStunden.Text)
+        cmdCommand.Parameters.Add("p7", OleDb.OleDbType.Currency).Value = CDbl(txtStunden.Text)
         If intID <> 0 Then
             cmdCommand.Parameters.Add("p8", OleDb.OleDbType.Integer).Value = intID
         Else

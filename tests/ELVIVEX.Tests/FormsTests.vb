@@ -20,9 +20,13 @@ Public Class FormsTests
 
     Private Shared Sub OpenDB()
         If basDataAccess.g_conDB IsNot Nothing Then Exit Sub
-        basDataAccess.g_conDB = New OleDb.OleDbConnection(Configuration.ConfigurationManager.ConnectionStrings("ELVIVEX").ConnectionString)
-        basDataAccess.g_conDB.Open()
+        ' The program's own OleDbConnection (the tests also see System.Data's), made from the field's type.
+        Dim conDB As Object = Activator.CreateInstance(GetType(basDataAccess).GetField("g_conDB").FieldType)
+        conDB.ConnectionString = Configuration.ConfigurationManager.ConnectionStrings("ELVIVEX").ConnectionString
+        conDB.Open()
+        basDataAccess.g_conDB = conDB
         basDataAccess.ExecuteSQL("SET DATEFORMAT dmy")
+        basGlobaleFunktionen.g_DezTrenn = ","
     End Sub
 
     Private Shared Function NewID(ByVal strInsert As String, ByVal strTable As String) As Integer
@@ -74,14 +78,31 @@ Public Class FormsTests
     End Sub
 
     <Fact>
+    Public Sub HoursOnOrderWorkLine_ShowInItsGrid()
+        OpenDB()
+        Dim intOrder As Integer = NewID("insert into T_Order (Order_n,Order_Type) values ('W-Hours','W')", "T_Order")
+        Dim intPart As Integer = NewID("insert into T_Part (Part_n,ItemDesc) values ('WL-1','Work line part')", "T_Part")
+        Dim intWork As Integer = NewID("insert into T_Order_Det_Work (Orde_ID,Part_ID,Problem) values (" & intOrder & "," & intPart & ",'broken')", "T_Order_Det_Work")
+        Dim frm As New frmOrderDetWork With {.MdiParent = frmParent, .intID = intWork, .intOrderID = intOrder, .frmListe = New frmOrder With {.intID = intOrder}}
+        frm.Show()
+        frm.TabControl1.SelectedTab = frm.TabPage3     ' a button on a hidden tab does not click
+        frm.btnTimeNeu.PerformClick()
+        Dim frmS As frmStundenProjekt = Child(Of frmStundenProjekt)()
+        frmS.txtStunden.Text = "1,5"
+        frmS.txtBeschreibung.Text = "Repaired on site"
+        frmS.btnSpeichern.PerformClick()
+        Assert.Contains(CType(frm.grdTime.DataSource, DataSet).Tables(0).Rows.Cast(Of DataRow)(), Function(r) r("Description").ToString = "Repaired on site")
+        Assert.Equal(CStr(intOrder), basDataAccess.GetWert("select Proj_ID from T_ProjektStunden where WOrd_ID=" & intWork))
+    End Sub
+
+    <Fact>
     Public Sub NoteSavedFromReminderList_ShowsThere()
         OpenDB()
         Dim intAdre As Integer = NewID("insert into T_Adresse (Name) values ('Reminder Ltd')", "T_Adresse")
-        basDataAccess.ExecuteSQL("insert into T_Notiz (User_ID,UVon_ID,Datum_d,Wiedervorlage_d,Notiz,Adre_ID,Erledigt) values (" & basGlobaleFunktionen.intGetUserID() & "," & basGlobaleFunktionen.intGetUserID() & ",getdate(),getdate(),'call back'," & intAdre & ",0)")
+        basDataAccess.ExecuteSQL("update T_Notiz set Erledigt=1")
+        basDataAccess.ExecuteSQL("insert into T_Notiz (User_ID,UVon_ID,Datum_d,Wiedervorlage_d,Notiz,Adre_ID,Erledigt) values (" & basGlobaleFunktionen.intGetUserID() & "," & basGlobaleFunktionen.intGetUserID() & ",getdate()," & basGlobaleFunktionen.TxtToDB(Today) & ",'call back'," & intAdre & ",0)")
         Dim frm As New frmWiedervorlage With {.MdiParent = frmParent}
         frm.Show()
-        Dim intRow As Integer = CType(frm.grdNotiz.DataSource, DataSet).Tables(0).Rows.Cast(Of DataRow)().ToList().FindIndex(Function(r) r("Adre_ID") = intAdre)
-        frm.grdNotiz.CurrentRowIndex = intRow
         frm.btnBearbeiten.PerformClick()
         Dim frmN As frmNotiz = Child(Of frmNotiz)()
         frmN.txtNotiz.Text = "called back, offer sent"
