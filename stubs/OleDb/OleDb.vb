@@ -6,6 +6,8 @@ Namespace Global.System.Data.OleDb
         [Integer] = 3
         Currency = 6
         VarBinary = 204
+        [Date] = 7
+        VarWChar = 202
     End Enum
 
     Public Class OleDbException
