@@ -26,7 +26,8 @@ INSERT INTO t_mastertype (prgtype, gtype, sort) VALUES
   ('PerF', 'Forecast', ''), ('PriT', 'Price type', ''), ('Prio', 'Priority', ''),
   ('SOSt', 'Service order status', ''), ('SaLo', 'Sample location', ''), ('SaTy', 'Sample type', ''),
   ('Ship', 'Shipping', ''), ('SysL', 'System level', ''), ('UIng', 'Engineer', ''), ('USal', 'Sales', ''),
-  ('ValT', 'Validity', ''), ('WPag', 'Links', ''), ('Warr', 'Warranty', ''), ('StTy', 'Stundenart', '');
+  ('ValT', 'Validity', ''), ('WPag', 'Links', ''), ('Warr', 'Warranty', ''), ('StTy', 'Stundenart', ''),
+  ('StOt', 'Sonstige Stunden', '');
 INSERT INTO t_mastertype (prgtype, gtype, sort, main_id)
   SELECT v.p, v.g, v.s, k.id FROM (VALUES ('Ken1', 'Kennzeichen 1', '1'), ('Ken2', 'Kennzeichen 2', '2'),
     ('Ken3', 'Kennzeichen 3', '3'), ('Ken4', 'Kennzeichen 4', '4'), ('Ken5', 'Kennzeichen 5', '5')) v(p, g, s)
@@ -65,7 +66,8 @@ INSERT INTO t_masterdata (type_id, gshort, glong, zusatz, sort, prgvalue, aktiv)
     ('PerF', '0', 'storniert', NULL, '00', NULL), ('PerF', '50', 'offen', NULL, '50', NULL),
     ('PerF', '100', 'abgeschlossen', NULL, '99', NULL),
     ('UIng', 'AD', 'Administrator', NULL, '1', NULL), ('USal', 'AD', 'Administrator', NULL, '1', NULL),
-    ('StTy', 'TT', 'Reisezeit', NULL, '1', 'TT'), ('StTy', 'LT', 'Arbeitszeit', NULL, '2', 'LT')
+    ('StTy', 'TT', 'Reisezeit', NULL, '1', 'TT'), ('StTy', 'LT', 'Arbeitszeit', NULL, '2', 'LT'),
+    ('StOt', 'I', 'Intern', NULL, '1', NULL)
   ) v(pt, gs, gl, z, s, pv) JOIN t_mastertype t ON t.prgtype = v.pt;
 
 INSERT INTO t_textbau_typ (prgtype) VALUES ('ReSe'), ('ReSa'), ('SCTe'), ('QuTe');

@@ -178,15 +178,13 @@ Partial Public Class frmKunde
     ''' </summary>
     Private Function ExecuteSQLPar(ByVal strSQL As String, ByVal ParamArray arrWert() As Object) As Boolean
         Dim cmdCommand As New OleDb.OleDbCommand(strSQL, g_conDB)
-        ' 7 and 202 are OleDbType.Date and OleDbType.VarWChar, given by number: the OLE DB stand-in
-        ' names only the types the older code uses.
         For Each objWert As Object In arrWert
             If TypeOf objWert Is Integer Then
                 cmdCommand.Parameters.Add("p" & cmdCommand.Parameters.Count, OleDb.OleDbType.Integer).Value = objWert
             ElseIf TypeOf objWert Is Date Then
-                cmdCommand.Parameters.Add("p" & cmdCommand.Parameters.Count, CType(7, OleDb.OleDbType)).Value = If(objWert = Date.MinValue, DBNull.Value, objWert)
+                cmdCommand.Parameters.Add("p" & cmdCommand.Parameters.Count, OleDb.OleDbType.Date).Value = If(objWert = Date.MinValue, DBNull.Value, objWert)
             Else
-                cmdCommand.Parameters.Add("p" & cmdCommand.Parameters.Count, CType(202, OleDb.OleDbType)).Value = If(mvs(objWert) = "", DBNull.Value, mvs(objWert))
+                cmdCommand.Parameters.Add("p" & cmdCommand.Parameters.Count, OleDb.OleDbType.VarWChar).Value = If(mvs(objWert) = "", DBNull.Value, mvs(objWert))
             End If
         Next
         Try
