@@ -3,6 +3,8 @@
 # ELVIVEX_DB names another database (default elvivex); arguments go to the program.
 set -euo pipefail
 cd "$(dirname "$0")"
+# The program reads and writes dates and numbers as its German users' Windows does (day first, decimal comma).
+export LANG=de_DE.UTF-8
 dotnet build 003_ELVIVEX/src/ELVIVEX.vbproj -nologo -v q
 ver=$(ls /usr/lib/postgresql | sort -n | tail -1)
 pg_lsclusters -h | grep -q online || pg_ctlcluster "$ver" main start

@@ -3,6 +3,8 @@
 # ELVIVEX_DB names another test database; arguments go to xunit.console (e.g. -class NAME).
 set -euo pipefail
 cd "$(dirname "$0")"
+# The program reads and writes dates and numbers as its German users' Windows does (day first, decimal comma).
+export LANG=de_DE.UTF-8
 dotnet build ELVIVEX.slnx -nologo -v q
 db=${ELVIVEX_DB:-elvivex_test}
 PGDATABASE_APP=$db 003_ELVIVEX/db/create_db.sh "$(id -un)"

@@ -4,12 +4,7 @@
 ''' </summary>
 Public Class DbFunctionTests
     Public Sub New()
-        ' The OleDb stand-in's classes bear System.Data's names, so the connection is made as g_conDB's own type.
-        If basDataAccess.g_conDB Is Nothing Then
-            basDataAccess.g_conDB = Activator.CreateInstance(GetType(basDataAccess).GetField("g_conDB").FieldType)
-            basDataAccess.g_conDB.ConnectionString = AppSettingsManager.LoadAndGetValue("ELVIVEX")
-            basDataAccess.g_conDB.Open()
-        End If
+        OpenDB()
     End Sub
 
     ' Inserts an address (values in the order of the column list) and returns its ID.

@@ -7,30 +7,14 @@ Imports ELVIVEX
 Public Class FormsTests
     Implements IDisposable
     Private ReadOnly frmParent As Form
-    Private ReadOnly culAlt As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
 
     Public Sub New()
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
         frmParent = New Form With {.IsMdiContainer = True}
         frmParent.Show()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         frmParent.Close()
-        Threading.Thread.CurrentThread.CurrentCulture = culAlt
-    End Sub
-
-    Private Shared Sub OpenDB()
-        If basDataAccess.g_conDB Is Nothing Then
-            ' The program's own OleDbConnection (the tests also see System.Data's), made from the field's type.
-            Dim conDB As Object = Activator.CreateInstance(GetType(basDataAccess).GetField("g_conDB").FieldType)
-            conDB.ConnectionString = Configuration.ConfigurationManager.ConnectionStrings("ELVIVEX").ConnectionString
-            conDB.Open()
-            basDataAccess.g_conDB = conDB
-        End If
-        ' As AfterOpenDB sets them for German settings.
-        basDataAccess.ExecuteSQL("SET DATEFORMAT dmy")
-        basGlobaleFunktionen.g_DezTrenn = ","
     End Sub
 
     Private Shared Function NewID(ByVal strInsert As String, ByVal strTable As String) As Integer

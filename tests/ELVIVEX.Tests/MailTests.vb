@@ -17,11 +17,7 @@ Public Class MailTests
     Public Sub New()
         File.WriteAllText(strAnhang1, "Angebot 4711")
         File.WriteAllText(strAnhang2, "Preisliste 2026")
-        If basDataAccess.g_conDB Is Nothing Then
-            basDataAccess.g_conDB = Activator.CreateInstance(GetType(basDataAccess).GetField("g_conDB").FieldType)
-            basDataAccess.g_conDB.ConnectionString = AppSettingsManager.LoadAndGetValue("ELVIVEX")
-            basDataAccess.g_conDB.Open()
-        End If
+        OpenDB()
         Dim lsnFree As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
         lsnFree.Start()
         Dim intPort As Integer = CType(lsnFree.LocalEndpoint, Net.IPEndPoint).Port

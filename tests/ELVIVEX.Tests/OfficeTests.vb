@@ -1,37 +1,6 @@
 Imports ELVIVEX
 
 Public Class OfficeTests
-    ' The jobs ask and report through modal message boxes: a timer answers each with Yes.
-    Private Shared Sub MitMsgBox(ByVal actAktion As Action)
-        Dim tmrJa As New Timer With {.Interval = 200}
-        AddHandler tmrJa.Tick, Sub()
-                                   For Each frmOffen As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                       If frmOffen.Modal Then frmOffen.DialogResult = DialogResult.Yes
-                                   Next
-                               End Sub
-        tmrJa.Start()
-        actAktion()
-        tmrJa.Dispose()
-    End Sub
-
-    Private Shared Sub OpenDB()
-        ' The OleDb stand-in's classes bear System.Data's names, so the connection is made as g_conDB's own type.
-        If basDataAccess.g_conDB Is Nothing Then
-            basDataAccess.g_conDB = Activator.CreateInstance(GetType(basDataAccess).GetField("g_conDB").FieldType)
-            basDataAccess.g_conDB.ConnectionString = AppSettingsManager.LoadAndGetValue("ELVIVEX")
-            basDataAccess.g_conDB.Open()
-        End If
-    End Sub
-
-    ' New SQL of the tests takes its values as parameters, through a command of g_conDB's own OleDb.
-    Private Shared Sub ExecuteMitParametern(ByVal strSQL As String, ByVal ParamArray objWerte() As Object)
-        Dim cmd As Object = Activator.CreateInstance(basDataAccess.g_conDB.GetType.Assembly.GetType("System.Data.OleDb.OleDbCommand"), strSQL, basDataAccess.g_conDB)
-        For Each objWert As Object In objWerte
-            cmd.Parameters.Add("p", 0).Value = objWert
-        Next
-        cmd.ExecuteNonQuery()
-    End Sub
-
     ' Picks a new tag of type Ken1 as the user does: the type, leaving its field (Validating loads its tags), the tag.
     Private Shared Sub KennzeichenWaehlen(ByVal cboKenType As ComboBox, ByVal cboKenSel As ComboBox)
         Dim strTag As String = "T" & Guid.NewGuid.ToString("N").Substring(0, 10)
@@ -70,7 +39,7 @@ Public Class OfficeTests
         frm.cboFPLZ.SelectedItem = "01 PLZ"
         frm.cboFOrt.SelectedItem = "02 Ort"
         KennzeichenWaehlen(frm.cboKenType, frm.cboKenSel)
-        MitMsgBox(Sub() frm.btnStart.PerformClick())
+        strMeldungen(Sub() frm.btnStart.PerformClick(), DialogResult.Yes)
         frm.Close()
         Assert.Equal("Alpha GmbH 01067|Beta AG 80331", strAdressen(strOrt))
     End Sub
@@ -103,7 +72,7 @@ Public Class OfficeTests
         frm.Show()
         frm.trvOTL.SelectedNode = frm.trvOTL.Nodes(0).Nodes(0)
         KennzeichenWaehlen(frm.cboKenType, frm.cboKenSel)
-        MitMsgBox(Sub() frm.btnStart.PerformClick())
+        strMeldungen(Sub() frm.btnStart.PerformClick(), DialogResult.Yes)
         frm.Close()
         Assert.Equal("Adam Adler 80331|Zora Zeller 01067", strAdressen(strOrt))
     End Sub

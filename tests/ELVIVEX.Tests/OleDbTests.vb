@@ -18,11 +18,6 @@ Public Class OleDbTests
         tmrBoxes.Dispose()
     End Sub
 
-    ' The stand-in's types share their names with System.Data's, so the tests reach them by name.
-    Private Shared Function OleDbType(strName As String) As Type
-        Return GetType(basDataAccess).Assembly.GetType("System.Data.OleDb." & strName)
-    End Function
-
     Private Shared Function NewAdresse(strName As String) As Integer
         ExecuteSQL("insert into T_Adresse (Name, Vorname, Strasse, PLZ, Ort, Inaktiv) values ('" & strName & "', 'Max', 'Hauptstr. 1', '80331', 'München', 1)")
         Return GetWert("SELECT IDENT_CURRENT('T_Adresse')")

@@ -1,44 +1,6 @@
 Imports ELVIVEX
 
 Public Class ReportTests
-    ' Runs a job and closes each modal message box it shows, keeping their texts (Mono's message box keeps its text in msgbox_text).
-    Private Shared Function strMeldungen(ByVal actAktion As Action) As String
-        Dim lstTexte As New List(Of String)
-        Dim tmrZu As New Timer With {.Interval = 200}
-        AddHandler tmrZu.Tick, Sub()
-                                   For Each frmOffen As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                       If frmOffen.Modal Then
-                                           Dim fldText = frmOffen.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                                           lstTexte.Add(If(fldText Is Nothing, frmOffen.Text, fldText.GetValue(frmOffen)))
-                                           frmOffen.Close()
-                                       End If
-                                   Next
-                               End Sub
-        tmrZu.Start()
-        actAktion()
-        tmrZu.Dispose()
-        Return String.Join("|", lstTexte)
-    End Function
-
-    ' The program's own start: connection, decimal separator, client name.
-    Private Shared Sub OpenDB()
-        If basDataAccess.g_conDB Is Nothing OrElse String.IsNullOrEmpty(basGlobaleFunktionen.g_DezTrenn) Then
-            basDataAccess.OpenDB(New frmMain With {.IsMdiContainer = True}, "ELVIVEX")
-        End If
-        basDataAccess.llaReport = New combit.ListLabel11.ListLabel
-    End Sub
-
-    ' New SQL of the tests takes its values as parameters; returns the new row's ID.
-    Private Shared Function intEinfuegen(ByVal strTabelle As String, ByVal strSpalten As String, ByVal ParamArray objWerte() As Object) As Integer
-        Dim cmd As Object = Activator.CreateInstance(basDataAccess.g_conDB.GetType.Assembly.GetType("System.Data.OleDb.OleDbCommand"),
-            "insert into " & strTabelle & " (" & strSpalten & ") values (" & String.Join(",", objWerte.Select(Function(o) "?")) & ")", basDataAccess.g_conDB)
-        For Each objWert As Object In objWerte
-            cmd.Parameters.Add("p", 0).Value = objWert
-        Next
-        cmd.ExecuteNonQuery()
-        Return CInt(basDataAccess.GetWert("SELECT IDENT_CURRENT('" & strTabelle & "')"))
-    End Function
-
     ' The text the report stand-in kept for a layout.
     Private Shared Function strBericht(ByVal strLayout As String) As String
         Return IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Reports", strLayout & ".txt"))

@@ -1,0 +1,51 @@
+Imports ELVIVEX
+
+''' <summary>
+''' What the tests share: the program's own start on the test database, the closing of its modal boxes, and new SQL
+''' with parameters through the program's OleDb (its types bear System.Data's names, so they are reached by name).
+''' </summary>
+Module TestKit
+    ''' <summary>Opens the client as the program does (connection, date order, decimal separator, user check).</summary>
+    Sub OpenDB()
+        If basDataAccess.g_conDB Is Nothing Then basDataAccess.OpenDB(New frmMain With {.IsMdiContainer = True}, "ELVIVEX")
+        If basDataAccess.llaReport Is Nothing Then basDataAccess.llaReport = New combit.ListLabel11.ListLabel
+    End Sub
+
+    ''' <summary>Runs a job; each modal box it shows is answered (closed when rslAntwort is None); returns their texts.</summary>
+    Function strMeldungen(ByVal actAktion As Action, Optional ByVal rslAntwort As DialogResult = DialogResult.None) As String
+        Dim lstTexte As New List(Of String)
+        Dim tmrZu As New Timer With {.Interval = 200}
+        AddHandler tmrZu.Tick, Sub()
+                                   For Each frmOffen As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                       If frmOffen.Modal Then
+                                           ' Mono's message box keeps its text in msgbox_text.
+                                           Dim fldText = frmOffen.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                           lstTexte.Add(If(fldText Is Nothing, frmOffen.Text, fldText.GetValue(frmOffen)))
+                                           If rslAntwort = DialogResult.None Then frmOffen.Close() Else frmOffen.DialogResult = rslAntwort
+                                       End If
+                                   Next
+                               End Sub
+        tmrZu.Start()
+        actAktion()
+        tmrZu.Dispose()
+        Return String.Join("|", lstTexte)
+    End Function
+
+    Function OleDbType(ByVal strName As String) As Type
+        Return GetType(basDataAccess).Assembly.GetType("System.Data.OleDb." & strName)
+    End Function
+
+    Sub ExecuteMitParametern(ByVal strSQL As String, ByVal ParamArray objWerte() As Object)
+        Dim cmd As Object = Activator.CreateInstance(OleDbType("OleDbCommand"), strSQL, basDataAccess.g_conDB)
+        For Each objWert As Object In objWerte
+            cmd.Parameters.Add("p", 0).Value = objWert
+        Next
+        cmd.ExecuteNonQuery()
+    End Sub
+
+    ''' <summary>Inserts a row with its values as parameters; returns the new row's ID.</summary>
+    Function intEinfuegen(ByVal strTabelle As String, ByVal strSpalten As String, ByVal ParamArray objWerte() As Object) As Integer
+        ExecuteMitParametern("insert into " & strTabelle & " (" & strSpalten & ") values (" & String.Join(",", objWerte.Select(Function(o) "?")) & ")", objWerte)
+        Return CInt(basDataAccess.GetWert("SELECT IDENT_CURRENT('" & strTabelle & "')"))
+    End Function
+End Module
