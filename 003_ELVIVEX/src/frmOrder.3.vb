@@ -234,7 +234,7 @@ Partial Class frmOrder
         ' run.
         frm.cboActivity.SelectedValue = cboActivity.SelectedValue
         ' The default warehouse is the one whose name matches the parameter with PrgValue 'Wrhs'.
-        frm.cboWrhs.SelectedValue = GetWert("Select T_Warehouse.ID from T_Warehouse inner join T_Parameter on T_Warehouse.Warehouse=T_Parameter.Value where PrgValue = 'Wrhs'")
+        frm.cboWrhs.SelectedValue = CInt(GetWert("Select T_Warehouse.ID from T_Warehouse inner join T_Parameter on T_Warehouse.Warehouse=T_Parameter.Value where PrgValue = 'Wrhs'"))
         frm.cboPrice_Type.SelectedValue = "S"
     End Sub
 

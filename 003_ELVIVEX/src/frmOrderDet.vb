@@ -209,7 +209,7 @@ Public Class frmOrderDet
             txtPart_n.Text = i.grdListe.Item(i.grdListe.CurrentRowIndex, 1)
             txtItemDesc.Text = i.grdListe.Item(i.grdListe.CurrentRowIndex, 2)
             chkBook.Checked = i.grdListe.Item(i.grdListe.CurrentRowIndex, 4)
-            cboWrhs.SelectedValue = GetWert("Select T_Vendor.Wrhs_ID from T_Vendor inner join T_Part on T_Part.Vend_ID=T_Vendor.ID where T_Part.ID=" & intPartID)
+            cboWrhs.SelectedValue = CInt(GetWert("Select T_Vendor.Wrhs_ID from T_Vendor inner join T_Part on T_Part.Vend_ID=T_Vendor.ID where T_Part.ID=" & intPartID))
             If Not TypeOf cboPrice_Type.SelectedValue Is DBNull Then
                 txtPrice.Text = PriceType(cboPrice_Type.SelectedValue)
             End If
@@ -236,7 +236,7 @@ Public Class frmOrderDet
             txtItemDesc.Text = mvs((dset.Tables(0).Rows(0)("ItemDesc")))
             chkBook.Checked = dset.Tables(0).Rows(0)("Book")
 
-            cboWrhs.SelectedValue = GetWert("Select T_Vendor.Wrhs_ID from T_Vendor inner join T_Part on T_Part.Vend_ID=T_Vendor.ID where T_Part.ID=" & intPartID)
+            cboWrhs.SelectedValue = CInt(GetWert("Select T_Vendor.Wrhs_ID from T_Vendor inner join T_Part on T_Part.Vend_ID=T_Vendor.ID where T_Part.ID=" & intPartID))
 
             If blnChange And Not TypeOf cboPrice_Type.SelectedValue Is DBNull Then
                 txtPrice.Text = PriceType(cboPrice_Type.SelectedValue)

@@ -14,7 +14,7 @@ Public Class frmRepair
         SetBenutzerrechte()
         ' Preselects the supplier named by the 'RVen' parameter. FillCbos must run first so this
         ' ID can match an entry in the list.
-        cboVendor.SelectedValue = basDataAccess.GetWert("Select ID from T_Vendor where Vendor_n = (select Value as Vend from T_Parameter where PrgValue = 'RVen')")
+        cboVendor.SelectedValue = CInt(basDataAccess.GetWert("Select ID from T_Vendor where Vendor_n = (select Value as Vend from T_Parameter where PrgValue = 'RVen')"))
 
 
     End Sub

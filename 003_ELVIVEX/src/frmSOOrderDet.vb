@@ -88,9 +88,9 @@ Public Class frmSOOrderDet
             ' The default warehouse is the one whose name contains the user's short name, or else
             ' the one named EUR.
             If Not basDataAccess.GetWert("Select Warehouse from T_Warehouse where Warehouse like '%" & Replace(basGlobaleFunktionen.strGetUserNameShort, "'", "''") & "%'") Is Nothing Then
-                cboWrhs.SelectedValue = basDataAccess.GetWert("Select ID from T_Warehouse where Warehouse like '%" & Replace(basGlobaleFunktionen.strGetUserNameShort, "'", "''") & "%'")
+                cboWrhs.SelectedValue = CInt(basDataAccess.GetWert("Select ID from T_Warehouse where Warehouse like '%" & Replace(basGlobaleFunktionen.strGetUserNameShort, "'", "''") & "%'"))
             Else
-                cboWrhs.SelectedValue = basDataAccess.GetWert("Select ID from T_Warehouse where Warehouse ='EUR'")
+                cboWrhs.SelectedValue = CInt(basDataAccess.GetWert("Select ID from T_Warehouse where Warehouse ='EUR'"))
             End If
         End If
         ' This is set last so stock lookups start only after the defaults above are in place.
