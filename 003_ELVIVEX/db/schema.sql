@@ -108,7 +108,7 @@ CREATE TABLE t_deli (
     adre_id                  integer,
     contact                  citext,
     currency                 citext,
-    date_d                   timestamp(3),
+    date_d                   timestamp(3) DEFAULT localtimestamp(3),
     datesent_d               timestamp(3),
     deli_n                   integer,
     exrate                   numeric(18,4),
@@ -129,7 +129,7 @@ CREATE TABLE t_deli (
     size                     citext,
     tax                      numeric(18,4),
     termin                   citext,
-    type                     citext,
+    type                     citext DEFAULT 'Deli',
     vat                      citext,
     warehouse_to             citext,
     weight                   numeric(18,4)
