@@ -1,0 +1,182 @@
+Imports ELVIVEX
+
+''' <summary>
+''' Orders A/W/H, service orders, delivery notes and repair shipments, each driven through its forms as the program
+''' opens them (jobs 30, 34, 35, 36).
+''' </summary>
+Public Class JobsOrderTests
+    Implements IDisposable
+    Private ReadOnly frmParent As Form
+
+    Public Sub New()
+        frmParent = New Form With {.IsMdiContainer = True}
+        frmParent.Show()
+        OpenDB()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        frmParent.Close()
+    End Sub
+
+    ''' <summary>Acts on the modal dialog of type T once it is up (ShowDialog runs the message loop).</summary>
+    Private Shared Sub OnDialog(Of T As Form)(ByVal act As Action(Of T))
+        Dim tmr As New Timer With {.Interval = 50}
+        AddHandler tmr.Tick, Sub()
+                                 Dim frm As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible And f.Modal)
+                                 If frm IsNot Nothing Then tmr.Stop() : act(frm)
+                             End Sub
+        tmr.Start()
+    End Sub
+
+    Private Function Child(Of T As Form)() As T
+        Return frmParent.MdiChildren.OfType(Of T)().Last()
+    End Function
+
+    Private Shared Function intMaschine(ByVal strMachine_n As String, ByVal intAdre As Integer) As Integer
+        Return intEinfuegen("T_Machine", "Machine_n,Adre_ID,Invo_ID,Deli_ID,System,Respeng,Tax,Discount", strMachine_n, intAdre, intAdre, intAdre, "SYS1", "Administrator", 0.19, 1)
+    End Function
+
+    Private Shared Function intLager() As Integer
+        Return CInt(basDataAccess.GetWert("select ID from T_Warehouse where Warehouse='Main'"))
+    End Function
+
+    <Fact>
+    Public Sub Order_NewWithPartLine_ReopenedAndInvoicedAsInstalment()
+        Dim intAdre As Integer = intEinfuegen("T_Adresse", "Name", "Order Customer")
+        intMaschine("M-ORD-30", intAdre)
+        Dim intVend As Integer = intEinfuegen("T_Vendor", "Vendor_n,Wrhs_ID", "Order Parts Vendor", intLager())
+        intEinfuegen("T_Part", "Part_n", "OP-30-0")                   ' frmOrderDet refuses part ID 1 as no part
+        intEinfuegen("T_Part", "Part_n,ItemDesc,ListPrice,Book,Vend_ID", "OP-30", "Order part", 100, 0, intVend)
+        Dim frmS As New frmOrderSuchen With {.MdiParent = frmParent, .strOrderType = "A"}
+        frmS.Show()
+        frmS.btnNeu.PerformClick()
+        Dim frmO As frmOrder = Child(Of frmOrder)()
+        OnDialog(Of frmMaschineSuchenklein)(Sub(d)
+                                                 d.txtName.Text = "M-ORD-30"
+                                                 d.btnSuchen.PerformClick()
+                                                 OnDialog(Of frmPopUp)(Sub(p) p.Close())    ' the machine's pop-up
+                                                 d.btnSelect.PerformClick()
+                                             End Sub)
+        frmO.btnMachine.PerformClick()
+        frmO.intAdreID = intAdre
+        frmO.TabControl1.SelectedTab = frmO.pagOrderDet              ' a button on a hidden tab does not click
+        Assert.Equal("", strMeldungen(Sub() frmO.btnOrdNeu.PerformClick()))
+        Dim frmD As frmOrderDet = Child(Of frmOrderDet)()
+        OnDialog(Of frmPartSuchenklein)(Sub(d)
+                                            d.txtPart_n.Text = "OP-30"
+                                            d.btnSuchen.PerformClick()
+                                            d.btnSelect.PerformClick()
+                                        End Sub)
+        frmD.btnItem.PerformClick()
+        Assert.Equal("Main", frmD.cboWrhs.Text)                      ' the vendor's warehouse
+        frmD.txtQtyOrder.Text = "2"
+        frmD.chkInvoice.Checked = True
+        Assert.Equal("", strMeldungen(Sub() frmD.btnSpeichern.PerformClick()))
+
+        frmS.txtOrder_n.Text = frmO.txtOrder_n.Text
+        frmS.btnSuchen.PerformClick()
+        frmS.btnBearbeiten.PerformClick()
+        Dim frmO2 As frmOrder = Child(Of frmOrder)()
+        Assert.Equal(1, CType(frmO2.grdListe.DataSource, DataSet).Tables(0).Rows.Count)
+        OnDialog(Of Form)(Sub(frmFrage)                                  ' the activity asked for stays
+                              OnDialog(Of frmInvoiceCreditType)(Sub(d)
+                                                                    d.optInstalment.Checked = True
+                                                                    d.txtAbschlag.Text = "30"
+                                                                    d.btnSpeichern.PerformClick()
+                                                                End Sub)
+                              frmFrage.DialogResult = DialogResult.OK
+                          End Sub)
+        frmO2.btnInvoice.PerformClick()
+        Dim intInvoice As Integer = CInt(basDataAccess.GetWert("select ID from T_Invoice where Order_n='" & frmO.txtOrder_n.Text & "'"))
+        Assert.Equal(0.3, CDbl(basDataAccess.GetWert("select Abschlag from T_Invoice where ID=" & intInvoice)))
+        Assert.Equal(2, CDbl(basDataAccess.GetWert("select Qty from T_Invoice_Det where Invo_ID=" & intInvoice)))
+        Assert.Equal(30, CDbl(basDataAccess.GetWert("select Price from T_Invoice_Det where Invo_ID=" & intInvoice)))   ' 100 * 30 %
+    End Sub
+
+    <Fact>
+    Public Sub MachineStatus_FromOrder_SavedAndEdited()
+        Dim intMach As Integer = intMaschine("M-STAT-30", intEinfuegen("T_Adresse", "Name", "Status Customer"))
+        Dim intOrder As Integer = intEinfuegen("T_Order", "Order_n,Order_type,Mach_ID,Status", "W-STAT-30", "W", intMach, "OPEN")
+        Dim frmO As New frmOrder With {.MdiParent = frmParent, .intID = intOrder}
+        frmO.Show()
+        OnDialog(Of frmMachineStatus)(Sub(d)
+                                          d.cboSysStatus.SelectedValue = "running"
+                                          d.btnSpeichern.PerformClick()
+                                      End Sub)
+        frmO.btnChangeStatus.PerformClick()
+        Assert.Equal("running", basDataAccess.GetWert("select SysStatus from T_Machine where ID=" & intMach))
+        Dim strDatum As String = Nothing
+        OnDialog(Of frmMachineStatus)(Sub(d)
+                                          strDatum = d.txtStatus_d.Text
+                                          d.txtOrder_n.Text = "W-STAT-30"
+                                          d.btnSpeichern.PerformClick()
+                                      End Sub)
+        frmO.btnEditStatus.PerformClick()
+        Assert.StartsWith(Today.ToString("dd.MM.yyyy"), strDatum)
+        Assert.Equal("W-STAT-30", basDataAccess.GetWert("select Order_n from T_Machine_UpDown where Mach_ID=" & intMach))
+    End Sub
+
+    <Fact>
+    Public Sub ServiceOrder_FoundWithComponentAndCompleted()
+        Dim intMach As Integer = intMaschine("M-SO-34", intEinfuegen("T_Adresse", "Name", "Service Customer"))
+        Dim intPart As Integer = intEinfuegen("T_Part", "Part_n,ItemDesc", "SP-34", "Service part")
+        Dim intOrder As Integer = intEinfuegen("T_Order", "Order_n,Order_type,Activity,Mach_ID,Respeng,Status", "W-SO-34", "W", "C", intMach, "Administrator", "OPEN")
+        Dim frmS As New frmSOSuchen With {.MdiParent = frmParent}
+        frmS.Show()
+        frmS.txtMachine.Text = "M-SO-34"
+        Assert.Equal("", strMeldungen(Sub() frmS.btnSuchen.PerformClick()))
+        Assert.Equal("", strMeldungen(Sub() frmS.btnBearbeiten.PerformClick()))
+        Dim frmO As frmSO = Child(Of frmSO)()
+        Assert.Equal("W-SO-34", frmO.txtOrder_n.Text)
+        Assert.Equal("", strMeldungen(Sub() frmO.btnCompNeu.PerformClick()))
+        Dim frmC As frmSOComp = Child(Of frmSOComp)()
+        frmC.txtPart_n.Text = "SP-34"
+        frmC.intPartID = intPart
+        frmC.txtProblem.Text = "noise"
+        frmC.txtSolution.Text = "bearing replaced"
+        frmC.cboStatus.SelectedValue = "COMPLETED"                   ' frmSO refuses COMPLETED while a component is open
+        Assert.Equal("", strMeldungen(Sub() frmC.btnSpeichern.PerformClick()))
+        Assert.Equal(1, CType(frmO.grdWorkord.DataSource, DataSet).Tables(0).Rows.Count)
+        frmO.cboStatus.SelectedValue = "COMPLETED"
+        strMeldungen(Sub() frmO.btnSpeichern.PerformClick(), DialogResult.Yes)
+        Assert.Equal("COMPLETED", basDataAccess.GetWert("select Status from T_Order where ID=" & intOrder))
+    End Sub
+
+    <Fact>
+    Public Sub DeliveryNote_FromOrderLine_BooksStockAndIsFound()
+        Dim intMach As Integer = intMaschine("M-DL-35", intEinfuegen("T_Adresse", "Name", "Delivery Customer"))
+        Dim intPart As Integer = intEinfuegen("T_Part", "Part_n,ItemDesc,Book", "DP-35", "Delivered part", 1)
+        ExecuteMitParametern("insert into T_Warehouse_Part (Part_ID,Wrhs_ID,Bin,Qty) values (?,?,?,?)", intPart, intLager(), "B7", 5)
+        Dim intOrder As Integer = intEinfuegen("T_Order", "Order_n,Order_type,Activity,Mach_ID,Status,Discount,ExRate", "A-DL-35", "A", "C", intMach, "OPEN", 1, 1)
+        intEinfuegen("T_Order_Det", "Orde_ID,Part_ID,Wrhs_ID,ItemDesc,Pos,QtyOrder,QtyShiped,QtyShipTot,Book,Price,Activity", intOrder, intPart, intLager(), "Delivered part", 1, 3, 2, 0, 1, 10, "C")
+        Dim frmO As New frmOrder With {.MdiParent = frmParent, .intID = intOrder}
+        frmO.Show()
+        frmO.TabControl1.SelectedTab = frmO.pagOrderDet
+        strMeldungen(Sub() frmO.btnDeli.PerformClick(), DialogResult.Yes)      ' print and book
+        Assert.Equal(1, CType(Child(Of frmDeli)().grdListe.DataSource, DataSet).Tables(0).Rows.Count)
+        Assert.Equal(3, CInt(basDataAccess.GetWert("select Qty from T_Warehouse_Part where Part_ID=" & intPart)))
+        Dim frmS As New frmDeliSuchen With {.MdiParent = frmParent}
+        frmS.Show()
+        frmS.txtRef_n.Text = "A-DL-35"
+        frmS.btnSuchen.PerformClick()
+        Assert.Equal("Treffer: 1", frmS.lblTreffer.Text)
+    End Sub
+
+    <Fact>
+    Public Sub RepairShipment_SelectedUnitsBecomeDeliveryInOEMList()
+        ExecuteMitParametern("update T_Vendor set Currency='EUR', Adre_ID=? where Vendor_n='Service'", intEinfuegen("T_Adresse", "Name", "Service Vendor"))
+        ExecuteMitParametern("insert into T_Warehouse_Rep (Item_n,Part_n,ItemDesc,SN,Place,Qty,Ref_n,Ref_Type,Problem) values (?,?,?,?,?,?,?,?,?)", "R-36", "RP-36", "Unit to repair", "SN-R36", "Rep Shelf", 1, "W-36", "W", "dead")
+        Dim frmR As New frmRepair With {.MdiParent = frmParent}
+        frmR.Show()
+        Assert.Equal("Service", frmR.cboVendor.Text)                ' parameter RVen
+        frmR.btnCustOwnUnits.PerformClick()
+        frmR.btnSelAll.PerformClick()
+        strMeldungen(Sub() frmR.btnGenerateDelivery.PerformClick(), DialogResult.Yes)
+        Assert.Equal("Rep", basDataAccess.GetWert("select Type from T_Deli inner join T_Deli_Rep_Det on T_Deli.ID=Deli_ID where Item_n='R-36'"))
+        Dim frmL As New frmOEMRepairList With {.MdiParent = frmParent}
+        frmL.Show()
+        frmL.txtItem_n.Text = "R-36"
+        frmL.btnSuchen.PerformClick()
+        Assert.Equal("Treffer: 1", frmL.lblTreffer.Text)
+    End Sub
+End Class
