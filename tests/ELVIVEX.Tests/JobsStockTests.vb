@@ -68,4 +68,36 @@ Public Class JobsStockTests
         frmS.btnSuchen.PerformClick()
         Assert.Contains(CType(frmS.grdListe.DataSource, DataSet).Tables(0).Rows.Cast(Of DataRow)(), Function(r) r("Intra_n").ToString = "UL-100" And r("WarehsTo").ToString = "Nord")
     End Sub
+
+    <Fact>
+    Public Sub Muster_NeuGespeichertGelistetUndGedruckt()
+        intEinfuegen("T_Adresse", "Name, Inaktiv", "Musterkunde", 0)
+        frmHaupt.mnuSample.PerformClick()
+        Application.DoEvents()
+        Dim frmS As frmSampleSuchen = Child(Of frmSampleSuchen)()
+        frmS.btnNeu.PerformClick()
+        Application.DoEvents()
+        Dim frmM As frmSample = Child(Of frmSample)()
+        OnDialog(Of frmEmailSuchen)(Sub(d)
+                                        d.txtKunde.Text = "Musterkunde"
+                                        d.btnSuchen.PerformClick()
+                                        d.btnSelect.PerformClick()
+                                    End Sub)
+        frmM.btnCustomer.PerformClick()
+        frmM.cboLoca.Text = "Lager"
+        frmM.txtDescription.Text = "Probe Blech"
+        Dim strNr As String = frmM.txtSample_n.Text
+        Assert.Equal("", strMeldungen(Sub() frmM.btnSpeichern.PerformClick()))
+        Assert.Contains(CType(frmS.grdListe.DataSource, DataSet).Tables(0).Rows.Cast(Of DataRow)(), Function(r) r("Sample_n").ToString = strNr And r("Customer").ToString = "Musterkunde" And r("Location").ToString = "Lager")
+        Assert.Equal("", strMeldungen(Sub() frmM.btnPrint.PerformClick()))
+        Assert.Contains("Nr.: " & strNr, IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Word.log")))
+        frmS.grdListe.Select(0)
+        OnDialog(Of frmSampleLoc)(Sub(d)
+                                      d.cboLoca.Text = "Lager"
+                                      d.txtScrap_d.Text = CStr(Today)
+                                      d.btnSpeichern.PerformClick()
+                                  End Sub)
+        frmS.btnChangeLoc.PerformClick()
+        Assert.Equal(CStr(Today), CStr(basDataAccess.GetWert("select Scrap_d from T_Sample where Sample_n=" & basGlobaleFunktionen.TxtToDB(strNr))))
+    End Sub
 End Class
