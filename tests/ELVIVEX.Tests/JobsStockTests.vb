@@ -18,6 +18,11 @@ Public Class JobsStockTests
         frmHaupt.Close()
     End Sub
 
+    ' The text the report stand-in kept for a layout.
+    Private Shared Function strBericht(ByVal strLayout As String) As String
+        Return IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Reports", strLayout & ".txt"))
+    End Function
+
     Private Function Child(Of T As Form)() As T
         Return frmHaupt.MdiChildren.OfType(Of T)().Last()
     End Function
@@ -99,5 +104,37 @@ Public Class JobsStockTests
                                   End Sub)
         frmS.btnChangeLoc.PerformClick()
         Assert.Equal(CStr(Today), CStr(basDataAccess.GetWert("select Scrap_d from T_Sample where Sample_n=" & basGlobaleFunktionen.TxtToDB(strNr))))
+    End Sub
+
+    <Fact>
+    Public Sub Leihgeraet_NeuGespeichertWiedergeoeffnetUndEtikettGedruckt()
+        intEinfuegen("T_Part", "Part_n, ItemDesc", "LG-7", "Leihmonitor")
+        Child(Of frmStart)().InkLoans.PerformClick()
+        Dim frmS As frmLoanSuchen = Child(Of frmLoanSuchen)()
+        frmS.btnNew.PerformClick()
+        Dim frmL As frmLoan = Child(Of frmLoan)()
+        OnDialog(Of frmPartNo)(Sub(d)
+                                   d.txtPart_n.Text = "L-700"
+                                   d.btnOK.PerformClick()
+                               End Sub)
+        frmL.btnLoan_n.PerformClick()
+        OnDialog(Of frmPartSuchenklein)(Sub(d)
+                                             d.txtPart_n.Text = "LG-7"
+                                             d.btnSuchen.PerformClick()
+                                             d.btnSelect.PerformClick()
+                                         End Sub)
+        frmL.btnItem.PerformClick()
+        frmL.txtSN.Text = "SN-700"
+        frmL.txtPlace.Text = "Lager"
+        Assert.Equal("", strMeldungen(Sub() frmL.btnSpeichern.PerformClick()))
+        frmL.Close()
+        frmS.txtLoan_n.Text = "L-700"
+        frmS.btnSuchen.PerformClick()
+        frmS.btnBearbeiten.PerformClick()
+        Dim frmW As frmLoan = Child(Of frmLoan)()
+        Assert.Equal("LG-7", frmW.txtPart_n.Text)
+        Assert.Equal("Leihmonitor", frmW.txtItemDesc.Text)
+        Assert.Equal("", strMeldungen(Sub() frmW.btnPrintLabel.PerformClick()))
+        Assert.Matches("Master: .*Loan_n=L-700;.*SN=SN-700;.*Part_n=LG-7", strBericht("LoanerLabel"))
     End Sub
 End Class
