@@ -45,7 +45,7 @@ INSERT INTO t_masterdata (type_id, gshort, glong, zusatz, sort, prgvalue, aktiv)
     ('ActC', 'P', 'P', NULL, '4', NULL), ('ActC', 'PA', 'PA', NULL, '5', NULL), ('ActC', 'PC', 'PC', NULL, '6', NULL),
     ('ActC', 'S', 'S', NULL, '7', NULL), ('ActC', 'T', 'T', NULL, '8', NULL), ('ActC', 'W', 'W', NULL, '9', NULL),
     ('OrdT', 'A', 'A', NULL, '1', NULL), ('OrdT', 'H', 'H', NULL, '2', NULL), ('OrdT', 'Q', 'Q', NULL, '3', NULL),
-    ('OrdT', 'W', 'W', NULL, '4', NULL),
+    ('OrdT', 'W', 'W', NULL, '4', NULL), ('OrdT', 'P', 'P', NULL, '5', NULL),
     ('SOSt', 'OPEN', 'OPEN', NULL, '1', NULL), ('SOSt', 'FSE ASSIGNED', 'FSE ASSIGNED', NULL, '2', NULL),
     ('SOSt', 'COMPLETED', 'COMPLETED', NULL, '3', NULL), ('SOSt', 'CLOSED', 'CLOSED', NULL, '4', NULL),
     ('Prio', '1', 'high', NULL, '1', NULL), ('Prio', '2', 'normal', NULL, '2', NULL),
