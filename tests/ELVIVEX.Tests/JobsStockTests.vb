@@ -15,7 +15,7 @@ Public Class JobsStockTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        frmHaupt.Close()
+        strMeldungen(Sub() frmHaupt.Close())
     End Sub
 
     ' The text the report stand-in kept for a layout.
@@ -136,5 +136,57 @@ Public Class JobsStockTests
         Assert.Equal("Leihmonitor", frmW.txtItemDesc.Text)
         Assert.Equal("", strMeldungen(Sub() frmW.btnPrintLabel.PerformClick()))
         Assert.Matches("Master: .*Loan_n=L-700;.*SN=SN-700;.*Part_n=LG-7", strBericht("LoanerLabel"))
+    End Sub
+    <Fact>
+    Public Sub Angebot_NeuMitZeileUndTextbausteinDannAlsTeileangebotInWord()
+        intEinfuegen("T_Adresse", "Name, Inaktiv", "Angebotskunde AG", 0)
+        intEinfuegen("T_Part", "Part_n, ItemDesc", "AG-0", "frmQuoteDet refuses part ID 1")
+        intEinfuegen("T_Part", "Part_n, ItemDesc, ListPrice", "AG-1", "Angebotsteil", 40)
+        Child(Of frmStart)().InkQuote.PerformClick()
+        Application.DoEvents()
+        Dim frmS As frmQuoteSuchen = Child(Of frmQuoteSuchen)()
+        frmS.btnNeu.PerformClick()
+        Application.DoEvents()
+        Dim frmQ As frmQuote = Child(Of frmQuote)()
+        Dim strNr As String = frmQ.txtQUOTE_n.Text
+        frmQ.cboOrder_type.SelectedValue = "P"
+        OnDialog(Of frmEmailSuchen)(Sub(d)
+                                        d.txtKunde.Text = "Angebotskunde"
+                                        d.btnSuchen.PerformClick()
+                                        d.btnSelect.PerformClick()
+                                    End Sub)
+        frmQ.btnCust.PerformClick()
+        OnDialog(Of frmTextBauSuchen)(Sub(d)
+                                          d.btnNeu.PerformClick()
+                                          Dim frmT As frmTextbau = Application.OpenForms.OfType(Of frmTextbau)().Last()
+                                          frmT.txtGShort.Text = "Liefer"
+                                          frmT.txtBaustein.Text = "Lieferung frei Haus"
+                                          frmT.btnSpeichern.PerformClick()
+                                          frmT.Close()
+                                          d.btnSelect.PerformClick()
+                                      End Sub)
+        frmQ.btnQuoteTerm.PerformClick()
+        Assert.Contains("Lieferung frei Haus", frmQ.txtPrint_Rem.Text)
+        frmQ.TabControl1.SelectedTab = frmQ.TabPage2
+        Assert.Equal("", strMeldungen(Sub() frmQ.btnQuoNeu.PerformClick()))
+        Dim frmD As frmQuoteDet = Child(Of frmQuoteDet)()
+        OnDialog(Of frmPartSuchenklein)(Sub(d)
+                                             d.txtPart_n.Text = "AG-1"
+                                             d.btnSuchen.PerformClick()
+                                             d.btnSelect.PerformClick()
+                                         End Sub)
+        frmD.btnItem.PerformClick()
+        frmD.txtQty.Text = "3"
+        Assert.Equal("", strMeldungen(Sub() frmD.btnSpeichern.PerformClick()))
+        Assert.Equal(120, CDbl(frmQ.txtSumme.Text))
+        frmS.txtQuote_n.Text = strNr
+        frmS.btnSuchen.PerformClick()
+        frmS.btnBearbeiten.PerformClick()
+        Application.DoEvents()
+        Dim frmP As frmQuoteSales = Child(Of frmQuoteSales)()
+        Assert.Equal("", strMeldungen(Sub() frmP.btnPrintSalesQuote.PerformClick()))
+        Dim strWord As String = IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Word.log"))
+        Assert.Contains("TypeText P" & strNr & "P", strWord)
+        Assert.Contains("TypeText Angebotsteil", strWord)
     End Sub
 End Class
