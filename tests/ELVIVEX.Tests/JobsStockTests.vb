@@ -189,4 +189,25 @@ Public Class JobsStockTests
         Assert.Contains("TypeText P" & strNr & "P", strWord)
         Assert.Contains("TypeText Angebotsteil", strWord)
     End Sub
+    <Fact>
+    Public Sub Helpdesk_NeuerAnrufWirdAuftrag()
+        Dim intAdre As Integer = intEinfuegen("T_Adresse", "Name, Inaktiv", "Hotline Kunde", 0)
+        Dim intMach As Integer = intEinfuegen("T_Machine", "Machine_n, Adre_ID, Discount", "HD-100", intAdre, 1)
+        frmHaupt.mnuHelpdesk.PerformClick()
+        Application.DoEvents()
+        Dim frmH As frmHelpdesk = Child(Of frmHelpdesk)()
+        Dim strNr As String = frmH.txtOrder_n.Text
+        frmH.cboOrder_type.SelectedValue = "H"
+        OnDialog(Of frmMaschineSuchenklein)(Sub(d)
+                                                 d.txtName.Text = "HD-100"
+                                                 d.btnSuchen.PerformClick()
+                                                 d.btnSelect.PerformClick()
+                                             End Sub)
+        OnDialog(Of frmPopUp)(Sub(d) d.btnAbbrechen.PerformClick())
+        frmH.btnMachine.PerformClick()
+        frmH.txtProblem.Text = "Anlage steht"
+        Assert.Equal("", strMeldungen(Sub() frmH.btnSpeichern.PerformClick()))
+        Dim drwAuftrag As DataRow = basDataAccess.GetDataSet("select * from T_Order where Order_n=" & basGlobaleFunktionen.TxtToDB(strNr)).Tables(0).Rows(0)
+        Assert.Equal({"H", CStr(intMach), "Anlage steht"}, {drwAuftrag("Order_type"), CStr(drwAuftrag("Mach_ID")), drwAuftrag("Problem")})
+    End Sub
 End Class
