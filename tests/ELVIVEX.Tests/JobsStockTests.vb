@@ -210,4 +210,20 @@ Public Class JobsStockTests
         Dim drwAuftrag As DataRow = basDataAccess.GetDataSet("select * from T_Order where Order_n=" & basGlobaleFunktionen.TxtToDB(strNr)).Tables(0).Rows(0)
         Assert.Equal({"H", CStr(intMach), "Anlage steht"}, {drwAuftrag("Order_type"), CStr(drwAuftrag("Mach_ID")), drwAuftrag("Problem")})
     End Sub
+    <Fact>
+    Public Sub TechSuche_FindetAltenArbeitsauftragNachLoesung()
+        Dim intMach As Integer = intEinfuegen("T_Machine", "Machine_n", "TS-1")
+        Dim intPart As Integer = intEinfuegen("T_Part", "Part_n, ItemDesc", "TS-P", "Pumpe")
+        Dim intOrder As Integer = intEinfuegen("T_Order", "Order_n, Order_type, Mach_ID", "W-TS1", "W", intMach)
+        intEinfuegen("T_Order_Det_Work", "Orde_ID, Part_ID, Problem, Solution, SN", intOrder, intPart, "Druckverlust", "Dichtung getauscht", "SN-TS")
+        Child(Of frmStart)().lnkSearch.PerformClick()
+        Dim frmS As frmWOSuchen = Child(Of frmWOSuchen)()
+        frmS.txtSolution.Text = "dichtung"
+        frmS.btnSuchen.PerformClick()
+        Dim tbl As DataTable = CType(frmS.grdListe.DataSource, DataTable)
+        Assert.Equal({"W-TS1"}, tbl.Rows.Cast(Of DataRow)().Select(Function(r) r("OrderNo").ToString).ToArray())
+        frmS.grdListe.Rows(0).Selected = True
+        frmS.btnBearbeiten.PerformClick()
+        Assert.Equal(intOrder, Child(Of frmOrder)().intID)
+    End Sub
 End Class
