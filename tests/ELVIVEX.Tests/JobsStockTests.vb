@@ -72,6 +72,9 @@ Public Class JobsStockTests
         Assert.Equal("Intra", basDataAccess.GetWert("select Type from T_Deli where Ref_n='UL-100'"))
         frmS.btnSuchen.PerformClick()
         Assert.Contains(CType(frmS.grdListe.DataSource, DataSet).Tables(0).Rows.Cast(Of DataRow)(), Function(r) r("Intra_n").ToString = "UL-100" And r("WarehsTo").ToString = "Nord")
+        frmS.btnBearbeiten.PerformClick()
+        Dim tblZeilen As DataTable = CType(Child(Of frmIntransit)().grdListe.DataSource, DataSet).Tables(0)
+        Assert.Equal({"UL-1", "0", "3"}, {tblZeilen.Rows(0)("Part_n"), CStr(tblZeilen.Rows(0)("QtyShip")), CStr(tblZeilen.Rows(0)("QtyShipTot"))})
     End Sub
 
     <Fact>
@@ -225,5 +228,29 @@ Public Class JobsStockTests
         frmS.grdListe.Rows(0).Selected = True
         frmS.btnBearbeiten.PerformClick()
         Assert.Equal(intOrder, Child(Of frmOrder)().intID)
+    End Sub
+    <Fact>
+    Public Sub Auftragsbestaetigung_AusAuftragGesuchtUndGedruckt()
+        Dim intAdre As Integer = intEinfuegen("T_Adresse", "Name, Inaktiv", "Bestell GmbH", 0)
+        Dim intMach As Integer = intEinfuegen("T_Machine", "Machine_n, Adre_ID, Invo_ID", "AB-1", intAdre, intAdre)
+        Dim intPart As Integer = intEinfuegen("T_Part", "Part_n, ItemDesc", "AB-P", "Filter")
+        Dim intOrder As Integer = intEinfuegen("T_Order", "Order_n, Order_type, Activity, Mach_ID, Adre_ID, ExRate, Discount, Currency", "A-AB1", "A", "P", intMach, intAdre, 1, 1, "EUR")
+        intEinfuegen("T_Order_Det", "Orde_ID, Part_ID, ItemDesc, Price, QtyOrder, Pos", intOrder, intPart, "Filter", 25, 2, 1)
+        Dim frmO As New frmOrder With {.MdiParent = frmHaupt, .intID = intOrder}
+        frmO.Show()
+        Application.DoEvents()
+        Assert.Equal("Do you really want to create a new Order Acknowledgement ?", strMeldungen(Sub() frmO.btnAck.PerformClick(), DialogResult.Yes))
+        frmHaupt.mnuOrderAck.PerformClick()
+        Dim frmS As frmOrderAckSuchen = Child(Of frmOrderAckSuchen)()
+        frmS.txtOrder_n.Text = "A-AB1"
+        frmS.btnSuchen.PerformClick()
+        frmS.btnBearbeiten.PerformClick()
+        Dim frmA As frmOrderAck = Child(Of frmOrderAck)()
+        frmA.txtContact.Text = "Herr Kauf"
+        Assert.Equal("Do you want to print the comments with the articles?", strMeldungen(Sub() frmA.btnDelNote.PerformClick(), DialogResult.No))
+        Dim strText As String = strBericht("Acknowledgment")
+        Assert.Contains("Contact=Herr Kauf", strText)
+        Assert.Matches("Detail: .*Item_n=AB-P;.*Qty=2", strText)
+        Assert.True(CBool(basDataAccess.GetWert("select Printed from T_Order_Ack where Order_n='A-AB1'")))
     End Sub
 End Class
