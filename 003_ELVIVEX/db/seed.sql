@@ -73,8 +73,11 @@ INSERT INTO t_masterdata (type_id, gshort, glong, zusatz, sort, prgvalue, aktiv)
 INSERT INTO t_textbau_typ (prgtype) VALUES ('ReSe'), ('ReSa'), ('SCTe'), ('QuTe');
 INSERT INTO t_currency (currency, exrate) VALUES ('EUR', 1);
 INSERT INTO t_warehouse (warehouse, description) VALUES ('Main', 'Hauptlager');
--- The vendor that parameters SVen and RVen name (purchase and repair preselect it).
-INSERT INTO t_vendor (vendor_n, currency, discount) VALUES ('Service', 'EUR', 0);
+-- The vendor that parameters SVen and RVen name (purchase and repair preselect it, with its address and the
+-- warehouse its lines go to, which frmVendor asks of every vendor).
+INSERT INTO t_adresse (name) VALUES ('Service');
+INSERT INTO t_vendor (vendor_n, currency, discount, adre_id, wrhs_id)
+  SELECT 'Service', 'EUR', 0, a.id, w.id FROM t_adresse a, t_warehouse w WHERE a.name = 'Service' AND w.warehouse = 'Main';
 
 -- Rights (Kurz) that blnGetRecht checks: R read, RW read and write, A/Ex/C may use.
 INSERT INTO t_rechte (kurz, gruppe, beschreibung, inaktiv)
