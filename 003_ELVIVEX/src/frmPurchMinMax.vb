@@ -64,7 +64,7 @@ Public Class frmPurchMinMax
         'Vorbelegung Währung
 
         If cboVend.SelectedIndex <> 0 Then
-            cboCurrency.SelectedValue = GetWert("select T_Currency.ID from T_Currency inner join T_Vendor on T_Currency.Currency = T_Vendor.Currency where T_Vendor.ID = " & cboVend.SelectedValue)
+            cboCurrency.SelectedValue = CInt(GetWert("select T_Currency.ID from T_Currency inner join T_Vendor on T_Currency.Currency = T_Vendor.Currency where T_Vendor.ID = " & cboVend.SelectedValue))
         End If
 
         LoadGrid()

@@ -20,7 +20,7 @@ Public Class frmPurchase
             strSQL = "Select * from T_Purch where ID = " & intID
             FillForm(strSQL, Me)
         Else
-            cboVend.SelectedValue = ELVIVEX.GetWert("Select ID from T_Vendor where Vendor_n = (select Value as Vend from T_Parameter where PrgValue = 'SVen')")
+            cboVend.SelectedValue = CInt(ELVIVEX.GetWert("Select ID from T_Vendor where Vendor_n = (select Value as Vend from T_Parameter where PrgValue = 'SVen')"))
             strSQL = "select Currency from T_Vendor where T_Vendor.ID = " & cboVend.SelectedValue
             FillForm(strSQL, Me)
             txtExRate.Text = ELVIVEX.GetWert("select ExRate from T_Currency where Currency = '" & cboCurrency.SelectedValue & "'")

@@ -36,7 +36,7 @@ Partial Public Class frmPurchaseDet
             txtPos.Text = basDataAccess.GetWert("Select max(pos) + 1 as Pos from (select pos from T_Purch_Det where pos is not null and Purch_ID = " & intPurch_ID & " union select 0) as P ")
             ' The combo must already be bound by FillCbos, or this warehouse default from the
             ' order's vendor has no item to select.
-            cboWrhs.SelectedValue = basDataAccess.GetWert("Select T_Vendor.Wrhs_ID from T_Vendor inner join T_Purch on T_Purch.Vend_ID=T_Vendor.ID where T_Purch.ID=" & Me.intPurch_ID)
+            cboWrhs.SelectedValue = CInt(basDataAccess.GetWert("Select T_Vendor.Wrhs_ID from T_Vendor inner join T_Purch on T_Purch.Vend_ID=T_Vendor.ID where T_Purch.ID=" & Me.intPurch_ID))
         End If
         ' Filling the fields can raise txtItem_n.TextChanged. Clearing the flag here means only
         ' later edits count as a change.
@@ -214,7 +214,7 @@ Partial Public Class frmPurchaseDet
         Me.txtDiscount.Text = dblDiscount
         Me.txtCost.Text = basGlobaleFunktionen.mvn(Me.txtCost_Purch.Text) * basGlobaleFunktionen.mvn(Me.txtDiscount.Text)
         ' This replaces any warehouse the user chose with the warehouse of the part's vendor.
-        Me.cboWrhs.SelectedValue = basDataAccess.GetWert("select Wrhs_ID from T_Vendor Inner Join T_Part on (T_Part.Vend_ID = T_Vendor.ID ) where Part_n = '" & Replace(Me.txtItem_n.Text, "'", "''") & "'")
+        Me.cboWrhs.SelectedValue = CInt(basDataAccess.GetWert("select Wrhs_ID from T_Vendor Inner Join T_Part on (T_Part.Vend_ID = T_Vendor.ID ) where Part_n = '" & Replace(Me.txtItem_n.Text, "'", "''") & "'"))
     End Sub
 
     Private Sub txtItem_n_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtItem_n.TextChanged
