@@ -31,10 +31,13 @@ Public Class AppSettingsManager
         Return cs.ConnectionString
     End Function
 
+    ''' <summary>
+    ''' The clients of ELVIVEX.exe.config (under Mono an entry there has no Source but is IsPresent).
+    ''' </summary>
     Public Shared Sub strGetList(ByVal lstIn As ListBox)
         lstIn.Items.Clear()
         For Each cs As System.Configuration.ConnectionStringSettings In System.Configuration.ConfigurationManager.ConnectionStrings
-            If cs.ElementInformation.Source IsNot Nothing Then lstIn.Items.Add(cs.Name)
+            If cs.ElementInformation.Source IsNot Nothing OrElse cs.ElementInformation.IsPresent Then lstIn.Items.Add(cs.Name)
         Next
     End Sub
 End Class
