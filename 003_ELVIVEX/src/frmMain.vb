@@ -245,11 +245,12 @@ Public Class frmMain
     End Sub
 
     Private Sub mnuStammKen10_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuStammKen10.Click
-        ShowStammdaten("Ken10")
+        ' The list's PrgType is Ke10, as frmKunde and the menu text read it.
+        ShowStammdaten("Ke10")
     End Sub
 
     Private Sub mnuStammKen11_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuStammKen11.Click
-        ShowStammdaten("Ken11")
+        ShowStammdaten("Ke11")
     End Sub
 
     Private Sub mnuStammAnre_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuStammAnre.Click

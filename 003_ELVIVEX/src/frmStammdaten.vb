@@ -367,13 +367,13 @@ Public Class frmStammdaten
                     btnLoeschen.Enabled = False
                     btnNeu.Enabled = False
                 End If
-            Case "Ken10"
+            Case "Ken10", "Ke10"
                 If blnGetRecht("Ken10RW") = False Then
                     btnBearbeiten.Enabled = False
                     btnLoeschen.Enabled = False
                     btnNeu.Enabled = False
                 End If
-            Case "Ken11"
+            Case "Ken11", "Ke11"
                 If blnGetRecht("Ken11RW") = False Then
                     btnBearbeiten.Enabled = False
                     btnLoeschen.Enabled = False
