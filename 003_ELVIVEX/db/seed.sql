@@ -3,12 +3,13 @@
 
 -- T_Parameter: every PrgValue the code reads or frmParameter saves (it only updates).
 -- Vers is the program's version (ELVIVEX.vbproj); DBWa is the next maintenance date (a German date).
+-- TOrt (local area code) is needed for dialling: frmParameter saves an empty box as NULL, which dialling cannot take.
 INSERT INTO t_parameter (prgvalue, value) VALUES
   ('Vers', '1.0.0'), ('DBWa', '31.12.2099'), ('Setp', ''),
   ('MwSt', '19'), ('Curr', 'EUR'), ('Wrhs', 'Main'), ('QuoL', '''Main'''), ('InvN', '0'), ('KmPa', '0.30'),
   ('FNam', ''), ('FStr', ''), ('FPlz', ''), ('FOrt', ''), ('FUst', ''), ('FIba', ''), ('FBic', ''), ('StNr', ''),
   ('Deli', ''), ('Invo', ''), ('SVen', 'Service'), ('RVen', 'Service'), ('VOrt', ''), ('XEmp', ''), ('FakX', ''),
-  ('TLan', '+49'), ('TOrt', ''), ('TSLa', ''), ('TSOr', ''),
+  ('TLan', '+49'), ('TOrt', '030'), ('TSLa', ''), ('TSOr', ''),
   ('MSer', 'localhost'), ('MUse', ''), ('MPas', ''), ('LSvr', ''), ('LUsr', ''), ('LPwd', ''), ('LDB', ''),
   ('RPub', 'localhost'), ('RPDB', 'elvivex'), ('RPca', 'ELVIVEX'), ('RDis', 'localhost'),
   ('WRec', ''), ('WSer', ''), ('WAng', ''), ('WSQL', ''), ('WSQp', ''), ('EmLa', ''), ('EmSe', '');
