@@ -152,10 +152,10 @@ Public Class frmTree
 
             AdreNode = CType(trvBaum.GetNodeAt(trvBaum.PointToClient(MousePosition)), AdressNode)
 
-            mnuContext.Show(Me, trvBaum.PointToClient(MousePosition))
             ' Holds the node under the right-click, or Nothing on empty space; Cut and Paste both
-            ' act on it.
+            ' act on it. Set before Show: Mono runs the chosen entry inside Show.
             nodAdreID = AdreNode
+            mnuContext.Show(Me, trvBaum.PointToClient(MousePosition))
         End If
     End Sub
 
