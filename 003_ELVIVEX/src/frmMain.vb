@@ -1,6 +1,6 @@
 ''' <summary>
 ''' The MDI parent: opens the client named DefaultClient in the settings, holds frmStart and the menu of
-''' the forms that no other form opens.
+''' the forms that no other form opens (each entry's Tag names its form or list type).
 ''' </summary>
 Public Class frmMain
 
@@ -77,239 +77,34 @@ Public Class frmMain
         End If
     End Sub
 
-    Private Sub ShowChild(ByVal frm As Form)
-        frm.MdiParent = Me
-        frm.Show()
-    End Sub
-
-    Private Sub ShowStammdaten(ByVal strType As String)
-        Dim Form1 As New frmStammdaten
+    Private Sub mnuChild_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuDuplikate.Click, mnuDokumente.Click, mnuProjekte.Click, mnuStunden.Click, _
+        mnuTime.Click, mnuSysteme.Click, mnuPartsPreisKalk.Click, mnuLoanerPreisKalk.Click, _
+        mnuWarehouse.Click, mnuInventory.Click, mnuCount.Click, mnuScrap.Click, _
+        mnuSlowMover.Click, mnuLoanList.Click, mnuIntransit.Click, mnuSample.Click, _
+        mnuHelpdesk.Click, mnuSO.Click, mnuOrderAck.Click, mnuDeli.Click, _
+        mnuInvoice.Click, mnuCredit.Click, mnuIntrastat.Click, mnuRepair.Click, _
+        mnuOEMRepair.Click, mnuPurchase.Click, mnuPurchMinMax.Click, mnuReceive.Click, _
+        mnuCustoms.Click, mnuStammdatenSelect.Click
+        Dim Form1 As Form = Activator.CreateInstance(sender.Tag)
         Form1.MdiParent = Me
-        Form1.strType = strType
         Form1.Show()
     End Sub
 
-    Private Sub mnuDuplikate_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuDuplikate.Click
-        ShowChild(New frmDuplikateSuchen)
-    End Sub
-
-    Private Sub mnuDokumente_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuDokumente.Click
-        ShowChild(New frmDokumentSuchen)
-    End Sub
-
-    Private Sub mnuProjekte_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuProjekte.Click
-        ShowChild(New frmProjektSuchen)
-    End Sub
-
-    Private Sub mnuStunden_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuStunden.Click
-        ShowChild(New frmStundenSuchen)
-    End Sub
-
-    Private Sub mnuTime_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuTime.Click
-        ShowChild(New frmTimeSuchen)
-    End Sub
-
-    Private Sub mnuSysteme_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuSysteme.Click
-        ShowChild(New frmSystemSuchen)
-    End Sub
-
-    Private Sub mnuPartsPreisKalk_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuPartsPreisKalk.Click
-        ShowChild(New frmPartsPreisKalk)
-    End Sub
-
-    Private Sub mnuLoanerPreisKalk_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuLoanerPreisKalk.Click
-        ShowChild(New frmLoanerPreisKalk)
-    End Sub
-
-    Private Sub mnuWarehouse_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuWarehouse.Click
-        ShowChild(New frmWarehouseSuchen)
-    End Sub
-
-    Private Sub mnuInventory_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuInventory.Click
-        ShowChild(New frmInventoryList)
-    End Sub
-
-    Private Sub mnuCount_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCount.Click
-        ShowChild(New frmCountList)
-    End Sub
-
-    Private Sub mnuScrap_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuScrap.Click
-        ShowChild(New frmScrapJournal)
-    End Sub
-
-    Private Sub mnuSlowMover_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuSlowMover.Click
-        ShowChild(New frmSlowMover)
-    End Sub
-
-    Private Sub mnuLoanList_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuLoanList.Click
-        ShowChild(New frmLoanList)
-    End Sub
-
-    Private Sub mnuIntransit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuIntransit.Click
-        ShowChild(New frmIntransitSuchen)
-    End Sub
-
-    Private Sub mnuSample_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuSample.Click
-        ShowChild(New frmSampleSuchen)
-    End Sub
-
-    Private Sub mnuHelpdesk_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuHelpdesk.Click
-        ShowChild(New frmHelpdesk)
-    End Sub
-
-    Private Sub mnuSO_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuSO.Click
-        ShowChild(New frmSOSuchen)
-    End Sub
-
-    Private Sub mnuOrderAck_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuOrderAck.Click
-        ShowChild(New frmOrderAckSuchen)
-    End Sub
-
-    Private Sub mnuDeli_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuDeli.Click
-        ShowChild(New frmDeliSuchen)
-    End Sub
-
-    Private Sub mnuInvoice_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuInvoice.Click
-        ShowChild(New frmInvoiceSuchen)
-    End Sub
-
-    Private Sub mnuCredit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCredit.Click
-        ShowChild(New frmCreditSuchen)
-    End Sub
-
-    Private Sub mnuIntrastat_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuIntrastat.Click
-        ShowChild(New frmIntrastat)
-    End Sub
-
-    Private Sub mnuRepair_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuRepair.Click
-        ShowChild(New frmRepair)
-    End Sub
-
-    Private Sub mnuOEMRepair_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuOEMRepair.Click
-        ShowChild(New frmOEMRepairList)
-    End Sub
-
-    Private Sub mnuPurchase_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuPurchase.Click
-        ShowChild(New frmPurchaseSuchen)
-    End Sub
-
-    Private Sub mnuPurchMinMax_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuPurchMinMax.Click
-        ShowChild(New frmPurchMinMax)
-    End Sub
-
-    Private Sub mnuReceive_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuReceive.Click
-        ShowChild(New frmReceiveSuchen)
-    End Sub
-
-    Private Sub mnuCustoms_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuCustoms.Click
-        ShowChild(New frmCustomsSuchen)
-    End Sub
-
-    Private Sub mnuStammdatenSelect_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuStammdatenSelect.Click
-        ShowChild(New frmStammdatenSelect)
-    End Sub
-
-    Private Sub mnuArbeitsplatz_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuArbeitsplatz.Click
-        Dim Form1 As New frmArbeitsplatz
+    Private Sub mnuDialog_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuArbeitsplatz.Click, mnuParameter.Click, mnuAbout.Click
+        Dim Form1 As Form = Activator.CreateInstance(sender.Tag)
         Form1.ShowDialog()
     End Sub
 
-    Private Sub mnuParameter_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuParameter.Click
-        Dim Form1 As New frmParameter
-        Form1.ShowDialog()
-    End Sub
-
-    Private Sub mnuAbout_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuAbout.Click
-        Dim Form1 As New frmAbout
-        Form1.ShowDialog()
-    End Sub
-
-    Private Sub mnuStammKen1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuStammKen1.Click
-        ShowStammdaten("Ken1")
-    End Sub
-
-    Private Sub mnuStammKen2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuStammKen2.Click
-        ShowStammdaten("Ken2")
-    End Sub
-
-    Private Sub mnuStammKen3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuStammKen3.Click
-        ShowStammdaten("Ken3")
-    End Sub
-
-    Private Sub mnuStammKen4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuStammKen4.Click
-        ShowStammdaten("Ken4")
-    End Sub
-
-    Private Sub mnuStammKen5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuStammKen5.Click
-        ShowStammdaten("Ken5")
-    End Sub
-
-    Private Sub mnuStammKen10_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuStammKen10.Click
-        ShowStammdaten("Ken10")
-    End Sub
-
-    Private Sub mnuStammKen11_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuStammKen11.Click
-        ShowStammdaten("Ken11")
-    End Sub
-
-    Private Sub mnuStammAnre_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuStammAnre.Click
-        ShowStammdaten("Anre")
-    End Sub
-
-    Private Sub mnuStammKenz_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuStammKenz.Click
-        ShowStammdaten("Kenz")
-    End Sub
-
-    Private Sub mnuStammKenE_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuStammKenE.Click
-        ShowStammdaten("KenE")
-    End Sub
-
-    Private Sub mnuStammMaTy_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuStammMaTy.Click
-        ShowStammdaten("MaTy")
-    End Sub
-
-    Private Sub mnuStammFSta_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuStammFSta.Click
-        ShowStammdaten("FSta")
-    End Sub
-
-    Private Sub mnuStammPArt_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuStammPArt.Click
-        ShowStammdaten("PArt")
-    End Sub
-
-    Private Sub mnuStammPMAr_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuStammPMAr.Click
-        ShowStammdaten("PMAr")
-    End Sub
-
-    Private Sub mnuStammLinks_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuStammLinks.Click
-        ShowStammdaten("Links")
-    End Sub
-
-    Private Sub mnuStammEmailTexte_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuStammEmailTexte.Click
-        ShowStammdaten("EmailTexte")
-    End Sub
-
-    Private Sub mnuStammUser_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuStammUser.Click
-        ShowStammdaten("User")
-    End Sub
-
-    Private Sub mnuStammUsGr_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuStammUsGr.Click
-        ShowStammdaten("UsGr")
-    End Sub
-
-    Private Sub mnuStammMita_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuStammMita.Click
-        ShowStammdaten("Mita")
-    End Sub
-
-    Private Sub mnuStammWrhs_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuStammWrhs.Click
-        ShowStammdaten("Wrhs")
-    End Sub
-
-    Private Sub mnuStammCurrency_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuStammCurrency.Click
-        ShowStammdaten("Currency")
-    End Sub
-
-    Private Sub mnuStammIntrastatCountry_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuStammIntrastatCountry.Click
-        ShowStammdaten("IntrastatCountry")
+    Private Sub mnuStamm_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuStammKen1.Click, mnuStammKen2.Click, mnuStammKen3.Click, mnuStammKen4.Click, _
+        mnuStammKen5.Click, mnuStammKen10.Click, mnuStammKen11.Click, mnuStammAnre.Click, _
+        mnuStammKenz.Click, mnuStammKenE.Click, mnuStammMaTy.Click, mnuStammFSta.Click, _
+        mnuStammPArt.Click, mnuStammPMAr.Click, mnuStammLinks.Click, mnuStammEmailTexte.Click, _
+        mnuStammUser.Click, mnuStammUsGr.Click, mnuStammMita.Click, mnuStammWrhs.Click, _
+        mnuStammCurrency.Click, mnuStammIntrastatCountry.Click
+        Dim Form1 As New frmStammdaten
+        Form1.MdiParent = Me
+        Form1.strType = sender.Tag
+        Form1.Show()
     End Sub
 
     Private Sub mnuImportExcel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuImportExcel.Click
