@@ -91,7 +91,7 @@ Public Class ReportTests
         Dim intMach As Integer = intEinfuegen("T_Machine", "Machine_n, System, Adre_ID", "M-SR1", "SYS 5", intAdre)
         Dim intPart As Integer = intEinfuegen("T_Part", "Part_n, ItemDesc", "CMP-7", "Steuerplatine")
         Dim intOrder As Integer = intEinfuegen("T_Order", "Order_n, Order_Type, Activity, Mach_ID", "SO-4711", "S", "S", intMach)
-        intEinfuegen("T_Order_Det_Work", "Orde_ID, Part_ID, ItemDesc, Problem, Solution", intOrder, intPart, "Platine", "Kein Strom", "Sicherung getauscht")
+        Dim intWork As Integer = intEinfuegen("T_Order_Det_Work", "Orde_ID, Part_ID, ItemDesc, Problem, Solution", intOrder, intPart, "Platine", "Kein Strom", "Sicherung getauscht")
         Dim strPDF As String = IO.Path.Combine(AppSettingsManager.AppPath, "SR_SO-4711_M-SR1.pdf")
         IO.File.Delete(strPDF)
         Dim frm As New frmSO With {.intID = intOrder}
@@ -99,7 +99,7 @@ Public Class ReportTests
         Assert.Equal("", strMeldungen(Sub() frm.btnServiceOrder.PerformClick()))
         frm.Close()
         Assert.StartsWith("%PDF-", IO.File.ReadAllText(strPDF))
-        Assert.Contains("(    Detail: ID=1; Orde_ID=" & intOrder & "; Component=CMP-7; ItemDesc=Platine; SN=; Problem=Kein Strom", IO.File.ReadAllText(strPDF))
+        Assert.Contains("(    Detail: ID=" & intWork & "; Orde_ID=" & intOrder & "; Component=CMP-7; ItemDesc=Platine; SN=; Problem=Kein Strom", IO.File.ReadAllText(strPDF))
     End Sub
 
     <Fact>
