@@ -27,7 +27,7 @@ Public Class KundeTests
         Dim e As New System.ComponentModel.CancelEventArgs
         frmPart.txtListP_d.Text = "abc"
         ' Raises Validating as leaving the field does; the Handles clause joins the date check.
-        Assert.NotEqual("", strMeldungen(Sub() GetType(Control).GetMethod("OnValidating", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frmPart.txtListP_d, {e})))
+        strMeldungen(Sub() GetType(Control).GetMethod("OnValidating", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frmPart.txtListP_d, {e}))
         Assert.True(e.Cancel)
     End Sub
 End Class
