@@ -9,6 +9,8 @@ CREATE FUNCTION isnull(anycompatible, anycompatible) RETURNS anycompatible LANGU
 CREATE FUNCTION isnull(text, text) RETURNS text LANGUAGE sql IMMUTABLE AS 'SELECT coalesce($1, $2)';
 CREATE FUNCTION isnull(text, integer) RETURNS text LANGUAGE sql IMMUTABLE AS 'SELECT coalesce($1, $2::text)';
 CREATE FUNCTION isnull(text, numeric) RETURNS text LANGUAGE sql IMMUTABLE AS 'SELECT coalesce($1, $2::text)';
+-- a number with text as the default: '' counts as 0 (isnull(sum(qty), ''))
+CREATE FUNCTION isnull(numeric, text) RETURNS numeric LANGUAGE sql IMMUTABLE AS $$SELECT coalesce($1, nullif($2, '')::numeric, 0)$$;
 
 -- getdate(): the time of the statement, without time zone (datetime)
 CREATE FUNCTION getdate() RETURNS timestamp LANGUAGE sql STABLE AS 'SELECT statement_timestamp()::timestamp(3)';
