@@ -382,7 +382,7 @@ Module basDataAccess
         End If
         If TypeOf ctlItem Is DateTimePicker Then
             If dasDB.Tables(0).Columns.Contains(Mid(ctlItem.Name, 4)) AndAlso Not TypeOf dasDB.Tables(0).Rows(0).Item(Mid(ctlItem.Name, 4)) Is DBNull Then
-                ctlItem.Text = Format(dasDB.Tables(0).Rows(0).Item(Mid(ctlItem.Name, 4)), "d")
+                CType(ctlItem, DateTimePicker).Value = CDate(Format(dasDB.Tables(0).Rows(0).Item(Mid(ctlItem.Name, 4)), "d"))   ' Mono takes Text only in the picker's own format
             End If
         End If
         If TypeOf ctlItem Is ComboBox Then

@@ -82,7 +82,7 @@ Public Class frmMachineStatus
             FillForm("Select * from T_Machine_UpDown where ID=" & intID, Me)
         Else
             ' A new entry defaults to the current time.
-            txtStatus_d.Text = Now()
+            txtStatus_d.Value = Now()      ' Value: Mono takes Text only in the picker's own format
         End If
 
     End Sub
