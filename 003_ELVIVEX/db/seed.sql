@@ -73,6 +73,9 @@ INSERT INTO t_masterdata (type_id, gshort, glong, zusatz, sort, prgvalue, aktiv)
 INSERT INTO t_textbau_typ (prgtype) VALUES ('ReSe'), ('ReSa'), ('SCTe'), ('QuTe');
 INSERT INTO t_currency (currency, exrate) VALUES ('EUR', 1);
 INSERT INTO t_warehouse (warehouse, description) VALUES ('Main', 'Hauptlager');
+-- The cost ranges of the list-price calculation (strGetCalcFactor reads Range 1-6; its factor list has no New).
+INSERT INTO t_parampricecalc (range, factor, description) VALUES (1, 1, '0,01 - 99,99'), (2, 1, '100 - 499,99'),
+  (3, 1, '500 - 999,99'), (4, 1, '1000 - 2999,99'), (5, 1, '3000 - 4999,99'), (6, 1, 'ab 5000');
 -- The vendor that parameters SVen and RVen name (purchase and repair preselect it).
 INSERT INTO t_vendor (vendor_n, currency, discount) VALUES ('Service', 'EUR', 0);
 
