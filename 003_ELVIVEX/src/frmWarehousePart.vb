@@ -60,7 +60,7 @@ Public Class frmWarehousePart
             FillForm(strSql, Me)
             'Relation-ID auslesen.
             intPartID = CInt(GetWert("SELECT Part_ID FROM T_Warehouse_Part WHERE T_Warehouse_Part.ID = " & intID))
-            cboWarehouse.SelectedValue = GetWert("SELECT Wrhs_ID FROM T_Warehouse_Part WHERE T_Warehouse_Part.ID = " & intID)
+            cboWarehouse.SelectedValue = CInt(GetWert("SELECT Wrhs_ID FROM T_Warehouse_Part WHERE T_Warehouse_Part.ID = " & intID))   ' as the list's ID: Mono matches SelectedValue by type
         End If
         SetBenutzerrechte()
 
