@@ -1257,7 +1257,7 @@ CREATE TABLE t_warehouse_scrap (
     qty                      integer,
     bin                      citext,
     "user"                   citext,
-    datum                    citext,
+    datum                    timestamp(3),
     part_id                  integer
 );
 
