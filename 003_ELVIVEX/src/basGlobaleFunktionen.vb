@@ -390,14 +390,16 @@ Partial Module basGlobaleFunktionen
     ''' deleted completely, with its own children and records, before the parent's dependent rows
     ''' and finally the parent itself.
     ''' </summary>
-    Public Function DeleteAdre(ByVal intID As Integer) As Boolean
+    Public Function DeleteAdre(ByVal intID As Integer, Optional ByVal blnUnteradresse As Boolean = False) As Boolean
         Dim blnReturn As Boolean
         Dim intRef As Integer
-        BeginTransaction()
+        ' The connection holds one transaction: a child address is deleted inside its parent's.
+        If Not blnUnteradresse Then BeginTransaction()
         ' Enfernt alle Child-Adressen
         intRef = GetWert("select ID from T_Adresse where Main_ID = " & intID)
         While intRef <> 0
-            If Not DeleteAdre(intRef) Then
+            If Not DeleteAdre(intRef, True) Then
+                If Not blnUnteradresse Then RollbackTransaction()
                 Exit Function
             End If
             ' The first remaining child is looked up again after each deletion, until the lookup
@@ -412,6 +414,7 @@ Partial Module basGlobaleFunktionen
         blnReturn = blnReturn And ExecuteSQL("Delete from T_Adre_Mast where Adre_ID=" & intID, 30)
         blnReturn = blnReturn And ExecuteSQL("Delete from T_Adre_Log where Adre_ID=" & intID, 30)
         blnReturn = blnReturn And ExecuteSQL("Delete from T_Adresse where ID=" & intID, 30)
+        If blnUnteradresse Then Return blnReturn
         If blnReturn Then
             CommitTransaction()
             Return True
