@@ -50,7 +50,8 @@ Public Class frmNotiz
 
         If frmListe IsNot Nothing Then
             frmListe.FillNotiz()
-            frmListe.grdNotiz.CurrentRowIndex = intListeIndex
+            ' The caller's grid is a Friend field, out of late binding's reach; its Controls find it.
+            frmListe.Controls.Find("grdNotiz", True)(0).CurrentRowIndex = intListeIndex
         End If
         If Me.MdiParent IsNot Nothing Then
             For Each frm As Form In Me.MdiParent.MdiChildren
