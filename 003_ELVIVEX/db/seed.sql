@@ -3,9 +3,10 @@
 
 -- T_Parameter: every PrgValue the code reads or frmParameter saves (it only updates).
 -- Vers is the program's version (ELVIVEX.vbproj); DBWa is the next maintenance date (a German date).
+-- KmPa (mileage rate) is read with CDbl, so it is written as German users type it.
 INSERT INTO t_parameter (prgvalue, value) VALUES
   ('Vers', '1.0.0'), ('DBWa', '31.12.2099'), ('Setp', ''),
-  ('MwSt', '19'), ('Curr', 'EUR'), ('Wrhs', 'Main'), ('QuoL', '''Main'''), ('InvN', '0'), ('KmPa', '0.30'),
+  ('MwSt', '19'), ('Curr', 'EUR'), ('Wrhs', 'Main'), ('QuoL', '''Main'''), ('InvN', '0'), ('KmPa', '0,30'),
   ('FNam', ''), ('FStr', ''), ('FPlz', ''), ('FOrt', ''), ('FUst', ''), ('FIba', ''), ('FBic', ''), ('StNr', ''),
   ('Deli', ''), ('Invo', ''), ('SVen', 'Service'), ('RVen', 'Service'), ('VOrt', ''), ('XEmp', ''), ('FakX', ''),
   ('TLan', '+49'), ('TOrt', ''), ('TSLa', ''), ('TSOr', ''),
@@ -72,6 +73,8 @@ INSERT INTO t_masterdata (type_id, gshort, glong, zusatz, sort, prgvalue, aktiv)
 
 INSERT INTO t_textbau_typ (prgtype) VALUES ('ReSe'), ('ReSa'), ('SCTe'), ('QuTe');
 INSERT INTO t_currency (currency, exrate) VALUES ('EUR', 1);
+-- Expense types (no form keeps them); kmAnzeigen opens the car fields (km times KmPa).
+INSERT INTO t_spesentyp (kmanzeigen, typ) VALUES ('1', 'Kilometergeld'), ('0', 'Hotel'), ('0', 'Verpflegung');
 INSERT INTO t_warehouse (warehouse, description) VALUES ('Main', 'Hauptlager');
 -- The vendor that parameters SVen and RVen name (purchase and repair preselect it).
 INSERT INTO t_vendor (vendor_n, currency, discount) VALUES ('Service', 'EUR', 0);
