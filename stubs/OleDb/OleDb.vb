@@ -114,9 +114,24 @@ Namespace Global.System.Data.OleDb
             Return Run(Function(cmd)
                            Dim n = New Npgsql.NpgsqlDataAdapter(cmd).Fill(ds, strTable)
                            TSql.Spell(strSQL, ds.Tables(strTable))
+                           AlsDatetime(ds.Tables(strTable))
                            Return n
                        End Function)
         End Function
+
+        ' PostgreSQL's time (T_TagesStunden.Von, Bis) comes as SQL Server's datetime did: the time on 1 January 1900.
+        Private Shared Sub AlsDatetime(tbl As DataTable)
+            For Each col As DataColumn In tbl.Columns.Cast(Of DataColumn).Where(Function(c) c.DataType Is GetType(TimeSpan)).ToList()
+                Dim colDatum = tbl.Columns.Add(col.ColumnName & "_", GetType(DateTime))
+                For Each r As DataRow In tbl.Rows
+                    If Not IsDBNull(r(col)) Then r(colDatum) = #1/1/1900#.Add(r(col))
+                Next
+                colDatum.SetOrdinal(col.Ordinal)
+                tbl.Columns.Remove(col)
+                colDatum.ColumnName = col.ColumnName
+                tbl.AcceptChanges()
+            Next
+        End Sub
 
         ' A failed statement inside a transaction undoes only itself, as on SQL Server (PostgreSQL would abort the transaction).
         Private Function Run(work As Func(Of Npgsql.NpgsqlCommand, Integer)) As Integer
