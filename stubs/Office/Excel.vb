@@ -147,7 +147,8 @@ Namespace Stubs.Excel
 
         ''' <summary>
         ''' Reads the top left cell. A two-dimensional array fills the range from its top left; any other value goes
-        ''' into every cell as Excel takes typed input: a leading apostrophe keeps the rest as text, numbers become numbers.
+        ''' into every cell as Excel takes typed input: a leading apostrophe keeps the rest as text, dates become dates
+        ''' (IsNumeric would take 15.12.2026 for 15122026), numbers become numbers.
         ''' </summary>
         Public Property Value As Object
             Get
@@ -167,6 +168,8 @@ Namespace Stubs.Excel
                 End If
                 If TypeOf obj Is String AndAlso Left(obj, 1) = "'" Then
                     obj = Mid(obj, 2)
+                ElseIf TypeOf obj Is String AndAlso Date.TryParseExact(obj, {"d", "G"}, Globalization.CultureInfo.CurrentCulture, Globalization.DateTimeStyles.None, Nothing) Then
+                    obj = CDate(obj)
                 ElseIf TypeOf obj Is String AndAlso IsNumeric(obj) Then
                     obj = CDbl(obj)
                 End If
