@@ -18,6 +18,15 @@ Public Class clsDatagrid
     End Sub
 
     ''' <summary>
+    ''' Mono's DataGrid starts editing the current cell on entering even when a read-only grid has no row to edit,
+    ''' and fails (e.g. frmSpesenProjekt's empty list, its first control); .NET edits nothing there.
+    ''' </summary>
+    Protected Overrides Sub OnEnter(ByVal e As EventArgs)
+        If [ReadOnly] AndAlso VisibleRowCount = 0 Then Exit Sub
+        MyBase.OnEnter(e)
+    End Sub
+
+    ''' <summary>
     ''' Values of column intCol of the selected rows, joined by commas for an SQL IN list, e.g.
     ''' "4,9"; no selected row gives "".
     ''' </summary>
