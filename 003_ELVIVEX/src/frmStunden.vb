@@ -237,11 +237,12 @@ Public Class frmStunden
     End Sub
 
     Private Sub txtVon_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtVon.Validating
-        basGlobaleFunktionen.blnTime(txtVon, e)
+        ' An empty time is left to SaveData (closing validates every field under Mono, and CDbl("") fails).
+        If txtVon.Text <> "" Then basGlobaleFunktionen.blnTime(txtVon, e)
     End Sub
 
     Private Sub txtBis_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtBis.Validating
-        basGlobaleFunktionen.blnTime(txtBis, e)
+        If txtBis.Text <> "" Then basGlobaleFunktionen.blnTime(txtBis, e)
     End Sub
 
     Private Sub btnSpesenNeu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSpesenNeu.Click
