@@ -14,6 +14,8 @@ Public Class frmStundenSuchen
         cboProj.DataSource = GetDataSetC("Select T_Projekt.ID,T_Adresse.Name+' '+T_Projekt.Projekt as Projekt from T_Projekt inner join T_Adresse on T_Projekt.Adre_ID=T_Adresse.ID where T_Projekt.Inaktiv=0 order by T_Adresse.Name").Tables(0)
         cboProj.DisplayMember = "Projekt"
         cboProj.ValueMember = "ID"
+        ' Binding selects the first, empty row (Proj_ID = 0 finds nothing); BindingContextChanged ran before it.
+        cboProj.SelectedIndex = -1
 
         'Standart Date interval for the search function
         txtBis.Text = Format(Now, "d")
