@@ -3,10 +3,11 @@
 
 -- T_Parameter: every PrgValue the code reads or frmParameter saves (it only updates).
 -- Vers is the program's version (ELVIVEX.vbproj); DBWa is the next maintenance date (a German date).
+-- KmPa (mileage rate) is read with CDbl, so it is written as German users type it.
 -- TOrt (local area code) is needed for dialling: frmParameter saves an empty box as NULL, which dialling cannot take.
 INSERT INTO t_parameter (prgvalue, value) VALUES
   ('Vers', '1.0.0'), ('DBWa', '31.12.2099'), ('Setp', ''),
-  ('MwSt', '19'), ('Curr', 'EUR'), ('Wrhs', 'Main'), ('QuoL', '''Main'''), ('InvN', '0'), ('KmPa', '0.30'),
+  ('MwSt', '19'), ('Curr', 'EUR'), ('Wrhs', 'Main'), ('QuoL', '''Main'''), ('InvN', '0'), ('KmPa', '0,30'),
   ('FNam', ''), ('FStr', ''), ('FPlz', ''), ('FOrt', ''), ('FUst', ''), ('FIba', ''), ('FBic', ''), ('StNr', ''),
   ('Deli', ''), ('Invo', ''), ('SVen', 'Service'), ('RVen', 'Service'), ('VOrt', ''), ('XEmp', ''), ('FakX', ''),
   ('TLan', '+49'), ('TOrt', '030'), ('TSLa', ''), ('TSOr', ''),
@@ -73,6 +74,8 @@ INSERT INTO t_masterdata (type_id, gshort, glong, zusatz, sort, prgvalue, aktiv)
 
 INSERT INTO t_textbau_typ (prgtype) VALUES ('ReSe'), ('ReSa'), ('SCTe'), ('QuTe');
 INSERT INTO t_currency (currency, exrate) VALUES ('EUR', 1);
+-- Expense types (no form keeps them); kmAnzeigen opens the car fields (km times KmPa).
+INSERT INTO t_spesentyp (kmanzeigen, typ) VALUES ('1', 'Kilometergeld'), ('0', 'Hotel'), ('0', 'Verpflegung');
 INSERT INTO t_warehouse (warehouse, description) VALUES ('Main', 'Hauptlager');
 -- The cost ranges of the list-price calculation (strGetCalcFactor reads Range 1-6; its factor list has no New).
 INSERT INTO t_parampricecalc (range, factor, description) VALUES (1, 1, '0,01 - 99,99'), (2, 1, '100 - 499,99'),
