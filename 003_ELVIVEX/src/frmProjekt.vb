@@ -554,23 +554,23 @@ Public Class frmProjekt
     ''' Cancel sets only PerF to '00'. All three mark the project inactive as of today and save.
     ''' </summary>
     Private Sub btnWon_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnWon.Click
-        cboPerC.SelectedValue = basDataAccess.GetWert("Select T_Masterdata.ID from T_Masterdata inner join T_Mastertype on T_Masterdata.Type_ID=T_Mastertype.ID where T_MasterType.PrgType='PerC' and T_Masterdata.Sort='99'")
-        cboPerF.SelectedValue = basDataAccess.GetWert("Select T_Masterdata.ID from T_Masterdata inner join T_Mastertype on T_Masterdata.Type_ID=T_Mastertype.ID where T_MasterType.PrgType='PerF' and T_Masterdata.Sort='99'")
+        cboPerC.SelectedValue = CInt(basDataAccess.GetWert("Select T_Masterdata.ID from T_Masterdata inner join T_Mastertype on T_Masterdata.Type_ID=T_Mastertype.ID where T_MasterType.PrgType='PerC' and T_Masterdata.Sort='99'"))
+        cboPerF.SelectedValue = CInt(basDataAccess.GetWert("Select T_Masterdata.ID from T_Masterdata inner join T_Mastertype on T_Masterdata.Type_ID=T_Mastertype.ID where T_MasterType.PrgType='PerF' and T_Masterdata.Sort='99'"))
         chkInaktiv.Checked = True
         txtInaktiv_d.Text = Today
         SaveData()
     End Sub
 
     Private Sub btnLost_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLost.Click
-        cboPerC.SelectedValue = basDataAccess.GetWert("Select T_Masterdata.ID from T_Masterdata inner join T_Mastertype on T_Masterdata.Type_ID=T_Mastertype.ID where T_MasterType.PrgType='PerC' and T_Masterdata.Sort='00'")
-        cboPerF.SelectedValue = basDataAccess.GetWert("Select T_Masterdata.ID from T_Masterdata inner join T_Mastertype on T_Masterdata.Type_ID=T_Mastertype.ID where T_MasterType.PrgType='PerF' and T_Masterdata.Sort='99'")
+        cboPerC.SelectedValue = CInt(basDataAccess.GetWert("Select T_Masterdata.ID from T_Masterdata inner join T_Mastertype on T_Masterdata.Type_ID=T_Mastertype.ID where T_MasterType.PrgType='PerC' and T_Masterdata.Sort='00'"))
+        cboPerF.SelectedValue = CInt(basDataAccess.GetWert("Select T_Masterdata.ID from T_Masterdata inner join T_Mastertype on T_Masterdata.Type_ID=T_Mastertype.ID where T_MasterType.PrgType='PerF' and T_Masterdata.Sort='99'"))
         chkInaktiv.Checked = True
         txtInaktiv_d.Text = Today
         SaveData()
     End Sub
 
     Private Sub btnCancelP_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelP.Click
-        cboPerF.SelectedValue = basDataAccess.GetWert("Select T_Masterdata.ID from T_Masterdata inner join T_Mastertype on T_Masterdata.Type_ID=T_Mastertype.ID where T_MasterType.PrgType='PerF' and T_Masterdata.Sort='00'")
+        cboPerF.SelectedValue = CInt(basDataAccess.GetWert("Select T_Masterdata.ID from T_Masterdata inner join T_Mastertype on T_Masterdata.Type_ID=T_Mastertype.ID where T_MasterType.PrgType='PerF' and T_Masterdata.Sort='00'"))
         chkInaktiv.Checked = True
         txtInaktiv_d.Text = Today
         SaveData()
