@@ -10,6 +10,7 @@ Partial Class frmMain
         Me.mnuVerkauf = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuEinkauf = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuStamm = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuFenster = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuHilfe = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuArbeitsplatz = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuParameter = New System.Windows.Forms.ToolStripMenuItem
@@ -70,7 +71,8 @@ Partial Class frmMain
         Me.mnuAbout = New System.Windows.Forms.ToolStripMenuItem
         Me.MenuStrip1.SuspendLayout()
         Me.SuspendLayout()
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuDatei, Me.mnuAdressen, Me.mnuMaterial, Me.mnuVerkauf, Me.mnuEinkauf, Me.mnuStamm, Me.mnuHilfe})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuDatei, Me.mnuAdressen, Me.mnuMaterial, Me.mnuVerkauf, Me.mnuEinkauf, Me.mnuStamm, Me.mnuFenster, Me.mnuHilfe})
+        Me.MenuStrip1.MdiWindowListItem = Me.mnuFenster
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.mnuDatei.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuArbeitsplatz, Me.mnuParameter, Me.mnuImportExcel, Me.mnuBeenden})
         Me.mnuDatei.Name = "mnuDatei"
@@ -256,6 +258,8 @@ Partial Class frmMain
         Me.mnuStammdatenSelect.Name = "mnuStammdatenSelect"
         Me.mnuStammdatenSelect.Text = "Master data lists"
         Me.mnuStammdatenSelect.Tag = GetType(frmStammdatenSelect)
+        Me.mnuFenster.Name = "mnuFenster"
+        Me.mnuFenster.Text = "&Window"
         Me.mnuHilfe.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuAbout})
         Me.mnuHilfe.Name = "mnuHilfe"
         Me.mnuHilfe.Text = "&?"
@@ -280,6 +284,7 @@ Partial Class frmMain
     Friend WithEvents mnuVerkauf As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuEinkauf As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuStamm As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFenster As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuHilfe As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuArbeitsplatz As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuParameter As System.Windows.Forms.ToolStripMenuItem
