@@ -22,25 +22,6 @@ Public Class FormsTests
         Return CInt(basDataAccess.GetWert("SELECT IDENT_CURRENT('" & strTable & "')"))
     End Function
 
-    ''' <summary>Acts on the modal dialog of type T once it is up (ShowDialog runs the message loop).</summary>
-    Private Shared Sub OnDialog(Of T As Form)(ByVal act As Action(Of T))
-        Dim tmr As New Timer With {.Interval = 50}
-        AddHandler tmr.Tick, Sub()
-                                 For Each frm As Form In Application.OpenForms
-                                     If TypeOf frm Is T AndAlso frm.Visible Then
-                                         tmr.Stop()
-                                         act(CType(frm, T))
-                                         Exit For
-                                     End If
-                                 Next
-                             End Sub
-        tmr.Start()
-    End Sub
-
-    Private Function Child(Of T As Form)() As T
-        Return frmParent.MdiChildren.OfType(Of T)().Last()
-    End Function
-
     <Fact>
     Public Sub Arbeitstag_WeekdayWeekendAndEasterHoliday()
         Assert.True(basGlobaleFunktionen.arbeitstag(#3/27/2024#))    ' Wednesday
@@ -75,7 +56,7 @@ Public Class FormsTests
         frm.Show()
         frm.TabControl1.SelectedTab = frm.TabPage3     ' a button on a hidden tab does not click
         frm.btnTimeNeu.PerformClick()
-        Dim frmS As frmStundenProjekt = Child(Of frmStundenProjekt)()
+        Dim frmS As frmStundenProjekt = Child(Of frmStundenProjekt)(frmParent)
         frmS.txtStunden.Text = "1,5"
         frmS.txtBeschreibung.Text = "Repaired on site"
         frmS.btnSpeichern.PerformClick()
@@ -92,7 +73,7 @@ Public Class FormsTests
         Dim frm As New frmWiedervorlage With {.MdiParent = frmParent}
         frm.Show()
         frm.btnBearbeiten.PerformClick()
-        Dim frmN As frmNotiz = Child(Of frmNotiz)()
+        Dim frmN As frmNotiz = Child(Of frmNotiz)(frmParent)
         frmN.txtNotiz.Text = "called back, offer sent"
         frmN.btnSpeichern.PerformClick()
         Assert.Contains(CType(frm.grdNotiz.DataSource, DataSet).Tables(0).Rows.Cast(Of DataRow)(), Function(r) r("Notiz").ToString = "called back, offer sent")

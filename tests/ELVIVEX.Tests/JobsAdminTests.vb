@@ -18,25 +18,6 @@ Public Class JobsAdminTests
         frmParent.Close()
     End Sub
 
-    ''' <summary>Acts on the modal dialog of type T once it is up (ShowDialog runs the message loop).</summary>
-    Private Shared Sub OnDialog(Of T As Form)(ByVal act As Action(Of T))
-        Dim tmr As New Timer With {.Interval = 50}
-        AddHandler tmr.Tick, Sub()
-                                 For Each frm As Form In Application.OpenForms
-                                     If TypeOf frm Is T AndAlso frm.Visible Then
-                                         tmr.Stop()
-                                         act(CType(frm, T))
-                                         Exit For
-                                     End If
-                                 Next
-                             End Sub
-        tmr.Start()
-    End Sub
-
-    Private Function Child(Of T As Form)() As T
-        Return frmParent.MdiChildren.OfType(Of T)().Last()
-    End Function
-
     Private Shared Function Zeilen(ByVal grd As DataGrid) As IEnumerable(Of DataRow)
         Return CType(grd.DataSource, DataSet).Tables(0).Rows.Cast(Of DataRow)()
     End Function
@@ -56,7 +37,7 @@ Public Class JobsAdminTests
                                           strWartung = d.lblWartung.Text
                                           d.Close()
                                       End Sub)
-            Child(Of frmStart)().lnkMandant.PerformClick()
+            Child(Of frmStart)(frmParent).lnkMandant.PerformClick()
         Finally
             ExecuteMitParametern("update T_Parameter set Value=? where PrgValue='DBWa'", "31.12.2099")
         End Try
@@ -109,7 +90,7 @@ Public Class JobsAdminTests
         Assert.Equal({"Contact of " & strFirma}, nodFirma.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text))
         frm.trvBaum.SelectedNode = nodFirma
         frm.btnBearbeiten.PerformClick()
-        Assert.Equal(intFirma, Child(Of frmKunde)().intID)
+        Assert.Equal(intFirma, Child(Of frmKunde)(frmParent).intID)
     End Sub
 
     <Fact>
@@ -134,7 +115,7 @@ Public Class JobsAdminTests
         frmK.Show()
         frmK.tabKunde.SelectedTab = frmK.pagDokument     ' a button on a hidden tab does not click
         frmK.btnDokuNeu.PerformClick()
-        Dim frmD As frmDokument = Child(Of frmDokument)()
+        Dim frmD As frmDokument = Child(Of frmDokument)(frmParent)
         frmD.txtDokument.Text = "/tmp/" & strText & ".pdf"
         frmD.txtBeschreibung.Text = strText
         frmD.btnSpeichern.PerformClick()
@@ -153,7 +134,7 @@ Public Class JobsAdminTests
         frmK.Show()
         frmK.tabKunde.SelectedTab = frmK.pagAngebot
         frmK.btnAngeBearbeiten.PerformClick()
-        Dim frmF As frmForecast = Child(Of frmForecast)()
+        Dim frmF As frmForecast = Child(Of frmForecast)(frmParent)
         Assert.Equal("Line 3", frmF.txtProjekt.Text)
         frmF.txtUmsatz.Text = "2.500,50"
         frmF.txtZeitpunkt_d.Text = "15.06.2025"
@@ -166,9 +147,9 @@ Public Class JobsAdminTests
     Public Sub Stammdaten_EntryAddedToList10FromTheMenu()
         Dim strEintrag As String = "K10 " & Guid.NewGuid.ToString("N").Substring(0, 8)
         frmParent.mnuStammKen10.PerformClick()
-        Dim frm As frmStammdaten = Child(Of frmStammdaten)()
+        Dim frm As frmStammdaten = Child(Of frmStammdaten)(frmParent)
         frm.btnNeu.PerformClick()
-        Dim frmE As frmStammEingabe = Child(Of frmStammEingabe)()
+        Dim frmE As frmStammEingabe = Child(Of frmStammEingabe)(frmParent)
         frmE.txtEingabe.Text = strEintrag
         Assert.Equal("", strMeldungen(Sub() frmE.btnSpeichern.PerformClick()))
         Assert.Contains(Zeilen(frm.grdStamm), Function(r) r("Description") = strEintrag)
@@ -179,8 +160,8 @@ Public Class JobsAdminTests
     Public Sub UserGruppe_GrantedRightAndItsNewUserAreSaved()
         Dim strGruppe As String = "Group " & Guid.NewGuid.ToString("N").Substring(0, 8)
         frmParent.mnuStammUsGr.PerformClick()
-        Child(Of frmStammdaten)().btnNeu.PerformClick()
-        Dim frmG As frmUserGruppe = Child(Of frmUserGruppe)()
+        Child(Of frmStammdaten)(frmParent).btnNeu.PerformClick()
+        Dim frmG As frmUserGruppe = Child(Of frmUserGruppe)(frmParent)
         frmG.txtName.Text = strGruppe
         frmG.grdRechte.CurrentRowIndex = 0
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frmG.grdRechte, {EventArgs.Empty})
@@ -188,8 +169,8 @@ Public Class JobsAdminTests
         Assert.Equal(CStr(frmG.grdRechte(0, 0)), GetWert("select Rech_ID from T_GruppenRechte where UsGr_ID=" & frmG.intID))
 
         frmParent.mnuStammUser.PerformClick()
-        Child(Of frmStammdaten)().btnNeu.PerformClick()
-        Dim frmU As frmUser = Child(Of frmUser)()
+        Child(Of frmStammdaten)(frmParent).btnNeu.PerformClick()
+        Dim frmU As frmUser = Child(Of frmUser)(frmParent)
         frmU.txtSysname.Text = strGruppe.Replace(" ", "")
         frmU.txtUserShort.Text = "GU"
         frmU.cboUsGr.SelectedValue = frmG.intID
@@ -201,23 +182,23 @@ Public Class JobsAdminTests
     Public Sub CurrencyAndIntrastatCountry_SavedFromTheirLists()
         Dim strCur As String = "C" & Guid.NewGuid.ToString("N").Substring(0, 4)
         frmParent.mnuStammCurrency.PerformClick()
-        Child(Of frmStammdaten)().btnNeu.PerformClick()
-        Dim frmC As frmCurrency = Child(Of frmCurrency)()
+        Child(Of frmStammdaten)(frmParent).btnNeu.PerformClick()
+        Dim frmC As frmCurrency = Child(Of frmCurrency)(frmParent)
         frmC.txtCurrency.Text = strCur
         frmC.txtExRate.Text = "1,25"
         frmC.btnSpeichern.PerformClick()
         Assert.Equal(1.25, CDbl(GetWert("select ExRate from T_Currency where Currency='" & strCur & "'")))
 
         frmParent.mnuStammIntrastatCountry.PerformClick()
-        Dim frmL As frmStammdaten = Child(Of frmStammdaten)()
+        Dim frmL As frmStammdaten = Child(Of frmStammdaten)(frmParent)
         frmL.btnNeu.PerformClick()
-        Dim frmI As frmIntrastatLand = Child(Of frmIntrastatLand)()
+        Dim frmI As frmIntrastatLand = Child(Of frmIntrastatLand)(frmParent)
         frmI.txtCountry.Text = strCur & " land"
         frmI.txtLand.Text = strCur & " Land"
         frmI.txt2Code.Text = "XQ"
         frmI.btnSpeichern.PerformClick()
         frmL.grdStamm.CurrentRowIndex = Zeilen(frmL.grdStamm).ToList().FindIndex(Function(r) r("Country") = strCur & " land")
         frmL.btnBearbeiten.PerformClick()
-        Assert.Equal("XQ", Child(Of frmIntrastatLand)().txt2Code.Text)
+        Assert.Equal("XQ", Child(Of frmIntrastatLand)(frmParent).txt2Code.Text)
     End Sub
 End Class

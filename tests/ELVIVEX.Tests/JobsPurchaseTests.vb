@@ -18,10 +18,6 @@ Public Class JobsPurchaseTests
         frmParent.Close()
     End Sub
 
-    Private Function Child(Of T As Form)() As T
-        Return frmParent.MdiChildren.OfType(Of T)().Last()
-    End Function
-
     ''' <summary>Picks the address named strName in the address dialog (frmEmailSuchen) once it is up.</summary>
     Private Shared Sub AdresseWaehlen(ByVal strName As String)
         Dim tmr As New Timer With {.Interval = 50}
@@ -36,10 +32,6 @@ Public Class JobsPurchaseTests
         tmr.Start()
     End Sub
 
-    Private Shared Function strBericht(ByVal strLayout As String) As String
-        Return IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Reports", strLayout & ".txt"))
-    End Function
-
     <Fact>
     Public Sub Rechnung_BearbeitenBuchenUndAlsXRechnungAusgeben()
         intEinfuegen("T_Adresse", "Name, Strasse, PLZ, Ort", "Stadtwerke Ulm", "Hauptstr. 1", "89073", "Ulm")
@@ -53,14 +45,14 @@ Public Class JobsPurchaseTests
         frmS.txtOrder_n.Text = "A-37"
         frmS.btnSuchen.PerformClick()
         frmS.btnBearbeiten.PerformClick()
-        Dim frm As frmInvoice = Child(Of frmInvoice)()
+        Dim frm As frmInvoice = Child(Of frmInvoice)(frmParent)
         frm.txtLeitwegID.Text = "991-12345-67"
         AdresseWaehlen("Stadtwerke")
         frm.btnInvoiceAddress.PerformClick()
         frm.cboPayment.SelectedValue = "30 Tage netto"
         frm.txtTax.Text = "0,19"
         frm.btnBearbeiten.PerformClick()
-        Dim frmD As frmInvoiceDet = Child(Of frmInvoiceDet)()
+        Dim frmD As frmInvoiceDet = Child(Of frmInvoiceDet)(frmParent)
         frmD.txtQty.Text = "3"
         frmD.btnSpeichern.PerformClick()
         Assert.Equal("Booking successfull - you may close this Order.", strMeldungen(Sub() frm.btnBookInvoice.PerformClick()))
@@ -81,9 +73,9 @@ Public Class JobsPurchaseTests
         frmS.txtOrder_n.Text = "A-38"
         frmS.btnSuchen.PerformClick()
         frmS.btnBearbeiten.PerformClick()
-        Dim frm As frmCredit = Child(Of frmCredit)()
+        Dim frm As frmCredit = Child(Of frmCredit)(frmParent)
         frm.btnBearbeiten.PerformClick()
-        Dim frmD As frmCreditDet = Child(Of frmCreditDet)()
+        Dim frmD As frmCreditDet = Child(Of frmCreditDet)(frmParent)
         frmD.txtPrice.Text = "25"
         frmD.btnSpeichern.PerformClick()
         Assert.Equal("Booking successfull !!!", strMeldungen(Sub() frm.btnBookCredit.PerformClick()))
@@ -132,7 +124,7 @@ Public Class JobsPurchaseTests
         Dim frmS As New frmVendorSuchen With {.MdiParent = frmParent}
         frmS.Show()
         frmS.btnNew.PerformClick()
-        Dim frm As frmVendor = Child(Of frmVendor)()
+        Dim frm As frmVendor = Child(Of frmVendor)(frmParent)
         frm.txtVendor_n.Text = "LEG"
         AdresseWaehlen("Lieferant Essen")
         frm.btnStandort.PerformClick()
@@ -144,7 +136,7 @@ Public Class JobsPurchaseTests
         frmS.btnSuchen.PerformClick()
         Assert.Equal("Treffer: 1", frmS.lblTreffer.Text)
         frmS.btnBearbeiten.PerformClick()
-        Dim frmW As frmVendor = Child(Of frmVendor)()
+        Dim frmW As frmVendor = Child(Of frmVendor)(frmParent)
         Assert.Equal("Lieferant Essen GmbH" & vbCrLf & "Essen", frmW.txtAdre.Text)
         Assert.Equal("EUR|0,9000|Main", String.Join("|", frmW.cboCurrency.Text, frmW.txtDiscount.Text, frmW.cboWrhs.Text))
     End Sub
@@ -155,12 +147,12 @@ Public Class JobsPurchaseTests
         Dim frmS As New frmPurchaseSuchen With {.MdiParent = frmParent}
         frmS.Show()
         Assert.Equal("", strMeldungen(Sub() frmS.btnNeuPart.PerformClick()))
-        Dim frm As frmPurchase = Child(Of frmPurchase)()
+        Dim frm As frmPurchase = Child(Of frmPurchase)(frmParent)
         Assert.Equal("Service", frm.cboVend.Text)
         frm.cboPurch_type.Text = "PST"
         frm.txtPurch_n.Text = "PO-42"
         frm.btnNeu.PerformClick()
-        Dim frmD As frmPurchaseDet = Child(Of frmPurchaseDet)()
+        Dim frmD As frmPurchaseDet = Child(Of frmPurchaseDet)(frmParent)
         frmD.txtItem_n.Text = "PU-1"
         frmD.txtQty.Text = "4"
         frmD.txtCost_Purch.Text = "12,5"
@@ -184,14 +176,14 @@ Public Class JobsPurchaseTests
         frm.Show()
         frm.cboVend.SelectedValue = intVend
         frm.btnBearbeiten.PerformClick()
-        Dim frmD As frmPurchMinMaxDet = Child(Of frmPurchMinMaxDet)()
+        Dim frmD As frmPurchMinMaxDet = Child(Of frmPurchMinMaxDet)(frmParent)
         frmD.txtQty.Text = "4"
         frmD.btnSpeichern.PerformClick()
         frm.btnSelectAll.PerformClick()
         frm.txtPurch_n.Text = "PO-43"
         Assert.Equal("", strMeldungen(Sub() frm.btnPurchase.PerformClick()))
         Assert.Equal("EUR|" & intVend, basDataAccess.GetWert("select Currency || '|' || Vend_ID from T_Purch where Purch_n='PO-43'"))
-        Assert.Equal("MM-1|4|0.8000", basDataAccess.GetWert("select Item_n || '|' || Qty || '|' || Discount from T_Purch_Det where Purch_ID=" & Child(Of frmPurchase)().intID))
+        Assert.Equal("MM-1|4|0.8000", basDataAccess.GetWert("select Item_n || '|' || Qty || '|' || Discount from T_Purch_Det where Purch_ID=" & Child(Of frmPurchase)(frmParent).intID))
     End Sub
 
     <Fact>
@@ -204,17 +196,17 @@ Public Class JobsPurchaseTests
         Dim frmP As New frmPurchase With {.MdiParent = frmParent, .intID = intPurch, .strType = "PST"}
         frmP.Show()
         frmP.btnReceive.PerformClick()
-        Dim frm As frmReceiven = Child(Of frmReceiven)()
+        Dim frm As frmReceiven = Child(Of frmReceiven)(frmParent)
         frm.cboType.SelectedIndex = 0
         frm.cboPurch_n.SelectedValue = intPurch
         frm.btnBearbeiten.PerformClick()
-        Dim frmD As frmReceiveDet = Child(Of frmReceiveDet)()
+        Dim frmD As frmReceiveDet = Child(Of frmReceiveDet)(frmParent)
         frmD.txtQty_Rec.Text = "4"
         frmD.btnSpeichern.PerformClick()
         frm.txtInvoice_n.Text = "INV-44"
         Assert.Equal("", strMeldungen(Sub() frm.btnReceive.PerformClick()))
         Assert.Equal(6, CDbl(basDataAccess.GetWert("select Qty from T_Warehouse_Part where Part_ID=" & intPart)))
-        Dim frmN As frmReceiveNote = Child(Of frmReceiveNote)()
+        Dim frmN As frmReceiveNote = Child(Of frmReceiveNote)(frmParent)
         Assert.Equal("RC-1|4|A1|INV-44", basDataAccess.GetWert("select Part_n || '|' || Qty || '|' || Bin || '|' || Invoice_n from T_Rec_Det d join T_Rec r on r.ID=d.Rec_ID where r.ID=" & frmN.intID))
     End Sub
 
@@ -228,7 +220,7 @@ Public Class JobsPurchaseTests
         frmS.txtPurch_n.Text = "PO-45"
         frmS.btnSuchen.PerformClick()
         frmS.btnBearbeiten.PerformClick()
-        Dim frm As frmCustom = Child(Of frmCustom)()
+        Dim frm As frmCustom = Child(Of frmCustom)(frmParent)
         Assert.Equal("CU-1", frm.txtItem_n.Text)
         frm.txtCustoms_n.Text = "ZOLL-45"
         frm.txtCustoms_ProfInvVal.Text = "123,45"

@@ -17,24 +17,8 @@ Public Class JobsSalesTests
         frmParent.Close()
     End Sub
 
-    Private Function Child(Of T As Form)() As T
-        Return frmParent.MdiChildren.OfType(Of T)().Last()
-    End Function
-
     Private Shared Sub Karte(ByVal pag As TabPage)
         CType(pag.Parent, TabControl).SelectedTab = pag      ' a button on a hidden tab does not click
-    End Sub
-
-    ''' <summary>Acts on the modal dialog of type T once it is up.</summary>
-    Private Shared Sub OnDialog(Of T As Form)(ByVal act As Action(Of T))
-        Dim tmr As New Timer With {.Interval = 50}
-        AddHandler tmr.Tick, Sub()
-                                 Dim frm As T = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Visible)
-                                 If frm Is Nothing Then Exit Sub
-                                 tmr.Stop()
-                                 act(frm)
-                             End Sub
-        tmr.Start()
     End Sub
 
     ''' <summary>Types into a field and leaves it: Validating and Validated run as the Handles clauses join them.</summary>
@@ -111,7 +95,7 @@ Public Class JobsSalesTests
         frm.Show()
         Karte(frm.pagNotiz)
         frm.btnNotizNeu.PerformClick()
-        Dim frmN As frmNotiz = Child(Of frmNotiz)()
+        Dim frmN As frmNotiz = Child(Of frmNotiz)(frmParent)
         frmN.txtNotiz.Text = "Angebot nachfassen"
         frmN.btnSpeichern.PerformClick()
         Assert.Contains(tblZeilen(frm.grdNotiz), Function(r) r("Notiz").ToString = "Angebot nachfassen")
@@ -126,7 +110,7 @@ Public Class JobsSalesTests
         frmK.Show()
         Karte(frmK.pagProjekt)
         frmK.btnProjektNeu.PerformClick()
-        Dim frm As frmProjekt = Child(Of frmProjekt)()
+        Dim frm As frmProjekt = Child(Of frmProjekt)(frmParent)
         frm.txtProjekt.Text = strProjekt
         frm.txtFestpreis.Text = "1234,5"
         frm.txtEO_d.Text = "01.03.2024"
@@ -148,7 +132,7 @@ Public Class JobsSalesTests
         frmS.btnSuchen.PerformClick()
         Assert.Equal({"Projektkunde AG 1234,5"}, tblZeilen(frmS.grdProjekt).Select(Function(r) r("Customer") & " " & CDbl(r("Budget"))))
         frmS.btnBearbeiten.PerformClick()
-        Dim frmWieder As frmProjekt = Child(Of frmProjekt)()
+        Dim frmWieder As frmProjekt = Child(Of frmProjekt)(frmParent)
         Assert.Equal(strProjekt & " 01.03.2024 Projektkunde AG", frmWieder.txtProjekt.Text & " " & frmWieder.txtEO_d.Text & " " & frmWieder.btnKunde.Text)
     End Sub
 
@@ -192,7 +176,7 @@ Public Class JobsSalesTests
         Dim frmStd As New frmStundenProjekt With {.MdiParent = frmParent, .intID = intStd}
         frmStd.Show()
         frmStd.btnSpesen.PerformClick()
-        Dim frm As frmSpesenProjekt = Child(Of frmSpesenProjekt)()
+        Dim frm As frmSpesenProjekt = Child(Of frmSpesenProjekt)(frmParent)
         Assert.Equal("P-Reise " & Format(Today, "dd.MM.yyyy"), frm.txtProjekt.Text & " " & frm.txtTag.Text)
         OnDialog(Of frmSpesen)(Sub(d)
                                    d.cboSpTy.SelectedIndex = d.cboSpTy.FindStringExact("Kilometergeld")
@@ -219,7 +203,7 @@ Public Class JobsSalesTests
         frm.txtFrom.Text = "25.03.2024"
         frm.txtTo.Text = "05.04.2024"
         frm.btnNew.PerformClick()
-        Dim frmN As frmStundenProjekt = Child(Of frmStundenProjekt)()
+        Dim frmN As frmStundenProjekt = Child(Of frmStundenProjekt)(frmParent)
         frmN.cboType.SelectedItem = "Other"
         frmN.cboProj.SelectedIndex = frmN.cboProj.FindStringExact("Intern")
         frmN.txtTag.Value = #3/28/2024#

@@ -18,20 +18,6 @@ Public Class JobsServiceTests
         frmParent.Close()
     End Sub
 
-    ''' <summary>Acts on the modal dialog of type T once it is up.</summary>
-    Private Shared Sub OnDialog(Of T As Form)(ByVal act As Action(Of T))
-        Dim tmr As New Timer With {.Interval = 50}
-        AddHandler tmr.Tick, Sub()
-                                 Dim frm As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
-                                 If frm IsNot Nothing Then tmr.Stop() : act(frm)
-                             End Sub
-        tmr.Start()
-    End Sub
-
-    Private Function Child(Of T As Form)() As T
-        Return frmParent.MdiChildren.OfType(Of T)().Last()
-    End Function
-
     Private Shared Function Zeilen(ByVal grd As DataGrid) As List(Of DataRow)
         Return CType(grd.DataSource, DataSet).Tables(0).Rows.Cast(Of DataRow)().ToList()
     End Function
@@ -43,10 +29,6 @@ Public Class JobsServiceTests
         End While
     End Sub
 
-    Private Shared Function strBericht(ByVal strLayout As String) As String
-        Return IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Reports", strLayout & ".txt"))
-    End Function
-
     <Fact>
     Public Sub Maschine_NeuMitStatusUndWiederGeoeffnet()
         Dim intAdre As Integer = intEinfuegen("T_Adresse", "Name, Ort", "Standort GmbH", "Bonn")
@@ -54,7 +36,7 @@ Public Class JobsServiceTests
         Dim frmS As New frmMaschineSuchen With {.MdiParent = frmParent}
         frmS.Show()
         frmS.btnNeu.PerformClick()
-        Dim frm As frmMaschine = Child(Of frmMaschine)()
+        Dim frm As frmMaschine = Child(Of frmMaschine)(frmParent)
         frm.txtMachine_n.Text = "M-4719"
         frm.cboLand.SelectedValue = intLand
         frm.txtTax.Text = "0,19"
@@ -72,7 +54,7 @@ Public Class JobsServiceTests
         frmS.txtMachine_n.Text = "M-4719"
         frmS.btnSuchen.PerformClick()
         frmS.btnBearbeiten.PerformClick()
-        Dim frm2 As frmMaschine = Child(Of frmMaschine)()
+        Dim frm2 As frmMaschine = Child(Of frmMaschine)(frmParent)
         Assert.Equal("Deutschland", frm2.cboLand.Text)
         Assert.Equal("running", CStr(Zeilen(frm2.grdUpDown)(0)("SysStatus")))
     End Sub
@@ -83,7 +65,7 @@ Public Class JobsServiceTests
         Dim frmS As New frmSystemSuchen With {.MdiParent = frmParent}
         frmS.Show()
         frmS.btnNeu.PerformClick()
-        Dim frm As frmSystem = Child(Of frmSystem)()
+        Dim frm As frmSystem = Child(Of frmSystem)(frmParent)
         frm.txtSystem.Text = "SYS-20"
         OnDialog(Of frmSystemPriceList)(Sub(d)
                                             d.intPartID = intPart
@@ -109,7 +91,7 @@ Public Class JobsServiceTests
         Assert.Equal("", strMeldungen(Sub() frmS.btnSuchen.PerformClick()))
         Assert.Equal({"7", "0"}, Zeilen(frmS.grdListe).Select(Function(r) CStr(r("OnStock"))))
         frmS.btnBearbeiten.PerformClick()
-        Dim frm As frmPart = Child(Of frmPart)()
+        Dim frm As frmPart = Child(Of frmPart)(frmParent)
         frm.txtItemDesc.Text = "Pumpe neu"
         Zeige(frm.btnSpeichern)
         Assert.Equal("", strMeldungen(Sub() frm.btnSpeichern.PerformClick()))
@@ -136,11 +118,11 @@ Public Class JobsServiceTests
         Dim frm As New frmPartsPreisKalk With {.MdiParent = frmParent}
         frm.Show()
         frm.btnFactor.PerformClick()
-        Dim frmF As frmStammdaten = Child(Of frmStammdaten)()
+        Dim frmF As frmStammdaten = Child(Of frmStammdaten)(frmParent)
         Assert.Equal(6, Zeilen(frmF.grdStamm).Count)
         frmF.grdStamm.CurrentRowIndex = 1                       ' 100 - 499,99
         frmF.btnBearbeiten.PerformClick()
-        Dim frmK As frmPartsPreisKalkFaktor = Child(Of frmPartsPreisKalkFaktor)()
+        Dim frmK As frmPartsPreisKalkFaktor = Child(Of frmPartsPreisKalkFaktor)(frmParent)
         frmK.txtFactor.Text = "1,8"
         frmK.btnSpeichern.PerformClick()
         frm.Alle.PerformClick()
@@ -168,13 +150,13 @@ Public Class JobsServiceTests
         frmS.txtPart_n.Text = "WH-24"
         frmS.btnSuchen.PerformClick()
         frmS.btnScrap.PerformClick()
-        Dim frm As frmWarehouseScrap = Child(Of frmWarehouseScrap)()
+        Dim frm As frmWarehouseScrap = Child(Of frmWarehouseScrap)(frmParent)
         frm.txtScrap.Text = "3"
         frm.btnSpeichern.PerformClick()
         Assert.Equal(7, CInt(Zeilen(frmS.grdDokument).Single()("Qty")))
         Assert.Equal("3 A-1 Main", basDataAccess.GetWert("select Qty || ' ' || Bin || ' ' || Warehs from T_Warehouse_Scrap where Part_n='WH-24'"))
         frmS.btnBearbeiten.PerformClick()
-        Dim frmP As frmWarehousePart = Child(Of frmWarehousePart)()
+        Dim frmP As frmWarehousePart = Child(Of frmWarehousePart)(frmParent)
         Assert.Equal("Main", frmP.cboWarehouse.Text)
         frmP.btnSpeichern.PerformClick()
         Assert.Equal("1", basDataAccess.GetWert("select Wrhs_ID from T_Warehouse_Part where ID=" & intWP))

@@ -18,30 +18,6 @@ Public Class JobsStockTests
         strMeldungen(Sub() frmHaupt.Close())
     End Sub
 
-    ' The text the report stand-in kept for a layout.
-    Private Shared Function strBericht(ByVal strLayout As String) As String
-        Return IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Reports", strLayout & ".txt"))
-    End Function
-
-    Private Function Child(Of T As Form)() As T
-        Return frmHaupt.MdiChildren.OfType(Of T)().Last()
-    End Function
-
-    ''' <summary>Acts on the modal dialog of type T once it is up (ShowDialog runs the message loop).</summary>
-    Private Shared Sub OnDialog(Of T As Form)(ByVal act As Action(Of T))
-        Dim tmr As New Timer With {.Interval = 50}
-        AddHandler tmr.Tick, Sub()
-                                 For Each frm As Form In Application.OpenForms
-                                     If TypeOf frm Is T AndAlso frm.Visible Then
-                                         tmr.Stop()
-                                         act(CType(frm, T))
-                                         Exit For
-                                     End If
-                                 Next
-                             End Sub
-        tmr.Start()
-    End Sub
-
     <Fact>
     Public Sub Umlagerung_BuchtBestandUmUndSchreibtLieferschein()
         Dim intPart As Integer = intEinfuegen("T_Part", "Part_n, ItemDesc", "UL-1", "Umlagerteil")
@@ -49,13 +25,13 @@ Public Class JobsStockTests
         Dim intNord As Integer = intEinfuegen("T_Warehouse", "Warehouse, Description", "Nord", "Lager Nord")
         intEinfuegen("T_Warehouse_Part", "Part_ID, Wrhs_ID, Bin, Qty", intPart, intMain, "A1", 10)
         frmHaupt.mnuIntransit.PerformClick()
-        Dim frmS As frmIntransitSuchen = Child(Of frmIntransitSuchen)()
+        Dim frmS As frmIntransitSuchen = Child(Of frmIntransitSuchen)(frmHaupt)
         frmS.btnNeu.PerformClick()
-        Dim frmI As frmIntransit = Child(Of frmIntransit)()
+        Dim frmI As frmIntransit = Child(Of frmIntransit)(frmHaupt)
         frmI.txtIntra_n.Text = "UL-100"
         frmI.cboWrto.SelectedValue = intNord
         frmI.btnNeu.PerformClick()
-        Dim frmD As frmIntransitDet = Child(Of frmIntransitDet)()
+        Dim frmD As frmIntransitDet = Child(Of frmIntransitDet)(frmHaupt)
         OnDialog(Of frmPartSuchenklein)(Sub(d)
                                              d.txtPart_n.Text = "UL-1"
                                              d.btnSuchen.PerformClick()
@@ -73,7 +49,7 @@ Public Class JobsStockTests
         frmS.btnSuchen.PerformClick()
         Assert.Contains(CType(frmS.grdListe.DataSource, DataSet).Tables(0).Rows.Cast(Of DataRow)(), Function(r) r("Intra_n").ToString = "UL-100" And r("WarehsTo").ToString = "Nord")
         frmS.btnBearbeiten.PerformClick()
-        Dim tblZeilen As DataTable = CType(Child(Of frmIntransit)().grdListe.DataSource, DataSet).Tables(0)
+        Dim tblZeilen As DataTable = CType(Child(Of frmIntransit)(frmHaupt).grdListe.DataSource, DataSet).Tables(0)
         Assert.Equal({"UL-1", "0", "3"}, {tblZeilen.Rows(0)("Part_n"), CStr(tblZeilen.Rows(0)("QtyShip")), CStr(tblZeilen.Rows(0)("QtyShipTot"))})
     End Sub
 
@@ -82,10 +58,10 @@ Public Class JobsStockTests
         intEinfuegen("T_Adresse", "Name, Inaktiv", "Musterkunde", 0)
         frmHaupt.mnuSample.PerformClick()
         Application.DoEvents()
-        Dim frmS As frmSampleSuchen = Child(Of frmSampleSuchen)()
+        Dim frmS As frmSampleSuchen = Child(Of frmSampleSuchen)(frmHaupt)
         frmS.btnNeu.PerformClick()
         Application.DoEvents()
-        Dim frmM As frmSample = Child(Of frmSample)()
+        Dim frmM As frmSample = Child(Of frmSample)(frmHaupt)
         OnDialog(Of frmEmailSuchen)(Sub(d)
                                         d.txtKunde.Text = "Musterkunde"
                                         d.btnSuchen.PerformClick()
@@ -112,10 +88,10 @@ Public Class JobsStockTests
     <Fact>
     Public Sub Leihgeraet_NeuGespeichertWiedergeoeffnetUndEtikettGedruckt()
         intEinfuegen("T_Part", "Part_n, ItemDesc", "LG-7", "Leihmonitor")
-        Child(Of frmStart)().InkLoans.PerformClick()
-        Dim frmS As frmLoanSuchen = Child(Of frmLoanSuchen)()
+        Child(Of frmStart)(frmHaupt).InkLoans.PerformClick()
+        Dim frmS As frmLoanSuchen = Child(Of frmLoanSuchen)(frmHaupt)
         frmS.btnNew.PerformClick()
-        Dim frmL As frmLoan = Child(Of frmLoan)()
+        Dim frmL As frmLoan = Child(Of frmLoan)(frmHaupt)
         OnDialog(Of frmPartNo)(Sub(d)
                                    d.txtPart_n.Text = "L-700"
                                    d.btnOK.PerformClick()
@@ -134,7 +110,7 @@ Public Class JobsStockTests
         frmS.txtLoan_n.Text = "L-700"
         frmS.btnSuchen.PerformClick()
         frmS.btnBearbeiten.PerformClick()
-        Dim frmW As frmLoan = Child(Of frmLoan)()
+        Dim frmW As frmLoan = Child(Of frmLoan)(frmHaupt)
         Assert.Equal("LG-7", frmW.txtPart_n.Text)
         Assert.Equal("Leihmonitor", frmW.txtItemDesc.Text)
         Assert.Equal("", strMeldungen(Sub() frmW.btnPrintLabel.PerformClick()))
@@ -145,12 +121,12 @@ Public Class JobsStockTests
         intEinfuegen("T_Adresse", "Name, Inaktiv", "Angebotskunde AG", 0)
         intEinfuegen("T_Part", "Part_n, ItemDesc", "AG-0", "frmQuoteDet refuses part ID 1")
         intEinfuegen("T_Part", "Part_n, ItemDesc, ListPrice", "AG-1", "Angebotsteil", 40)
-        Child(Of frmStart)().InkQuote.PerformClick()
+        Child(Of frmStart)(frmHaupt).InkQuote.PerformClick()
         Application.DoEvents()
-        Dim frmS As frmQuoteSuchen = Child(Of frmQuoteSuchen)()
+        Dim frmS As frmQuoteSuchen = Child(Of frmQuoteSuchen)(frmHaupt)
         frmS.btnNeu.PerformClick()
         Application.DoEvents()
-        Dim frmQ As frmQuote = Child(Of frmQuote)()
+        Dim frmQ As frmQuote = Child(Of frmQuote)(frmHaupt)
         Dim strNr As String = frmQ.txtQUOTE_n.Text
         frmQ.cboOrder_type.SelectedValue = "P"
         OnDialog(Of frmEmailSuchen)(Sub(d)
@@ -172,7 +148,7 @@ Public Class JobsStockTests
         Assert.Contains("Lieferung frei Haus", frmQ.txtPrint_Rem.Text)
         frmQ.TabControl1.SelectedTab = frmQ.TabPage2
         Assert.Equal("", strMeldungen(Sub() frmQ.btnQuoNeu.PerformClick()))
-        Dim frmD As frmQuoteDet = Child(Of frmQuoteDet)()
+        Dim frmD As frmQuoteDet = Child(Of frmQuoteDet)(frmHaupt)
         OnDialog(Of frmPartSuchenklein)(Sub(d)
                                              d.txtPart_n.Text = "AG-1"
                                              d.btnSuchen.PerformClick()
@@ -186,7 +162,7 @@ Public Class JobsStockTests
         frmS.btnSuchen.PerformClick()
         frmS.btnBearbeiten.PerformClick()
         Application.DoEvents()
-        Dim frmP As frmQuoteSales = Child(Of frmQuoteSales)()
+        Dim frmP As frmQuoteSales = Child(Of frmQuoteSales)(frmHaupt)
         Assert.Equal("", strMeldungen(Sub() frmP.btnPrintSalesQuote.PerformClick()))
         Dim strWord As String = IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Word.log"))
         Assert.Contains("TypeText P" & strNr & "P", strWord)
@@ -198,7 +174,7 @@ Public Class JobsStockTests
         Dim intMach As Integer = intEinfuegen("T_Machine", "Machine_n, Adre_ID, Discount", "HD-100", intAdre, 1)
         frmHaupt.mnuHelpdesk.PerformClick()
         Application.DoEvents()
-        Dim frmH As frmHelpdesk = Child(Of frmHelpdesk)()
+        Dim frmH As frmHelpdesk = Child(Of frmHelpdesk)(frmHaupt)
         Dim strNr As String = frmH.txtOrder_n.Text
         frmH.cboOrder_type.SelectedValue = "H"
         OnDialog(Of frmMaschineSuchenklein)(Sub(d)
@@ -219,15 +195,15 @@ Public Class JobsStockTests
         Dim intPart As Integer = intEinfuegen("T_Part", "Part_n, ItemDesc", "TS-P", "Pumpe")
         Dim intOrder As Integer = intEinfuegen("T_Order", "Order_n, Order_type, Mach_ID", "W-TS1", "W", intMach)
         intEinfuegen("T_Order_Det_Work", "Orde_ID, Part_ID, Problem, Solution, SN", intOrder, intPart, "Druckverlust", "Dichtung getauscht", "SN-TS")
-        Child(Of frmStart)().lnkSearch.PerformClick()
-        Dim frmS As frmWOSuchen = Child(Of frmWOSuchen)()
+        Child(Of frmStart)(frmHaupt).lnkSearch.PerformClick()
+        Dim frmS As frmWOSuchen = Child(Of frmWOSuchen)(frmHaupt)
         frmS.txtSolution.Text = "dichtung"
         frmS.btnSuchen.PerformClick()
         Dim tbl As DataTable = CType(frmS.grdListe.DataSource, DataTable)
         Assert.Equal({"W-TS1"}, tbl.Rows.Cast(Of DataRow)().Select(Function(r) r("OrderNo").ToString).ToArray())
         frmS.grdListe.Rows(0).Selected = True
         frmS.btnBearbeiten.PerformClick()
-        Assert.Equal(intOrder, Child(Of frmOrder)().intID)
+        Assert.Equal(intOrder, Child(Of frmOrder)(frmHaupt).intID)
     End Sub
     <Fact>
     Public Sub Auftragsbestaetigung_AusAuftragGesuchtUndGedruckt()
@@ -241,11 +217,11 @@ Public Class JobsStockTests
         Application.DoEvents()
         Assert.Equal("Do you really want to create a new Order Acknowledgement ?", strMeldungen(Sub() frmO.btnAck.PerformClick(), DialogResult.Yes))
         frmHaupt.mnuOrderAck.PerformClick()
-        Dim frmS As frmOrderAckSuchen = Child(Of frmOrderAckSuchen)()
+        Dim frmS As frmOrderAckSuchen = Child(Of frmOrderAckSuchen)(frmHaupt)
         frmS.txtOrder_n.Text = "A-AB1"
         frmS.btnSuchen.PerformClick()
         frmS.btnBearbeiten.PerformClick()
-        Dim frmA As frmOrderAck = Child(Of frmOrderAck)()
+        Dim frmA As frmOrderAck = Child(Of frmOrderAck)(frmHaupt)
         frmA.txtContact.Text = "Herr Kauf"
         Assert.Equal("Do you want to print the comments with the articles?", strMeldungen(Sub() frmA.btnDelNote.PerformClick(), DialogResult.No))
         Dim strText As String = strBericht("Acknowledgment")

@@ -1,11 +1,6 @@
 Imports ELVIVEX
 
 Public Class ReportTests
-    ' The text the report stand-in kept for a layout.
-    Private Shared Function strBericht(ByVal strLayout As String) As String
-        Return IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Reports", strLayout & ".txt"))
-    End Function
-
     <Fact>
     Public Sub Rechnung_DrucktKopfUndZeilen()
         OpenDB()

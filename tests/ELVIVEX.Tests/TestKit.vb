@@ -31,6 +31,26 @@ Module TestKit
         Return String.Join("|", lstTexte)
     End Function
 
+    ''' <summary>Acts on the modal dialog of type T once it is up (ShowDialog runs the message loop).</summary>
+    Sub OnDialog(Of T As Form)(ByVal act As Action(Of T))
+        Dim tmr As New Timer With {.Interval = 50}
+        AddHandler tmr.Tick, Sub()
+                                 Dim frm As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
+                                 If frm IsNot Nothing Then tmr.Stop() : act(frm)
+                             End Sub
+        tmr.Start()
+    End Sub
+
+    ''' <summary>The newest MDI child of type T that the job opened.</summary>
+    Function Child(Of T As Form)(ByVal frmParent As Form) As T
+        Return frmParent.MdiChildren.OfType(Of T)().Last()
+    End Function
+
+    ''' <summary>The text the report stand-in kept for a layout.</summary>
+    Function strBericht(ByVal strLayout As String) As String
+        Return IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Reports", strLayout & ".txt"))
+    End Function
+
     Function OleDbType(ByVal strName As String) As Type
         Return GetType(basDataAccess).Assembly.GetType("System.Data.OleDb." & strName)
     End Function
