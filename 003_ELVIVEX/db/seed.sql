@@ -3,12 +3,14 @@
 
 -- T_Parameter: every PrgValue the code reads or frmParameter saves (it only updates).
 -- Vers is the program's version (ELVIVEX.vbproj); DBWa is the next maintenance date (a German date).
+-- KmPa (mileage rate) is read with CDbl, so it is written as German users type it.
+-- TOrt (local area code) is needed for dialling: frmParameter saves an empty box as NULL, which dialling cannot take.
 INSERT INTO t_parameter (prgvalue, value) VALUES
   ('Vers', '1.0.0'), ('DBWa', '31.12.2099'), ('Setp', ''),
-  ('MwSt', '19'), ('Curr', 'EUR'), ('Wrhs', 'Main'), ('QuoL', '''Main'''), ('InvN', '0'), ('KmPa', '0.30'),
+  ('MwSt', '19'), ('Curr', 'EUR'), ('Wrhs', 'Main'), ('QuoL', '''Main'''), ('InvN', '0'), ('KmPa', '0,30'),
   ('FNam', ''), ('FStr', ''), ('FPlz', ''), ('FOrt', ''), ('FUst', ''), ('FIba', ''), ('FBic', ''), ('StNr', ''),
   ('Deli', ''), ('Invo', ''), ('SVen', 'Service'), ('RVen', 'Service'), ('VOrt', ''), ('XEmp', ''), ('FakX', ''),
-  ('TLan', '+49'), ('TOrt', ''), ('TSLa', ''), ('TSOr', ''),
+  ('TLan', '+49'), ('TOrt', '030'), ('TSLa', ''), ('TSOr', ''),
   ('MSer', 'localhost'), ('MUse', ''), ('MPas', ''), ('LSvr', ''), ('LUsr', ''), ('LPwd', ''), ('LDB', ''),
   ('RPub', 'localhost'), ('RPDB', 'elvivex'), ('RPca', 'ELVIVEX'), ('RDis', 'localhost'),
   ('WRec', ''), ('WSer', ''), ('WAng', ''), ('WSQL', ''), ('WSQp', ''), ('EmLa', ''), ('EmSe', '');
@@ -45,7 +47,7 @@ INSERT INTO t_masterdata (type_id, gshort, glong, zusatz, sort, prgvalue, aktiv)
     ('ActC', 'P', 'P', NULL, '4', NULL), ('ActC', 'PA', 'PA', NULL, '5', NULL), ('ActC', 'PC', 'PC', NULL, '6', NULL),
     ('ActC', 'S', 'S', NULL, '7', NULL), ('ActC', 'T', 'T', NULL, '8', NULL), ('ActC', 'W', 'W', NULL, '9', NULL),
     ('OrdT', 'A', 'A', NULL, '1', NULL), ('OrdT', 'H', 'H', NULL, '2', NULL), ('OrdT', 'Q', 'Q', NULL, '3', NULL),
-    ('OrdT', 'W', 'W', NULL, '4', NULL),
+    ('OrdT', 'W', 'W', NULL, '4', NULL), ('OrdT', 'P', 'P', NULL, '5', NULL),
     ('SOSt', 'OPEN', 'OPEN', NULL, '1', NULL), ('SOSt', 'FSE ASSIGNED', 'FSE ASSIGNED', NULL, '2', NULL),
     ('SOSt', 'COMPLETED', 'COMPLETED', NULL, '3', NULL), ('SOSt', 'CLOSED', 'CLOSED', NULL, '4', NULL),
     ('Prio', '1', 'high', NULL, '1', NULL), ('Prio', '2', 'normal', NULL, '2', NULL),
@@ -72,9 +74,17 @@ INSERT INTO t_masterdata (type_id, gshort, glong, zusatz, sort, prgvalue, aktiv)
 
 INSERT INTO t_textbau_typ (prgtype) VALUES ('ReSe'), ('ReSa'), ('SCTe'), ('QuTe');
 INSERT INTO t_currency (currency, exrate) VALUES ('EUR', 1);
+-- Expense types (no form keeps them); kmAnzeigen opens the car fields (km times KmPa).
+INSERT INTO t_spesentyp (kmanzeigen, typ) VALUES ('1', 'Kilometergeld'), ('0', 'Hotel'), ('0', 'Verpflegung');
 INSERT INTO t_warehouse (warehouse, description) VALUES ('Main', 'Hauptlager');
--- The vendor that parameters SVen and RVen name (purchase and repair preselect it).
-INSERT INTO t_vendor (vendor_n, currency, discount) VALUES ('Service', 'EUR', 0);
+-- The cost ranges of the list-price calculation (strGetCalcFactor reads Range 1-6; its factor list has no New).
+INSERT INTO t_parampricecalc (range, factor, description) VALUES (1, 1, '0,01 - 99,99'), (2, 1, '100 - 499,99'),
+  (3, 1, '500 - 999,99'), (4, 1, '1000 - 2999,99'), (5, 1, '3000 - 4999,99'), (6, 1, 'ab 5000');
+-- The vendor that parameters SVen and RVen name (purchase and repair preselect it, with its address and the
+-- warehouse its lines go to, which frmVendor asks of every vendor).
+INSERT INTO t_adresse (name) VALUES ('Service');
+INSERT INTO t_vendor (vendor_n, currency, discount, adre_id, wrhs_id)
+  SELECT 'Service', 'EUR', 0, a.id, w.id FROM t_adresse a, t_warehouse w WHERE a.name = 'Service' AND w.warehouse = 'Main';
 
 -- Rights (Kurz) that blnGetRecht checks: R read, RW read and write, A/Ex/C may use.
 INSERT INTO t_rechte (kurz, gruppe, beschreibung, inaktiv)

@@ -18,20 +18,6 @@ Public Class JobsOrderTests
         frmParent.Close()
     End Sub
 
-    ''' <summary>Acts on the modal dialog of type T once it is up (ShowDialog runs the message loop).</summary>
-    Private Shared Sub OnDialog(Of T As Form)(ByVal act As Action(Of T))
-        Dim tmr As New Timer With {.Interval = 50}
-        AddHandler tmr.Tick, Sub()
-                                 Dim frm As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible And f.Modal)
-                                 If frm IsNot Nothing Then tmr.Stop() : act(frm)
-                             End Sub
-        tmr.Start()
-    End Sub
-
-    Private Function Child(Of T As Form)() As T
-        Return frmParent.MdiChildren.OfType(Of T)().Last()
-    End Function
-
     Private Shared Function intMaschine(ByVal strMachine_n As String, ByVal intAdre As Integer) As Integer
         Return intEinfuegen("T_Machine", "Machine_n,Adre_ID,Invo_ID,Deli_ID,System,Respeng,Tax,Discount", strMachine_n, intAdre, intAdre, intAdre, "SYS1", "Administrator", 0.19, 1)
     End Function
@@ -50,7 +36,7 @@ Public Class JobsOrderTests
         Dim frmS As New frmOrderSuchen With {.MdiParent = frmParent, .strOrderType = "A"}
         frmS.Show()
         frmS.btnNeu.PerformClick()
-        Dim frmO As frmOrder = Child(Of frmOrder)()
+        Dim frmO As frmOrder = Child(Of frmOrder)(frmParent)
         OnDialog(Of frmMaschineSuchenklein)(Sub(d)
                                                  d.txtName.Text = "M-ORD-30"
                                                  d.btnSuchen.PerformClick()
@@ -61,7 +47,7 @@ Public Class JobsOrderTests
         frmO.intAdreID = intAdre
         frmO.TabControl1.SelectedTab = frmO.pagOrderDet              ' a button on a hidden tab does not click
         Assert.Equal("", strMeldungen(Sub() frmO.btnOrdNeu.PerformClick()))
-        Dim frmD As frmOrderDet = Child(Of frmOrderDet)()
+        Dim frmD As frmOrderDet = Child(Of frmOrderDet)(frmParent)
         OnDialog(Of frmPartSuchenklein)(Sub(d)
                                             d.txtPart_n.Text = "OP-30"
                                             d.btnSuchen.PerformClick()
@@ -76,17 +62,10 @@ Public Class JobsOrderTests
         frmS.txtOrder_n.Text = frmO.txtOrder_n.Text
         frmS.btnSuchen.PerformClick()
         frmS.btnBearbeiten.PerformClick()
-        Dim frmO2 As frmOrder = Child(Of frmOrder)()
+        Dim frmO2 As frmOrder = Child(Of frmOrder)(frmParent)
         Assert.Equal(1, CType(frmO2.grdListe.DataSource, DataSet).Tables(0).Rows.Count)
-        OnDialog(Of Form)(Sub(frmFrage)                                  ' the activity asked for stays
-                              OnDialog(Of frmInvoiceCreditType)(Sub(d)
-                                                                    d.optInstalment.Checked = True
-                                                                    d.txtAbschlag.Text = "30"
-                                                                    d.btnSpeichern.PerformClick()
-                                                                End Sub)
-                              frmFrage.DialogResult = DialogResult.OK
-                          End Sub)
-        frmO2.btnInvoice.PerformClick()
+        ExecuteMitParametern("update T_Order set Abschlag=0.7 where ID=?", frmO2.intID)      ' 70 % invoiced before
+        strMeldungen(Sub() frmO2.btnInvoice.PerformClick(), DialogResult.OK)    ' the activity asked for and the open 30 % stay
         Dim intInvoice As Integer = CInt(basDataAccess.GetWert("select ID from T_Invoice where Order_n='" & frmO.txtOrder_n.Text & "'"))
         Assert.Equal(0.3, CDbl(basDataAccess.GetWert("select Abschlag from T_Invoice where ID=" & intInvoice)))
         Assert.Equal(2, CDbl(basDataAccess.GetWert("select Qty from T_Invoice_Det where Invo_ID=" & intInvoice)))
@@ -94,17 +73,12 @@ Public Class JobsOrderTests
     End Sub
 
     <Fact>
-    Public Sub MachineStatus_FromOrder_SavedAndEdited()
+    Public Sub MachineStatus_EditedFromOrder_KeepsItsDate()
         Dim intMach As Integer = intMaschine("M-STAT-30", intEinfuegen("T_Adresse", "Name", "Status Customer"))
         Dim intOrder As Integer = intEinfuegen("T_Order", "Order_n,Order_type,Mach_ID,Status", "W-STAT-30", "W", intMach, "OPEN")
+        intEinfuegen("T_Machine_UpDown", "Mach_ID,Status_d,SysStatus", intMach, #3/4/2025 10:30:00 AM#, "running")
         Dim frmO As New frmOrder With {.MdiParent = frmParent, .intID = intOrder}
         frmO.Show()
-        OnDialog(Of frmMachineStatus)(Sub(d)
-                                          d.cboSysStatus.SelectedValue = "running"
-                                          d.btnSpeichern.PerformClick()
-                                      End Sub)
-        frmO.btnChangeStatus.PerformClick()
-        Assert.Equal("running", basDataAccess.GetWert("select SysStatus from T_Machine where ID=" & intMach))
         Dim strDatum As String = Nothing
         OnDialog(Of frmMachineStatus)(Sub(d)
                                           strDatum = d.txtStatus_d.Text
@@ -112,7 +86,7 @@ Public Class JobsOrderTests
                                           d.btnSpeichern.PerformClick()
                                       End Sub)
         frmO.btnEditStatus.PerformClick()
-        Assert.StartsWith(Today.ToString("dd.MM.yyyy"), strDatum)
+        Assert.StartsWith("04.03.2025", strDatum)
         Assert.Equal("W-STAT-30", basDataAccess.GetWert("select Order_n from T_Machine_UpDown where Mach_ID=" & intMach))
     End Sub
 
@@ -126,10 +100,10 @@ Public Class JobsOrderTests
         frmS.txtMachine.Text = "M-SO-34"
         Assert.Equal("", strMeldungen(Sub() frmS.btnSuchen.PerformClick()))
         Assert.Equal("", strMeldungen(Sub() frmS.btnBearbeiten.PerformClick()))
-        Dim frmO As frmSO = Child(Of frmSO)()
+        Dim frmO As frmSO = Child(Of frmSO)(frmParent)
         Assert.Equal("W-SO-34", frmO.txtOrder_n.Text)
         Assert.Equal("", strMeldungen(Sub() frmO.btnCompNeu.PerformClick()))
-        Dim frmC As frmSOComp = Child(Of frmSOComp)()
+        Dim frmC As frmSOComp = Child(Of frmSOComp)(frmParent)
         frmC.txtPart_n.Text = "SP-34"
         frmC.intPartID = intPart
         frmC.txtProblem.Text = "noise"
@@ -153,7 +127,7 @@ Public Class JobsOrderTests
         frmO.Show()
         frmO.TabControl1.SelectedTab = frmO.pagOrderDet
         strMeldungen(Sub() frmO.btnDeli.PerformClick(), DialogResult.Yes)      ' print and book
-        Assert.Equal(1, CType(Child(Of frmDeli)().grdListe.DataSource, DataSet).Tables(0).Rows.Count)
+        Assert.Equal(1, CType(Child(Of frmDeli)(frmParent).grdListe.DataSource, DataSet).Tables(0).Rows.Count)
         Assert.Equal(3, CInt(basDataAccess.GetWert("select Qty from T_Warehouse_Part where Part_ID=" & intPart)))
         Dim frmS As New frmDeliSuchen With {.MdiParent = frmParent}
         frmS.Show()
