@@ -18,7 +18,8 @@ runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.conso
 out=tests/ELVIVEX.Tests/bin/Debug/net48
 sed -i "s/Initial Catalog=[^;]*/Initial Catalog=$db/" "$out/ELVIVEX.Tests.dll.config"
 rc=0
-MONO_IOMAP=all mono "$runner" "$out/ELVIVEX.Tests.dll" -parallel none -noshadow -xml "$out/results.xml" "$@" || rc=$?
+# A test that waits on a box nobody closes would hang: 30 minutes end the run.
+MONO_IOMAP=all timeout 1800 mono "$runner" "$out/ELVIVEX.Tests.dll" -parallel none -noshadow -xml "$out/results.xml" "$@" || rc=$?
 python3 - "$out/results.xml" <<'PY'
 import sys, xml.etree.ElementTree as ET
 a = ET.parse(sys.argv[1]).getroot().find('assembly')

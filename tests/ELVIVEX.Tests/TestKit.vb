@@ -7,7 +7,8 @@ Imports ELVIVEX
 Module TestKit
     ''' <summary>Opens the client as the program does (connection, date order, decimal separator, user check).</summary>
     Sub OpenDB()
-        If basDataAccess.g_conDB Is Nothing Then basDataAccess.OpenDB(New frmMain With {.IsMdiContainer = True}, "ELVIVEX")
+        ' OleDbTests open g_conDB by themselves, without the start's decimal separator: the start runs again then.
+        If basDataAccess.g_conDB Is Nothing OrElse String.IsNullOrEmpty(basGlobaleFunktionen.g_DezTrenn) Then basDataAccess.OpenDB(New frmMain With {.IsMdiContainer = True}, "ELVIVEX")
         If basDataAccess.llaReport Is Nothing Then basDataAccess.llaReport = New combit.ListLabel11.ListLabel
     End Sub
 
