@@ -49,6 +49,7 @@ Module basDataAccess
 		Else
 			g_DezTrenn = ","
 		End If
+		g_strDBName = strDB
 
 		If strGetParameter("Vers") <> AppSettingsManager.strGetVersion Then
 			Dim frmVersion As New frmAfterLoginVersion
@@ -57,7 +58,6 @@ Module basDataAccess
 			End If
 		End If
         frm.Text = "Garnevo CURE Version: " & AppSettingsManager.strGetVersion & " Client: " & strDB
-		g_strDBName = strDB
 
 		frm.mnuStammKen1.Text = GetWert("Select GType from T_MasterType where PrgType= 'Ken1'")
 		frm.mnuStammKen2.Text = GetWert("Select GType from T_MasterType where PrgType= 'Ken2'")

@@ -197,8 +197,8 @@ Public Class frmIntransit
             strSQL &= "from T_Intra "
             strSQL &= "inner join T_Warehouse on T_Intra.Wrto_ID = T_Warehouse.ID "
             ' The next delivery number is the highest existing Deli_n plus one, e.g. 1041 gives
-            ' 1042. If T_Deli has no rows, max() is NULL and so is the new Deli_n.
-            strSQL &= "cross join (select max(Deli_n) + 1 as Deli_n from T_Deli) as Deli "
+            ' 1042. If T_Deli has no rows, the new Deli_n is 1.
+            strSQL &= "cross join (select isnull(max(Deli_n), 0) + 1 as Deli_n from T_Deli) as Deli "
             strSQL &= "where T_Intra.ID = " & intID
             blnReturn = basDataAccess.ExecuteSQL(strSQL, 30)
 

@@ -257,6 +257,7 @@ Public Class frmIntrastat
                 sCSV = sCSV & IIf(tempRow("Type") = "11", Math.Round(CDbl(tempRow("Price"))), "0") & ";"
                 sCSV = sCSV & IIf(tempRow("Type") = "11", "0", Math.Round(CDbl(tempRow("Price")))) & ";"
                 sCSV = sCSV & vbCrLf
+                i += 1
             Next
             ' False overwrites any existing file rather than appending to it.
             Dim OutputFile As StreamWriter = New StreamWriter(openFile.FileName, False, System.Text.Encoding.UTF8)

@@ -236,7 +236,7 @@ Partial Public Class frmKunde
         End If
     End Sub
 
-    Private Sub frmKunde_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Enter
+    Private Sub frmKunde_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Enter, Me.Activated
         ' Back from a contact person, note or project: show their changes.
         If Created And Not blnInit Then FillGrids()
     End Sub

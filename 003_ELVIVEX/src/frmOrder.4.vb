@@ -113,8 +113,8 @@ Partial Public Class frmOrder
         strSQL += "from T_Order "
         strSQL += "inner join T_Machine on T_Order.Mach_ID = T_Machine.ID "
         ' The next delivery number is the highest existing one plus one, so 1041 gives 1042. On an
-        ' empty T_Deli, max returns null and so does the sum.
-        strSQL += "cross join (select max(Deli_n) + 1 as Deli_n from T_Deli) as Deli "
+        ' empty T_Deli, the first number is 1.
+        strSQL += "cross join (select isnull(max(Deli_n), 0) + 1 as Deli_n from T_Deli) as Deli "
         strSQL += "where T_Order.ID = " & intID
 
         blnOK = ExecuteSQL(strSQL, 30)
@@ -285,7 +285,7 @@ Partial Public Class frmOrder
         strSQL += "T_Order.Tax "
         strSQL += "from T_Order "
         strSQL += "inner join T_Machine on T_Order.Mach_ID = T_Machine.ID "
-        strSQL += "cross join (select max(Deli_n) + 1 as Deli_n from T_Deli) as Deli "
+        strSQL += "cross join (select isnull(max(Deli_n), 0) + 1 as Deli_n from T_Deli) as Deli "
         strSQL += "where T_Order.ID = " & intID
 
         blnOK_total = ExecuteSQL(strSQL, 30)

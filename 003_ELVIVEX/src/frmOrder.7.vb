@@ -72,7 +72,7 @@ Partial Public Class frmOrder
                     "T_Order.Tax " & _
                     "from T_Order " & _
                     "inner join T_Machine on T_Order.Mach_ID = T_Machine.ID " & _
-                    "cross join (select max(Deli_n) + 1 as Deli_n from T_Deli) as Deli "
+                    "cross join (select isnull(max(Deli_n), 0) + 1 as Deli_n from T_Deli) as Deli "
 
         strSQL = strSQL & "where T_Order.ID = " & intID
 

@@ -43,7 +43,6 @@ Public Class frmProjektSuchen
         strSQL &= "inner join T_Adresse on T_Projekt.Adre_ID=T_Adresse.ID "
         strSQL &= "left join T_Masterdata PerF on T_Projekt.PerF_ID=PerF.ID "
         strSQL &= "left join T_Masterdata PerC on T_Projekt.PerC_ID=PerC.ID "
-        strSQL &= "left join T_ProjektMitarbeiter on T_Projekt.ID=T_ProjektMitarbeiter.Proj_ID "
         strSQL &= "Left join T_Adresse as ProjVer on T_Projekt.ProjVerAdre_ID = ProjVer.ID "
         strSQL &= "left join T_Notiz on (T_Projekt.ID=T_Notiz.Proj_ID and ActualNote = 1)  "
         strWhere = "where 1=1 "

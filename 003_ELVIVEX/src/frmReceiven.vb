@@ -271,10 +271,10 @@ Public Class frmReceiven
                 BeginTransaction()
 
                 ' Rec_n is the next number, computed as max + 1 inside the insert itself. On an
-                ' empty T_Rec, max returns NULL, so that first receipt gets a NULL Rec_n.
+                ' empty T_Rec, the first receipt gets Rec_n 1.
                 strSQL = "insert into T_Rec (Type, Rec_n, Purch_n, Purch_type, Invoice_n, Rec_d, Currency, ExRate, Rec_Rem, Contact) "
                 strSQL &= "select 'Part', "
-                strSQL &= "max(Rec_n) + 1, "
+                strSQL &= "isnull(max(Rec_n), 0) + 1, "
                 strSQL &= TxtToDB(Me.cboPurch_n.Text) & ", "
                 strSQL &= TxtToDB(Me.txtPurch_type.Text) & ", "
                 strSQL &= TxtToDB(Me.txtInvoice_n.Text) & ", "
@@ -390,7 +390,7 @@ Public Class frmReceiven
 
                 strSQL = "insert into T_Rec (Type, Rec_n, Purch_n, Purch_type, Rec_d, Currency, ExRate, Rec_Rem, Contact) "
                 strSQL &= "select 'XL', "
-                strSQL &= "max(Rec_n) + 1, "
+                strSQL &= "isnull(max(Rec_n), 0) + 1, "
                 strSQL &= TxtToDB(Me.cboPurch_n.Text) & ", "
                 strSQL &= TxtToDB(Me.txtPurch_type.Text) & ", "
                 strSQL &= TxtToDB(Me.txtRec_d.Text) & ", "
@@ -491,7 +491,7 @@ Public Class frmReceiven
 
                 strSQL = "insert into T_Rec (Type, Rec_n, Purch_n, Purch_type, Rec_d, Currency, ExRate, Rec_Rem, Contact) "
                 strSQL &= "select 'Rep', "
-                strSQL &= "max(Rec_n) + 1, "
+                strSQL &= "isnull(max(Rec_n), 0) + 1, "
                 strSQL &= TxtToDB(Me.cboPurch_n.Text) & ", "
                 strSQL &= "'PIH' as Purch_type, "
                 strSQL &= TxtToDB(Me.txtRec_d.Text) & ", "

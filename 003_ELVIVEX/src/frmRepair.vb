@@ -273,8 +273,8 @@ Public Class frmRepair
                 strSQL = strSQL & "from T_Vendor "
                 strSQL = strSQL & "inner join T_Currency on T_Vendor.Currency = T_Currency.Currency "
                 ' The delivery number is the highest existing Deli_n plus one, worked out inside
-                ' the same insert. If T_Deli has no rows, max() gives NULL and so Deli_n is NULL.
-                strSQL = strSQL & "cross join (select max(Deli_n) + 1 as Deli_n from T_Deli) as Deli "
+                ' the same insert. If T_Deli has no rows, Deli_n is 1.
+                strSQL = strSQL & "cross join (select isnull(max(Deli_n), 0) + 1 as Deli_n from T_Deli) as Deli "
                 strSQL = strSQL & "where T_Vendor.ID = " & cboVendor.SelectedValue
                 ' Every later statement is combined into this flag with And. VB's And does not
                 ' short-circuit, so each statement still runs after an earlier one fails; the flag
@@ -434,7 +434,7 @@ Public Class frmRepair
                 strSQL = strSQL & "4 "
                 strSQL = strSQL & "from T_Vendor "
                 strSQL = strSQL & "inner join T_Currency on T_Vendor.Currency = T_Currency.Currency "
-                strSQL = strSQL & "cross join (select max(Deli_n) + 1 as Deli_n from T_Deli) as Deli "
+                strSQL = strSQL & "cross join (select isnull(max(Deli_n), 0) + 1 as Deli_n from T_Deli) as Deli "
                 strSQL = strSQL & "where T_Vendor.ID = " & cboVendor.SelectedValue
                 blnReturn = basDataAccess.ExecuteSQL(strSQL, 30)
 

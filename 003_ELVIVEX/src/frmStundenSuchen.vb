@@ -60,7 +60,7 @@ Public Class frmStundenSuchen
             grdStunden.TableStyles(0).GridColumnStyles(8).Width = 80
             ' The outer query sees only the aliases of GetSQL, and there Von and Bis are text, so
             ' the sum uses Start and Ende.
-            txtSumme.Text = GetWert("Select sum((datepart(hour,Ende-Start)+datepart(minute,Ende-Start)/60)-pause) from (" + strSQL + ")Liste")
+            txtSumme.Text = GetWert("Select sum((datepart(hour,Ende-Start)+datepart(minute,Ende-Start)/60.0)-pause) from (" + strSQL + ")Liste")
         ElseIf optProjekt.Checked = True Then
             ' For Projekt
             grdStunden.TableStyles(0).GridColumnStyles(4).Width = 250
@@ -89,7 +89,7 @@ Public Class frmStundenSuchen
             ' Style 108 gives "hh:mi:ss" and substring from 0 with length 6 keeps the first five
             ' characters, so "08:30:00" shows as "08:30". Start and Ende carry the raw times for
             ' the sum in LoadGrid.
-            SQLSelekt = "Select T_TagesStunden.ID,UserLong,Tag,substring(convert(nvarchar(10),Von,108),0,6)as Von,substring(convert(nvarchar(10),Bis,108),0,6)as Bis,von as Start,bis as Ende,Pause,(datepart(hour,Bis-Von)+datepart(minute,Bis-Von)/60)-pause as Arbeitszeit "
+            SQLSelekt = "Select T_TagesStunden.ID,UserLong,Tag,substring(convert(nvarchar(10),Von,108),0,6)as Von,substring(convert(nvarchar(10),Bis,108),0,6)as Bis,von as Start,bis as Ende,Pause,(datepart(hour,Bis-Von)+datepart(minute,Bis-Von)/60.0)-pause as Arbeitszeit "
             SQLFrom = "from T_TagesStunden,T_User "
             SQL = "where T_TagesStunden.User_ID=T_User.ID "
 

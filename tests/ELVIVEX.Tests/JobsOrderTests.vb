@@ -118,6 +118,7 @@ Public Class JobsOrderTests
 
     <Fact>
     Public Sub DeliveryNote_FromOrderLine_BooksStockAndIsFound()
+        ExecuteMitParametern("delete from T_Deli")                    ' the first note of a new database
         Dim intMach As Integer = intMaschine("M-DL-35", intEinfuegen("T_Adresse", "Name", "Delivery Customer"))
         Dim intPart As Integer = intEinfuegen("T_Part", "Part_n,ItemDesc,Book", "DP-35", "Delivered part", 1)
         ExecuteMitParametern("insert into T_Warehouse_Part (Part_ID,Wrhs_ID,Bin,Qty) values (?,?,?,?)", intPart, intLager(), "B7", 5)
@@ -129,6 +130,7 @@ Public Class JobsOrderTests
         strMeldungen(Sub() frmO.btnDeli.PerformClick(), DialogResult.Yes)      ' print and book
         Assert.Equal(1, CType(Child(Of frmDeli)(frmParent).grdListe.DataSource, DataSet).Tables(0).Rows.Count)
         Assert.Equal(3, CInt(basDataAccess.GetWert("select Qty from T_Warehouse_Part where Part_ID=" & intPart)))
+        Assert.Equal("1", basDataAccess.GetWert("select Deli_n from T_Deli where Ref_n='A-DL-35'"))
         Dim frmS As New frmDeliSuchen With {.MdiParent = frmParent}
         frmS.Show()
         frmS.txtRef_n.Text = "A-DL-35"

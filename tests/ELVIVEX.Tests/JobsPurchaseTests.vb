@@ -89,11 +89,28 @@ Public Class JobsPurchaseTests
         intEinfuegen("T_Part", "Part_n, ItemDesc, Custtarif_n, Netweight, CustValDesc", "IS-1", "Pumpe", "84137000", 3.5, "Pumpen")
         Dim intDeli As Integer = intEinfuegen("T_Deli", "Type, Deli_n, Date_d, Land_ID, Activity", "Deli", 3901, Today.AddDays(-Today.Day), intLand, "P")
         intEinfuegen("T_Deli_Det", "Deli_ID, Pos, Item_n, QtyShiped, Price, ISInaktiv", intDeli, 1, "IS-1", 2, 150, 0)
+        intEinfuegen("T_Part", "Part_n, ItemDesc, Custtarif_n, Netweight, CustValDesc", "IS-2", "Ventil", "84818000", 1.2, "Ventile")
+        intEinfuegen("T_Deli_Det", "Deli_ID, Pos, Item_n, QtyShiped, Price, ISInaktiv", intDeli, 2, "IS-2", 1, 40, 0)
         Dim frm As New frmIntrastat With {.MdiParent = frmParent}
         frm.Show()
         frm.btnSuchen.PerformClick()
         Dim drw As DataRow = CType(frm.grdListe.DataSource, DataSet).Tables(0).Select("Item_n='IS-1'").Single()
         Assert.Equal("FR|11|84137000|Pumpen|2", String.Join("|", drw("Country"), drw("Type"), drw("Code"), drw("Description"), drw("Quantity")))
+        Dim strCsv As String = IO.Path.Combine(IO.Path.GetTempPath(), "Intrastat_" & Guid.NewGuid.ToString("N") & ".csv")
+        Dim tmrSpeichern As New Timer With {.Interval = 50}
+        AddHandler tmrSpeichern.Tick, Sub()
+                                          Dim dlg As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Modal And f.Visible)
+                                          If dlg Is Nothing Then Exit Sub
+                                          tmrSpeichern.Stop()
+                                          ' Mono's save dialog: the empty plain combo box is the file name.
+                                          dlg.Controls.OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) And c.Text = "").Text = strCsv
+                                          dlg.Controls.OfType(Of Button).Single(Function(b) b.Text = "Save").PerformClick()
+                                      End Sub
+        tmrSpeichern.Start()
+        frm.btnExport.PerformClick()
+        Dim strZeilen() As String = IO.File.ReadAllLines(strCsv).Where(Function(z) z <> "").ToArray()
+        Assert.Equal(Enumerable.Range(1, strZeilen.Length).Select(Function(i) i & ";"), strZeilen.Select(Function(z) z.Substring(0, z.IndexOf(";") + 1)))
+        Assert.Contains(strZeilen, Function(z) z.Contains(";FR;11;84818000;Ventile;1;1;40;0;"))
         frm.btnCheck.PerformClick()
         Assert.Empty(CType(frm.grdListe.DataSource, DataSet).Tables(0).Select("Item_n='IS-1'"))
     End Sub
@@ -188,6 +205,7 @@ Public Class JobsPurchaseTests
 
     <Fact>
     Public Sub Wareneingang_BuchtBestellzeileInsLager()
+        ExecuteMitParametern("delete from T_Rec")                     ' the first receipt of a new database
         Dim intPart As Integer = intEinfuegen("T_Part", "Part_n, ItemDesc", "RC-1", "Dichtung")
         intEinfuegen("T_Warehouse_Part", "Part_ID, Wrhs_ID, Bin, Qty", intPart, 1, "A1", 2)
         Dim intVend As Integer = intEinfuegen("T_Vendor", "Vendor_n, Currency, Wrhs_ID", "RC-Vend", "EUR", 1)
@@ -207,7 +225,7 @@ Public Class JobsPurchaseTests
         Assert.Equal("", strMeldungen(Sub() frm.btnReceive.PerformClick()))
         Assert.Equal(6, CDbl(basDataAccess.GetWert("select Qty from T_Warehouse_Part where Part_ID=" & intPart)))
         Dim frmN As frmReceiveNote = Child(Of frmReceiveNote)(frmParent)
-        Assert.Equal("RC-1|4|A1|INV-44", basDataAccess.GetWert("select Part_n || '|' || Qty || '|' || Bin || '|' || Invoice_n from T_Rec_Det d join T_Rec r on r.ID=d.Rec_ID where r.ID=" & frmN.intID))
+        Assert.Equal("RC-1|4|A1|INV-44|1", basDataAccess.GetWert("select Part_n || '|' || Qty || '|' || Bin || '|' || Invoice_n || '|' || r.Rec_n from T_Rec_Det d join T_Rec r on r.ID=d.Rec_ID where r.ID=" & frmN.intID))
     End Sub
 
     <Fact>

@@ -125,6 +125,7 @@ Public Class JobsSalesTests
         frm.btnMANeu.PerformClick()
         Assert.Equal({"95"}, tblZeilen(frm.grdMitarbeiter).Select(Function(r) CStr(CDbl(r("Stundensatz")))))
         frm.Close()
+        intEinfuegen("T_ProjektMitarbeiter", "Proj_ID, User_ID, Stundensatz", frm.intID, intEinfuegen("T_User", "UserLong, UserShort, Inaktiv", "Projekthelfer", "PH", 0), 80)
 
         Dim frmS As New frmProjektSuchen With {.MdiParent = frmParent}
         frmS.Show()
@@ -157,13 +158,13 @@ Public Class JobsSalesTests
         frmS.txtVon.Text = "27.03.2024"
         frmS.txtBis.Text = "27.03.2024"
         frmS.btnSuchen.PerformClick()
-        ' The search sums whole hours and minutes/60 as integers, as T-SQL does: 9 - 0,5.
-        Assert.Equal({"08:00 17:30 8,5"}, tblZeilen(frmS.grdStunden).Select(Function(r) r("Von") & " " & r("Bis") & " " & CDbl(r("Arbeitszeit"))))
+        Assert.Equal({"08:00 17:30 9"}, tblZeilen(frmS.grdStunden).Select(Function(r) r("Von") & " " & r("Bis") & " " & CDbl(r("Arbeitszeit"))))
+        Assert.Equal(9, CDbl(frmS.txtSumme.Text))
         frmS.btnXlExport.PerformClick()
         Dim strMappe As String = IO.Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory, "Mappe_*.xlsx").OrderBy(Function(f) IO.File.GetLastWriteTime(f)).Last()
         Dim dicZeile = MiniExcelLibs.MiniExcel.Query(strMappe, useHeaderRow:=True).Cast(Of IDictionary(Of String, Object)).Single()
         Assert.Equal(#3/27/2024#, dicZeile("Tag"))
-        Assert.Equal("01.01.1900 17:30:00 8,5", dicZeile("Ende") & " " & dicZeile("Arbeitszeit"))
+        Assert.Equal("01.01.1900 17:30:00 9", dicZeile("Ende") & " " & dicZeile("Arbeitszeit"))
     End Sub
 
     <Fact>

@@ -11,4 +11,30 @@ Public Class StartTests
         Assert.False(String.IsNullOrEmpty(frm.mnuStammKen1.Text))
         frm.Dispose()
     End Sub
+
+    <Fact>
+    Public Sub OpenDB_OtherVersion_SynchronisesThisClientFromTheVersionDialog()
+        OpenDB()
+        basDataAccess.g_strDBName = Nothing                          ' as at the program's start
+        ExecuteMitParametern("update T_Parameter set Value=? where PrgValue='Vers'", "0.9.0")
+        Dim strMeldung As String = Nothing
+        OnDialog(Of frmAfterLoginVersion)(Sub(d)
+                                              OnDialog(Of frmReplikation)(Sub(r)
+                                                                              ' the synchronisation brings the server's version
+                                                                              ExecuteMitParametern("update T_Parameter set Value=? where PrgValue='Vers'", AppSettingsManager.strGetVersion)
+                                                                              strMeldung = strMeldungen(Sub()
+                                                                                                            Try
+                                                                                                                r.Button1.PerformClick()
+                                                                                                            Catch ex As ApplicationException
+                                                                                                                r.Close()
+                                                                                                            End Try
+                                                                                                        End Sub)
+                                                                          End Sub)
+                                              d.btnSynchro.PerformClick()
+                                          End Sub)
+        ' As Main starts it: its Load opens the default client; after the synchronisation it closes.
+        Dim frm As New frmMain
+        frm.ShowDialog()
+        Assert.Equal("Synchronize done", strMeldung)
+    End Sub
 End Class

@@ -15,10 +15,11 @@ Module TestKit
     ''' <summary>Runs a job; each modal box it shows is answered (closed when rslAntwort is None); returns their texts.</summary>
     Function strMeldungen(ByVal actAktion As Action, Optional ByVal rslAntwort As DialogResult = DialogResult.None) As String
         Dim lstTexte As New List(Of String)
+        Dim lstSchonOffen As List(Of Form) = Application.OpenForms.Cast(Of Form).ToList()
         Dim tmrZu As New Timer With {.Interval = 200}
         AddHandler tmrZu.Tick, Sub()
                                    For Each frmOffen As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                       If frmOffen.Modal Then
+                                       If frmOffen.Modal And Not lstSchonOffen.Contains(frmOffen) Then
                                            ' Mono's message box keeps its text in msgbox_text.
                                            Dim fldText = frmOffen.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                                            lstTexte.Add(If(fldText Is Nothing, frmOffen.Text, fldText.GetValue(frmOffen)))
