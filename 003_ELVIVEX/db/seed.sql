@@ -36,7 +36,7 @@ INSERT INTO t_mastertype (prgtype, gtype, sort, main_id)
   CROSS JOIN t_mastertype k WHERE k.prgtype = 'Kenz';
 
 -- Master data: the entries the combos list. Codes the code compares (activity, order type, status, ...)
--- are GShort and GLong alike. T_MasterData.PrgValue TT/LT marks travel/labour hours (Zusatz: labour part).
+-- are GShort and GLong alike. T_MasterData.PrgValue TT/LT marks travel/labour hours (Zusatz: their part's Part_n).
 INSERT INTO t_masterdata (type_id, gshort, glong, zusatz, sort, prgvalue, aktiv)
   SELECT t.id, v.gs, v.gl, v.z, v.s, v.pv, 1 FROM (VALUES
     ('Anre', 'Herr', 'Herr', 'Sehr geehrter Herr <Titel> <Name>,', '1', NULL),
@@ -68,7 +68,7 @@ INSERT INTO t_masterdata (type_id, gshort, glong, zusatz, sort, prgvalue, aktiv)
     ('PerF', '0', 'storniert', NULL, '00', NULL), ('PerF', '50', 'offen', NULL, '50', NULL),
     ('PerF', '100', 'abgeschlossen', NULL, '99', NULL),
     ('UIng', 'AD', 'Administrator', NULL, '1', NULL), ('USal', 'AD', 'Administrator', NULL, '1', NULL),
-    ('StTy', 'TT', 'Reisezeit', NULL, '1', 'TT'), ('StTy', 'LT', 'Arbeitszeit', NULL, '2', 'LT'),
+    ('StTy', 'TT', 'Reisezeit', 'TT', '1', 'TT'), ('StTy', 'LT', 'Arbeitszeit', 'LT', '2', 'LT'),
     ('StOt', 'I', 'Intern', NULL, '1', NULL)
   ) v(pt, gs, gl, z, s, pv) JOIN t_mastertype t ON t.prgtype = v.pt;
 
@@ -81,10 +81,16 @@ INSERT INTO t_warehouse (warehouse, description) VALUES ('Main', 'Hauptlager');
 INSERT INTO t_parampricecalc (range, factor, description) VALUES (1, 1, '0,01 - 99,99'), (2, 1, '100 - 499,99'),
   (3, 1, '500 - 999,99'), (4, 1, '1000 - 2999,99'), (5, 1, '3000 - 4999,99'), (6, 1, 'ab 5000');
 -- The vendor that parameters SVen and RVen name (purchase and repair preselect it, with its address and the
--- warehouse its lines go to, which frmVendor asks of every vendor).
+-- warehouse its lines go to, which frmVendor asks of every vendor). Discount is a factor on its costs.
 INSERT INTO t_adresse (name) VALUES ('Service');
 INSERT INTO t_vendor (vendor_n, currency, discount, adre_id, wrhs_id)
-  SELECT 'Service', 'EUR', 0, a.id, w.id FROM t_adresse a, t_warehouse w WHERE a.name = 'Service' AND w.warehouse = 'Main';
+  SELECT 'Service', 'EUR', 1, a.id, w.id FROM t_adresse a, t_warehouse w WHERE a.name = 'Service' AND w.warehouse = 'Main';
+-- The parts that booked travel and labour hours become on an order (frmOrderDetWork asks for TT and LT).
+INSERT INTO t_part (part_n, itemdesc, listprice, vend_id)
+  SELECT v.p, v.d, v.l, t.id FROM (VALUES ('TT', 'Reisezeit', 80), ('LT', 'Arbeitszeit', 95)) v(p, d, l)
+  CROSS JOIN t_vendor t WHERE t.vendor_n = 'Service';
+-- The home country, which a machine needs.
+INSERT INTO t_intrastat_land (country, land, "2-code", "3-code", intrjn) VALUES ('Germany', 'Deutschland', 'DE', 'DEU', 0);
 
 -- Rights (Kurz) that blnGetRecht checks: R read, RW read and write, A/Ex/C may use.
 INSERT INTO t_rechte (kurz, gruppe, beschreibung, inaktiv)

@@ -31,7 +31,6 @@ Public Class JobsOrderTests
         Dim intAdre As Integer = intEinfuegen("T_Adresse", "Name", "Order Customer")
         intMaschine("M-ORD-30", intAdre)
         Dim intVend As Integer = intEinfuegen("T_Vendor", "Vendor_n,Wrhs_ID", "Order Parts Vendor", intLager())
-        intEinfuegen("T_Part", "Part_n", "OP-30-0")                   ' frmOrderDet refuses part ID 1 as no part
         intEinfuegen("T_Part", "Part_n,ItemDesc,ListPrice,Book,Vend_ID", "OP-30", "Order part", 100, 0, intVend)
         Dim frmS As New frmOrderSuchen With {.MdiParent = frmParent, .strOrderType = "A"}
         frmS.Show()
@@ -70,6 +69,43 @@ Public Class JobsOrderTests
         Assert.Equal(0.3, CDbl(basDataAccess.GetWert("select Abschlag from T_Invoice where ID=" & intInvoice)))
         Assert.Equal(2, CDbl(basDataAccess.GetWert("select Qty from T_Invoice_Det where Invo_ID=" & intInvoice)))
         Assert.Equal(30, CDbl(basDataAccess.GetWert("select Price from T_Invoice_Det where Invo_ID=" & intInvoice)))   ' 100 * 30 %
+    End Sub
+
+    <Fact>
+    Public Sub OrderLine_TakesTheFirstPartOfANewDatabase()
+        Dim intOrder As Integer = intEinfuegen("T_Order", "Order_n,Order_type,Activity,Mach_ID,Status", "A-FP-30", "A", "C", intMaschine("M-FP-30", intEinfuegen("T_Adresse", "Name", "First Part Customer")), "OPEN")
+        Dim frmO As New frmOrder With {.MdiParent = frmParent, .intID = intOrder}
+        frmO.Show()
+        frmO.TabControl1.SelectedTab = frmO.pagOrderDet
+        frmO.btnOrdNeu.PerformClick()
+        Dim frmD As frmOrderDet = Child(Of frmOrderDet)(frmParent)
+        OnDialog(Of frmPartSuchenklein)(Sub(d)
+                                            d.txtPart_n.Text = basDataAccess.GetWert("select Part_n from T_Part where ID=(select min(ID) from T_Part)")
+                                            d.btnSuchen.PerformClick()
+                                            d.btnSelect.PerformClick()
+                                        End Sub)
+        frmD.btnItem.PerformClick()
+        Assert.Equal("", strMeldungen(Sub() frmD.btnSpeichern.PerformClick()))
+        Assert.Equal("1", basDataAccess.GetWert("select count(*) from T_Order_Det where Orde_ID=" & intOrder))
+    End Sub
+
+    <Fact>
+    Public Sub WorkLineHours_TransferredToOrder_AreInvoicedWithTheirFraction()
+        Dim intMach As Integer = intMaschine("M-HRS-30", intEinfuegen("T_Adresse", "Name", "Hours Customer"))
+        Dim intOrder As Integer = intEinfuegen("T_Order", "Order_n,Order_type,Activity,Mach_ID,Status,Discount,ExRate", "W-HRS-30", "W", "C", intMach, "OPEN", 1, 1)
+        Dim intWork As Integer = intEinfuegen("T_Order_Det_Work", "Orde_ID,Part_ID,Problem,Activity", intOrder, intEinfuegen("T_Part", "Part_n", "WL-30"), "leaks", "C")
+        Dim intLabour As Integer = CInt(basDataAccess.GetWert("select ID from T_MasterData where PrgValue='LT'"))
+        intEinfuegen("T_ProjektStunden", "Type,User_ID,Proj_ID,WOrd_ID,Typ_ID,Tag,Beschreibung,Stunden,Activity,Booked", "SO", basGlobaleFunktionen.intGetUserID(), intOrder, intWork, intLabour, Today, "seal replaced", 2.5, "C", 0)
+        Dim frmO As New frmOrder With {.MdiParent = frmParent, .intID = intOrder}
+        frmO.Show()
+        frmO.TabControl1.SelectedTab = frmO.pagWODet
+        frmO.btnWOrdBearbeiten.PerformClick()
+        Dim frmW As frmOrderDetWork = Child(Of frmOrderDetWork)(frmParent)
+        frmW.grdTime.Item(0, 8) = True                               ' ticked as a click on the row does
+        frmW.TabControl1.SelectedTab = frmW.TabPage3
+        Assert.Equal("", strMeldungen(Sub() frmW.btnTransferToOrder.PerformClick()))
+        strMeldungen(Sub() frmO.btnInvoice.PerformClick(), DialogResult.OK)    ' the activity asked for and 100 %
+        Assert.Equal("LT|2,5|95", String.Join("|", basDataAccess.GetDataSet("select Item_n, Qty, Price from T_Invoice_Det d join T_Invoice i on i.ID=d.Invo_ID where i.Order_n='W-HRS-30'").Tables(0).Rows(0).ItemArray.Select(Function(o) If(TypeOf o Is Decimal, CDbl(o).ToString(), o))))
     End Sub
 
     <Fact>

@@ -183,15 +183,15 @@ Public Class JobsPurchaseTests
     End Sub
 
     <Fact>
-    Public Sub Bestellvorschlag_WirdZurBestellungInLieferantenwaehrung()
+    Public Sub Bestellvorschlag_AusMindestbestandBestelltUndEmpfangen()
         Dim intAdre As Integer = intEinfuegen("T_Adresse", "Name", "Minmax Lieferant")
         Dim intVend As Integer = intEinfuegen("T_Vendor", "Vendor_n, Adre_ID, Currency, Discount, Wrhs_ID", "MM-Vend", intAdre, "EUR", 0.8, 1)
         Dim intPart As Integer = intEinfuegen("T_Part", "Part_n, ItemDesc, CostFC, Vend_ID", "MM-1", "Riemen", 10, intVend)
-        intEinfuegen("T_Warehouse_Part", "Part_ID, Wrhs_ID, Bin, Qty", intPart, 1, "B7", 1)
-        intEinfuegen("T_PurchMinMax", "Part_ID, Wrhs_ID, Vend_ID, Qty, Sel", intPart, 1, intVend, 5, 0)
+        intEinfuegen("T_Warehouse_Part", "Part_ID, Wrhs_ID, Bin, Qty, Min, Max", intPart, 1, "B7", 1, 2, 6)    ' below its minimum
         Dim frm As New frmPurchMinMax With {.MdiParent = frmParent}
         frm.Show()
         frm.cboVend.SelectedValue = intVend
+        Assert.Equal("MM-1|5", String.Join("|", CType(frm.grdListe.DataSource, DataSet).Tables(0).Rows(0).ItemArray.Where(Function(o, i) i = 1 Or i = 5)))
         frm.btnBearbeiten.PerformClick()
         Dim frmD As frmPurchMinMaxDet = Child(Of frmPurchMinMaxDet)(frmParent)
         frmD.txtQty.Text = "4"
@@ -199,8 +199,22 @@ Public Class JobsPurchaseTests
         frm.btnSelectAll.PerformClick()
         frm.txtPurch_n.Text = "PO-43"
         Assert.Equal("", strMeldungen(Sub() frm.btnPurchase.PerformClick()))
+        Dim frmP As frmPurchase = Child(Of frmPurchase)(frmParent)
         Assert.Equal("EUR|" & intVend, basDataAccess.GetWert("select Currency || '|' || Vend_ID from T_Purch where Purch_n='PO-43'"))
-        Assert.Equal("MM-1|4|0.8000", basDataAccess.GetWert("select Item_n || '|' || Qty || '|' || Discount from T_Purch_Det where Purch_ID=" & Child(Of frmPurchase)(frmParent).intID))
+        Assert.Equal("MM-1|4|0.8000", basDataAccess.GetWert("select Item_n || '|' || Qty || '|' || Discount from T_Purch_Det where Purch_ID=" & frmP.intID))
+
+        frmP.btnReceive.PerformClick()
+        Dim frmR As frmReceiven = Child(Of frmReceiven)(frmParent)
+        frmR.cboType.SelectedIndex = 0
+        frmR.cboPurch_n.SelectedValue = frmP.intID
+        frmR.btnBearbeiten.PerformClick()
+        Dim frmRD As frmReceiveDet = Child(Of frmReceiveDet)(frmParent)
+        frmRD.txtQty_Rec.Text = "4"
+        Assert.Equal("", strMeldungen(Sub() frmRD.btnSpeichern.PerformClick()))
+        frmR.txtInvoice_n.Text = "INV-43"
+        Assert.Equal("", strMeldungen(Sub() frmR.btnReceive.PerformClick()))
+        Assert.Equal(5, CDbl(basDataAccess.GetWert("select Qty from T_Warehouse_Part where Part_ID=" & intPart)))
+        Assert.Equal("0", basDataAccess.GetWert("select count(*) from T_PurchMinMax where Part_ID=" & intPart))    ' no longer below
     End Sub
 
     <Fact>

@@ -32,13 +32,12 @@ Public Class JobsServiceTests
     <Fact>
     Public Sub Maschine_NeuMitStatusUndWiederGeoeffnet()
         Dim intAdre As Integer = intEinfuegen("T_Adresse", "Name, Ort", "Standort GmbH", "Bonn")
-        Dim intLand As Integer = intEinfuegen("T_Intrastat_Land", "Country", "Deutschland")
         Dim frmS As New frmMaschineSuchen With {.MdiParent = frmParent}
         frmS.Show()
         frmS.btnNeu.PerformClick()
         Dim frm As frmMaschine = Child(Of frmMaschine)(frmParent)
         frm.txtMachine_n.Text = "M-4719"
-        frm.cboLand.SelectedValue = intLand
+        frm.cboLand.SelectedIndex = frm.cboLand.FindStringExact("Germany")      ' the seeded home country
         frm.txtTax.Text = "0,19"
         frm.intAdreID = intAdre
         Assert.Equal("", strMeldungen(Sub() frm.btnSpeichern.PerformClick()))
@@ -55,7 +54,7 @@ Public Class JobsServiceTests
         frmS.btnSuchen.PerformClick()
         frmS.btnBearbeiten.PerformClick()
         Dim frm2 As frmMaschine = Child(Of frmMaschine)(frmParent)
-        Assert.Equal("Deutschland", frm2.cboLand.Text)
+        Assert.Equal("Germany", frm2.cboLand.Text)
         Assert.Equal("running", CStr(Zeilen(frm2.grdUpDown)(0)("SysStatus")))
     End Sub
 
