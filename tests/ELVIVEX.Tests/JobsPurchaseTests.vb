@@ -190,7 +190,7 @@ Public Class JobsPurchaseTests
         intEinfuegen("T_Warehouse_Part", "Part_ID, Wrhs_ID, Bin, Qty, Min, Max", intPart, 1, "B7", 1, 2, 6)    ' below its minimum
         Dim frm As New frmPurchMinMax With {.MdiParent = frmParent}
         frm.Show()
-        frm.cboVend.SelectedValue = intVend
+        Assert.Equal("", strMeldungen(Sub() frm.cboVend.SelectedValue = intVend))         ' the vendor of the proposals
         Assert.Equal("MM-1|5", String.Join("|", CType(frm.grdListe.DataSource, DataSet).Tables(0).Rows(0).ItemArray.Where(Function(o, i) i = 1 Or i = 5)))
         frm.btnBearbeiten.PerformClick()
         Dim frmD As frmPurchMinMaxDet = Child(Of frmPurchMinMaxDet)(frmParent)

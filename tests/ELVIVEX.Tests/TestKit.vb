@@ -28,8 +28,11 @@ Module TestKit
                                    Next
                                End Sub
         tmrZu.Start()
-        actAktion()
-        tmrZu.Dispose()
+        Try
+            actAktion()
+        Finally
+            tmrZu.Dispose()                                  ' a failing job leaves no timer closing later boxes
+        End Try
         Return String.Join("|", lstTexte)
     End Function
 
