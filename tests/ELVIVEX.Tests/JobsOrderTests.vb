@@ -105,7 +105,7 @@ Public Class JobsOrderTests
         frmW.TabControl1.SelectedTab = frmW.TabPage3
         Assert.Equal("", strMeldungen(Sub() frmW.btnTransferToOrder.PerformClick()))
         strMeldungen(Sub() frmO.btnInvoice.PerformClick(), DialogResult.OK)    ' the activity asked for and 100 %
-        Assert.Equal("LT|2,5|95", String.Join("|", basDataAccess.GetDataSet("select Item_n, Qty, Price from T_Invoice_Det d join T_Invoice i on i.ID=d.Invo_ID where i.Order_n='W-HRS-30'").Tables(0).Rows(0).ItemArray.Select(Function(o) If(TypeOf o Is Decimal, CDbl(o).ToString(), o))))
+        Assert.Equal("LT|2.5000|95.0000", basDataAccess.GetWert("select Item_n || '|' || Qty || '|' || Price from T_Invoice_Det d join T_Invoice i on i.ID=d.Invo_ID where i.Order_n='W-HRS-30'"))
     End Sub
 
     <Fact>

@@ -191,7 +191,8 @@ Public Class JobsPurchaseTests
         Dim frm As New frmPurchMinMax With {.MdiParent = frmParent}
         frm.Show()
         Assert.Equal("", strMeldungen(Sub() frm.cboVend.SelectedValue = intVend))         ' the vendor of the proposals
-        Assert.Equal("MM-1|5", String.Join("|", CType(frm.grdListe.DataSource, DataSet).Tables(0).Rows(0).ItemArray.Where(Function(o, i) i = 1 Or i = 5)))
+        Dim drwVorschlag As DataRow = CType(frm.grdListe.DataSource, DataSet).Tables(0).Rows(0)
+        Assert.Equal("MM-1|5", drwVorschlag("Part_n") & "|" & drwVorschlag("Qty"))
         frm.btnBearbeiten.PerformClick()
         Dim frmD As frmPurchMinMaxDet = Child(Of frmPurchMinMaxDet)(frmParent)
         frmD.txtQty.Text = "4"
