@@ -283,7 +283,7 @@ Partial Module basGlobaleFunktionen
         End If
         ' Wenn die Zeitbasis nicht korrekt (hh:mm) implementiert ist, dann springe die Box an und lasse
         ' dazwischen nichts durchkommen.
-        If Not ((txtBox.Text <> "") And (CDbl(Left(txtBox.Text, 2)) <= 24) And (CDbl(Right(txtBox.Text, 2)) < 60)) Then
+        If Not ((txtBox.Text Like "##:##") AndAlso (CDbl(Left(txtBox.Text, 2)) <= 24) AndAlso (CDbl(Right(txtBox.Text, 2)) < 60)) Then
             ' Only hours up to 24 and minutes up to 59 get past the check above. Anything else is
             ' selected, and the focus stays in the box.
             txtBox.SelectAll()

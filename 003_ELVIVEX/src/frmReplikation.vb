@@ -87,11 +87,11 @@ Public Class frmReplikation
             Me.Cursor = Cursors.Default
             ' This Finally block runs after success, after the error message and before the
             ' rethrow propagates. A stored version that differs from the installed one opens the
-            ' version dialog, and Cancel closes the MDI parent.
+            ' version dialog, and Cancel closes the main window.
             If strGetParameter("Vers") <> AppSettingsManager.strGetVersion Then
                 Dim frmVers As New frmAfterLoginVersion
                 If frmVers.ShowDialog() = Windows.Forms.DialogResult.Cancel Then
-                    Me.MdiParent.Close()
+                    frmMainForm.Close()
                 End If
             End If
         End Try

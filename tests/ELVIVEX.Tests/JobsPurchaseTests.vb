@@ -187,12 +187,13 @@ Public Class JobsPurchaseTests
         Dim intAdre As Integer = intEinfuegen("T_Adresse", "Name", "Minmax Lieferant")
         Dim intVend As Integer = intEinfuegen("T_Vendor", "Vendor_n, Adre_ID, Currency, Discount, Wrhs_ID", "MM-Vend", intAdre, "EUR", 0.8, 1)
         Dim intPart As Integer = intEinfuegen("T_Part", "Part_n, ItemDesc, CostFC, Vend_ID", "MM-1", "Riemen", 10, intVend)
-        intEinfuegen("T_Warehouse_Part", "Part_ID, Wrhs_ID, Bin, Qty, Min, Max", intPart, 1, "B7", 1, 2, 6)    ' below its minimum
+        intEinfuegen("T_Warehouse_Part", "Part_ID, Wrhs_ID, Bin, Qty, Min, Max", intPart, 1, "B7", 2, 3, 7)    ' below its minimum
+        ExecuteMitParametern("update T_Warehouse_Part set Qty=? where Part_ID=?", 1, intPart)                 ' and falling further
         Dim frm As New frmPurchMinMax With {.MdiParent = frmParent}
         frm.Show()
         Assert.Equal("", strMeldungen(Sub() frm.cboVend.SelectedValue = intVend))         ' the vendor of the proposals
         Dim drwVorschlag As DataRow = CType(frm.grdListe.DataSource, DataSet).Tables(0).Rows(0)
-        Assert.Equal("MM-1|5", drwVorschlag("Part_n") & "|" & drwVorschlag("Qty"))
+        Assert.Equal("MM-1|6", drwVorschlag("Part_n") & "|" & drwVorschlag("Qty"))
         frm.btnBearbeiten.PerformClick()
         Dim frmD As frmPurchMinMaxDet = Child(Of frmPurchMinMaxDet)(frmParent)
         frmD.txtQty.Text = "4"
@@ -203,6 +204,9 @@ Public Class JobsPurchaseTests
         Dim frmP As frmPurchase = Child(Of frmPurchase)(frmParent)
         Assert.Equal("EUR|" & intVend, basDataAccess.GetWert("select Currency || '|' || Vend_ID from T_Purch where Purch_n='PO-43'"))
         Assert.Equal("MM-1|4|0.8000", basDataAccess.GetWert("select Item_n || '|' || Qty || '|' || Discount from T_Purch_Det where Purch_ID=" & frmP.intID))
+        frm.LoadGrid()
+        drwVorschlag = CType(frm.grdListe.DataSource, DataSet).Tables(0).Rows(0)
+        Assert.Equal("4|4", drwVorschlag("Qty") & "|" & drwVorschlag("Ordered"))           ' ordered until received
 
         frmP.btnReceive.PerformClick()
         Dim frmR As frmReceiven = Child(Of frmReceiven)(frmParent)

@@ -144,6 +144,7 @@ Public Class JobsSalesTests
         frm.Show()
         frm.cboUser.SelectedValue = intUser
         frm.txtTag.Value = #3/27/2024#
+        Assert.Equal("Input error! Time only", strMeldungen(Sub() Verlassen(frm.txtVon, "abc")))   ' not hh:mm
         Verlassen(frm.txtVon, "8")
         Verlassen(frm.txtBis, "1730")
         Verlassen(frm.txtPause, "0,5")

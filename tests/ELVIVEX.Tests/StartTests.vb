@@ -36,5 +36,25 @@ Public Class StartTests
         Dim frm As New frmMain
         frm.ShowDialog()
         Assert.Equal("Synchronize done", strMeldung)
+
+        ' A synchronisation that leaves the versions apart opens the dialog again; its Programmende ends the program.
+        ExecuteMitParametern("update T_Parameter set Value=? where PrgValue='Vers'", "0.9.0")
+        Dim blnEnde As Boolean = False
+        OnDialog(Of frmAfterLoginVersion)(Sub(d)
+                                              OnDialog(Of frmReplikation)(Sub(r)
+                                                                              Dim tmrEnde As New Timer With {.Interval = 50}
+                                                                              AddHandler tmrEnde.Tick, Sub()
+                                                                                                           Dim d2 = Application.OpenForms.OfType(Of frmAfterLoginVersion)().FirstOrDefault(Function(f) f IsNot d AndAlso f.Visible)
+                                                                                                           If d2 IsNot Nothing Then tmrEnde.Dispose() : blnEnde = True : d2.btnEnde.PerformClick()
+                                                                                                       End Sub
+                                                                              tmrEnde.Start()
+                                                                              strMeldung = strMeldungen(Sub() r.Button1.PerformClick())
+                                                                          End Sub)
+                                              d.btnSynchro.PerformClick()
+                                          End Sub)
+        Dim frmZweite As New frmMain
+        frmZweite.ShowDialog()
+        ExecuteMitParametern("update T_Parameter set Value=? where PrgValue='Vers'", AppSettingsManager.strGetVersion)
+        Assert.Equal("Synchronize done|True|False", strMeldung & "|" & blnEnde & "|" & frmZweite.Visible)
     End Sub
 End Class
