@@ -97,16 +97,11 @@ Public Class JobsPurchaseTests
         Dim drw As DataRow = CType(frm.grdListe.DataSource, DataSet).Tables(0).Select("Item_n='IS-1'").Single()
         Assert.Equal("FR|11|84137000|Pumpen|2", String.Join("|", drw("Country"), drw("Type"), drw("Code"), drw("Description"), drw("Quantity")))
         Dim strCsv As String = IO.Path.Combine(IO.Path.GetTempPath(), "Intrastat_" & Guid.NewGuid.ToString("N") & ".csv")
-        Dim tmrSpeichern As New Timer With {.Interval = 50}
-        AddHandler tmrSpeichern.Tick, Sub()
-                                          Dim dlg As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Modal And f.Visible)
-                                          If dlg Is Nothing Then Exit Sub
-                                          tmrSpeichern.Stop()
-                                          ' Mono's save dialog: the empty plain combo box is the file name.
-                                          dlg.Controls.OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) And c.Text = "").Text = strCsv
-                                          dlg.Controls.OfType(Of Button).Single(Function(b) b.Text = "Save").PerformClick()
-                                      End Sub
-        tmrSpeichern.Start()
+        OnDialog(Of Form)(Sub(dlg)
+                              ' Mono's save dialog: the empty plain combo box is the file name.
+                              dlg.Controls.OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) And c.Text = "").Text = strCsv
+                              dlg.Controls.OfType(Of Button).Single(Function(b) b.Text = "Save").PerformClick()
+                          End Sub)
         frm.btnExport.PerformClick()
         Dim strZeilen() As String = IO.File.ReadAllLines(strCsv).Where(Function(z) z <> "").ToArray()
         Assert.Equal(Enumerable.Range(1, strZeilen.Length).Select(Function(i) i & ";"), strZeilen.Select(Function(z) z.Substring(0, z.IndexOf(";") + 1)))

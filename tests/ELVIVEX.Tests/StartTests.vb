@@ -42,12 +42,10 @@ Public Class StartTests
         Dim blnEnde As Boolean = False
         OnDialog(Of frmAfterLoginVersion)(Sub(d)
                                               OnDialog(Of frmReplikation)(Sub(r)
-                                                                              Dim tmrEnde As New Timer With {.Interval = 50}
-                                                                              AddHandler tmrEnde.Tick, Sub()
-                                                                                                           Dim d2 = Application.OpenForms.OfType(Of frmAfterLoginVersion)().FirstOrDefault(Function(f) f IsNot d AndAlso f.Visible)
-                                                                                                           If d2 IsNot Nothing Then tmrEnde.Dispose() : blnEnde = True : d2.btnEnde.PerformClick()
-                                                                                                       End Sub
-                                                                              tmrEnde.Start()
+                                                                              OnDialog(Of frmAfterLoginVersion)(Sub(d2)
+                                                                                                                    blnEnde = True
+                                                                                                                    d2.btnEnde.PerformClick()
+                                                                                                                End Sub)
                                                                               strMeldung = strMeldungen(Sub() r.Button1.PerformClick())
                                                                           End Sub)
                                               d.btnSynchro.PerformClick()

@@ -36,11 +36,12 @@ Module TestKit
         Return String.Join("|", lstTexte)
     End Function
 
-    ''' <summary>Acts on the modal dialog of type T once it is up (ShowDialog runs the message loop).</summary>
+    ''' <summary>Acts on the modal dialog of type T once it is up (ShowDialog runs the message loop); forms already open are left alone.</summary>
     Sub OnDialog(Of T As Form)(ByVal act As Action(Of T))
+        Dim lstSchonOffen As List(Of Form) = Application.OpenForms.Cast(Of Form).ToList()
         Dim tmr As New Timer With {.Interval = 50}
         AddHandler tmr.Tick, Sub()
-                                 Dim frm As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
+                                 Dim frm As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible And Not lstSchonOffen.Contains(f))
                                  If frm IsNot Nothing Then tmr.Stop() : act(frm)
                              End Sub
         tmr.Start()
