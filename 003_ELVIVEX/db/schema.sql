@@ -1354,5 +1354,5 @@ BEGIN
   WHERE p.id = m.part_id AND ((p.part_n = NEW.item_n AND m.wrhs_id = NEW.wrhs_id) OR (p.part_n = OLD.item_n AND m.wrhs_id = OLD.wrhs_id));
   RETURN NULL;
 END $$;
-CREATE TRIGGER t_purch_det_ordered AFTER INSERT OR UPDATE OR DELETE ON t_purch_det
+CREATE TRIGGER t_purch_det_ordered AFTER INSERT OR UPDATE OF item_n, wrhs_id, qty, qty_rec_tot OR DELETE ON t_purch_det
   FOR EACH ROW EXECUTE FUNCTION t_purch_det_ordered();
