@@ -81,6 +81,10 @@ namespace vbSendMail
         {
             lock (this)
             {
+                if ((this.m_aEventSinkHelpers == null))
+                {
+                    return;
+                }
                 int index = 0;
                 int count = this.m_aEventSinkHelpers.Count;
                 // The loop stops after the first match, so a handler that was added twice must be
@@ -137,6 +141,10 @@ namespace vbSendMail
         {
             lock (this)
             {
+                if ((this.m_aEventSinkHelpers == null))
+                {
+                    return;
+                }
                 int index = 0;
                 int count = this.m_aEventSinkHelpers.Count;
                 for (
@@ -184,6 +192,10 @@ namespace vbSendMail
         {
             lock (this)
             {
+                if ((this.m_aEventSinkHelpers == null))
+                {
+                    return;
+                }
                 int index = 0;
                 int count = this.m_aEventSinkHelpers.Count;
                 for (
@@ -231,6 +243,10 @@ namespace vbSendMail
         {
             lock (this)
             {
+                if ((this.m_aEventSinkHelpers == null))
+                {
+                    return;
+                }
                 int index = 0;
                 int count = this.m_aEventSinkHelpers.Count;
                 for (
