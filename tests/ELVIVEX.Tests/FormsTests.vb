@@ -1,7 +1,7 @@
 Imports ELVIVEX
 
 ''' <summary>
-''' The dialogs and forms callers open (issue 8), each through its caller's own code, and arbeitstag.
+''' The dialogs and forms callers open, each through its caller's own code, and arbeitstag.
 ''' The program runs in German (dates as dd.mm.yyyy); the test database comes from test.sh.
 ''' </summary>
 Public Class FormsTests

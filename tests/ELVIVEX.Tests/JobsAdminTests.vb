@@ -2,7 +2,7 @@ Imports ELVIVEX
 
 ''' <summary>
 ''' The administrative jobs as a user does them: change of client and DB maintenance, parameters, the workstation
-''' prefix, the address tree, duplicates, documents, forecasts and the master-data lists (PLAN.md jobs 1-48).
+''' prefix, the address tree, duplicates, documents, forecasts and the master-data lists.
 ''' </summary>
 Public Class JobsAdminTests
     Implements IDisposable

@@ -2,7 +2,7 @@ Imports ELVIVEX
 
 ''' <summary>
 ''' Orders A/W/H, service orders, delivery notes and repair shipments, each driven through its forms as the program
-''' opens them (jobs 30, 34, 35, 36).
+''' opens them.
 ''' </summary>
 Public Class JobsOrderTests
     Implements IDisposable

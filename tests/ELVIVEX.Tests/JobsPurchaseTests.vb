@@ -1,8 +1,8 @@
 Imports ELVIVEX
 
 ''' <summary>
-''' Jobs 37-45 (invoices with XRechnung, credit notes, Intrastat, statistics, vendors, purchases, reorder proposals,
-''' goods receipt, customs) as a user does them: each form opened as its caller opens it, under an MDI parent.
+''' Invoices with XRechnung, credit notes, Intrastat, statistics, vendors, purchases, reorder proposals,
+''' goods receipt and customs as a user does them: each form opened as its caller opens it, under an MDI parent.
 ''' </summary>
 Public Class JobsPurchaseTests
     Implements IDisposable

@@ -1,7 +1,7 @@
 Imports ELVIVEX
 
 ''' <summary>
-''' Jobs 19-25 as a user does them: machines, systems and price lists, parts, customs tariffs, list-price calculation,
+''' Machines, systems and price lists, parts, customs tariffs, list-price calculation,
 ''' warehouse stock and scrap, stock reports; each through the forms as the program opens them.
 ''' </summary>
 Public Class JobsServiceTests

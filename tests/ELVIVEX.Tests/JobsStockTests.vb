@@ -1,8 +1,8 @@
 Imports ELVIVEX
 
 ''' <summary>
-''' Jobs 26-29 and 31-33 (stock transfer, samples, loaners, quotes, helpdesk call, tech search, order
-''' acknowledgements), each opened from frmMain's menu or frmStart's links as a user does.
+''' Stock transfer, samples, loaners, quotes, helpdesk call, tech search, order
+''' acknowledgements, each opened from frmMain's menu or frmStart's links as a user does.
 ''' </summary>
 Public Class JobsStockTests
     Implements IDisposable
