@@ -5,16 +5,16 @@ set -euo pipefail
 cd "$(dirname "$0")"
 # The program reads and writes dates and numbers as its German users' Windows does (day first, decimal comma).
 export LANG=de_DE.UTF-8
-dotnet build 003_ELVIVEX/src/ELVIVEX.vbproj -nologo -v q
+dotnet build ELVIVEX/src/ELVIVEX.vbproj -nologo -v q
 ver=$(ls /usr/lib/postgresql | sort -n | tail -1)
 pg_lsclusters -h | grep -q online || pg_ctlcluster "$ver" main start
 db=${ELVIVEX_DB:-elvivex}
-PGPASSWORD=elvivex psql -h localhost -U elvivex -d "$db" -c 'select 1' >/dev/null 2>&1 || PGDATABASE_APP=$db 003_ELVIVEX/db/create_db.sh "$(id -un)"
+PGPASSWORD=elvivex psql -h localhost -U elvivex -d "$db" -c 'select 1' >/dev/null 2>&1 || PGDATABASE_APP=$db ELVIVEX/db/create_db.sh "$(id -un)"
 if [ -z "${DISPLAY:-}" ]; then
   export DISPLAY=:98
   Xvfb $DISPLAY -screen 0 1280x1024x24 >/dev/null 2>&1 &
   sleep 1
 fi
-cd 003_ELVIVEX/src/bin/Debug/net48
+cd ELVIVEX/src/bin/Debug/net48
 sed -i "s/Initial Catalog=[^;]*/Initial Catalog=$db/" ELVIVEX.exe.config
 MONO_IOMAP=all exec mono ELVIVEX.exe "$@"

@@ -7,7 +7,7 @@ cd "$(dirname "$0")"
 export LANG=de_DE.UTF-8
 dotnet build ELVIVEX.slnx -nologo -v q
 db=${ELVIVEX_DB:-elvivex_test}
-PGDATABASE_APP=$db 003_ELVIVEX/db/create_db.sh "$(id -un)"
+PGDATABASE_APP=$db ELVIVEX/db/create_db.sh "$(id -un)"
 if [ -z "${DISPLAY:-}" ]; then
   export DISPLAY=:$((100 + $$ % 800))
   Xvfb $DISPLAY -screen 0 1280x1024x24 >/dev/null 2>&1 & xvfb=$!

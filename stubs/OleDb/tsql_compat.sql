@@ -1,6 +1,6 @@
 -- Stand-in for SQL Server's built-in functions and operators that the code's T-SQL uses, defined in PostgreSQL
 -- (part of the System.Data.OleDb stand-in in this folder, which hands the statements on to PostgreSQL through Npgsql).
--- What cannot be defined here is rewritten in the statement text by TSql.vb. Loaded by 003_ELVIVEX/db/create_db.sh first.
+-- What cannot be defined here is rewritten in the statement text by TSql.vb. Loaded by ELVIVEX/db/create_db.sh first.
 CREATE EXTENSION IF NOT EXISTS citext;
 CREATE SCHEMA IF NOT EXISTS dbo;
 

@@ -1,5 +1,5 @@
 // Stand-in for the vbSendMail SMTP component (the COM class clsSendMailClass), which cannot be had on this machine.
-// It is compiled into the vbSendMail assembly in place of the COM import 002_vbSendMail/src/clsSendMailClass.cs,
+// It is compiled into the vbSendMail assembly in place of the COM import vbSendMail/src/clsSendMailClass.cs,
 // so the program's New vbSendMail.clsSendMail makes this class. It sends for real with System.Net.Mail to
 // SMTPHost ("host" or "host:port", port 25 when none is given), logging in when UserName is set. Recipient,
 // CcRecipient and Attachment take several entries separated by ";", the display names likewise. Send raises Status,

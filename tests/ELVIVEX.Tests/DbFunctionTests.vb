@@ -1,5 +1,5 @@
 ''' <summary>
-''' The dbo functions of 003_ELVIVEX/db/schema.sql, called as the program calls them, through basDataAccess on the
+''' The dbo functions of ELVIVEX/db/schema.sql, called as the program calls them, through basDataAccess on the
 ''' test database that test.sh creates (its user 1 is the OS user running the tests).
 ''' </summary>
 Public Class DbFunctionTests
