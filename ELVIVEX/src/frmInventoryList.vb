@@ -96,7 +96,7 @@ Public Class frmInventoryList
         llaReport.AutoShowSelectFile = False
         llaReport.AutoShowPrintOptions = False
         llaReport.ConvertCRLF = True
-        llaReport.AutoDestination = 512
+        llaReport.AutoDestination = combit.ListLabel11.LlPrintMode.Preview
         Try
             ' Holding Ctrl while clicking opens the layout designer instead of printing.
             If Control.ModifierKeys = Keys.Control Then

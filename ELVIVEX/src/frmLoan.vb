@@ -425,8 +425,8 @@ Partial Public Class frmLoan
         llaReport.AutoShowSelectFile = False
         llaReport.AutoShowPrintOptions = False
         llaReport.ConvertCRLF = True
-        llaReport.AutoMasterMode = 1
-        llaReport.AutoDestination = &H200
+        llaReport.AutoMasterMode = combit.ListLabel11.LlAutoMasterMode.AsFields
+        llaReport.AutoDestination = combit.ListLabel11.LlPrintMode.Preview
         Try
             ' Holding only Ctrl opens the label designer. Ctrl with any other modifier prints.
             If Me.ModifierKeys = Keys.Control Then

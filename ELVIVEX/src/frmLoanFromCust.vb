@@ -199,7 +199,7 @@ Public Class frmLoanFromCust
                 strSQL &= "SN=" & TxtToDB(txtSN.Text) & " "
                 strSQL &= "where Mach_ID=" & intMachId & " and Part_ID=" & intPartId & " and SN='" & Replace(Me.txtSNNeu.Text, "'", "''") & "'"
                 blnOK = blnOK And ExecuteSQL(strSQL, 30)
-                MsgBox("The Part_n was changed in Systemconfiguration to: " & Me.txtPart_n.Text & Chr(13) & "The SN was changed in Systemconfiguration to: " & Me.txtSN.Text)
+                MsgBox("The Part_n was changed in Systemconfiguration to: " & Me.txtPart_n.Text & vbCr & "The SN was changed in Systemconfiguration to: " & Me.txtSN.Text)
             Else
                 ' The transaction stays open while this dialog waits. Answering No leaves the
                 ' configuration unchanged.

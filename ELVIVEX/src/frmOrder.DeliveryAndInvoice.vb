@@ -75,10 +75,9 @@ Partial Public Class frmOrder
         Res = MsgBox("Do you really want to create a new Delivery Note and book the Parts?" & vbCr &
                                "Yes      = Print and book" & vbCr &
                                "No       = Print no booking" & vbCr &
-                               "Cancel = Do nothing", MsgBoxStyle.OkCancel + MsgBoxStyle.Question + MsgBoxStyle.AbortRetryIgnore, "New Delivery Note and Warehouse booking")
+                               "Cancel = Do nothing", MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel, "New Delivery Note and Warehouse booking")
 
-        ' Res can be Yes, No or Cancel. OkCancel (1) plus AbortRetryIgnore (2) make the
-        ' YesNoCancel (3) button set, which matches the three choices in the prompt.
+        ' Res can be Yes, No or Cancel, the three choices in the prompt.
         If Res = MsgBoxResult.Cancel Then Exit Sub
 
         BeginTransaction()

@@ -127,7 +127,7 @@ Partial Public Class frmOrder
         strInsert = "insert into T_Purch_Det_XL (Purch_ID,Order_n,Pos,Loan_n,Part_n,ItemDesc,ProdLine,SN,Bin,Sales_Memo,Rec_Rem,Booked,Rec) "
         ' Only the current loaner row is copied, always as Pos 1, with Booked and Rec at 0; a
         ' loaner with no T_Warehouse_Loan row gets the bin 'OEM Shelf'.
-        strInsert = strInsert & "select " & cInt(intID) & ",T_Order.Order_n,1,T_Order_Det_XL.Loan_n,T_Order_Det_XL.Part_n,T_Order_Det_XL.ItemDesc,T_Order_Det_XL.ProdLine,T_Order_Det_XL.SN,isNull(T_Warehouse_Loan.Bin,'OEM Shelf'),'','',0,0 "
+        strInsert = strInsert & "select " & intID & ",T_Order.Order_n,1,T_Order_Det_XL.Loan_n,T_Order_Det_XL.Part_n,T_Order_Det_XL.ItemDesc,T_Order_Det_XL.ProdLine,T_Order_Det_XL.SN,isNull(T_Warehouse_Loan.Bin,'OEM Shelf'),'','',0,0 "
         strInsert = strInsert & "From T_Order_Det_XL "
         strInsert = strInsert & "Inner Join T_Order on (T_Order.ID = T_Order_Det_XL.Orde_ID) "
         strInsert = strInsert & "Left Join T_Warehouse_Loan on (T_Order_Det_XL.Loan_n = T_Warehouse_Loan.Loan_n) "

@@ -121,11 +121,11 @@ Public Class frmProjektSuchen
         llaReport = New ListLabel
         llaReport.LicensingInfo = "<LL_LICENSE_KEY>"
         llaReport.DataSource = GetDataSet(GetSQL() & "order by EO_d")
-        llaReport.AutoDesignerFile = CStr(AppSettingsManager.AppPath & "\VendorReport.lst")
+        llaReport.AutoDesignerFile = AppSettingsManager.AppPath & "\VendorReport.lst"
         llaReport.AutoShowSelectFile = False
         llaReport.AutoShowPrintOptions = False
         llaReport.ConvertCRLF = True
-        llaReport.AutoDestination = CType(512, combit.ListLabel11.LlPrintMode)
+        llaReport.AutoDestination = combit.ListLabel11.LlPrintMode.Preview
         Try
             If Windows.Forms.Control.ModifierKeys = Windows.Forms.Keys.Control Then
                 llaReport.Design()

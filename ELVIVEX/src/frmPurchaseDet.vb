@@ -174,8 +174,8 @@ Partial Public Class frmPurchaseDet
         If frmTemp.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' Column 1 of the picker's current row holds the part number, and column 2 holds the
             ' description.
-            Me.txtItem_n.Text = CType(frmTemp.grdListe, System.Windows.Forms.DataGrid).Item(CType(frmTemp.grdListe, System.Windows.Forms.DataGrid).CurrentRowIndex, 1)
-            Me.txtItemDesc.Text = CType(frmTemp.grdListe, System.Windows.Forms.DataGrid).Item(CType(frmTemp.grdListe, System.Windows.Forms.DataGrid).CurrentRowIndex, 2)
+            Me.txtItem_n.Text = frmTemp.grdListe.Item(frmTemp.grdListe.CurrentRowIndex, 1)
+            Me.txtItemDesc.Text = frmTemp.grdListe.Item(frmTemp.grdListe.CurrentRowIndex, 2)
             GetCost()
             GetDiscount()
         End If

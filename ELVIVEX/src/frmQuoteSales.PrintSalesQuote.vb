@@ -41,7 +41,7 @@ Partial Public Class frmQuoteSales
                 .Selection.TypeText(Text:=txtQuote_ad.Text)
 
                 '-----Angebots-Nr-------
-                .Selection.GoTo(What:=-1, Name:="Quote_n")
+                .Selection.GoTo(What:=wdGoToBookmark, Name:="Quote_n")
                 ' The quote number is order type, number and activity joined without separators.
                 ' The same string heads the item section.
                 .Selection.TypeText(Text:=cboOrder_type.SelectedValue & txtQUOTE_n.Text & cboActivity.SelectedValue)
@@ -74,7 +74,7 @@ Partial Public Class frmQuoteSales
                 .Selection.TypeText(Text:=mvs(GetWert("Select Absender from T_User where UserShort=(Select T_MasterData.GShort from T_Masterdata inner join T_MasterType on T_MasterData.Type_ID=T_MasterType.ID where T_MasterType.PrgType='UIng'and T_MasterData.GLong=" & TxtToDB(cboContact.SelectedValue) & ")")))
 
                 '-----Produkt-------
-                .Selection.GoTo(What:=-1, Name:="Product")
+                .Selection.GoTo(What:=wdGoToBookmark, Name:="Product")
                 .Selection.TypeText(Text:=txtProdukt.Text)
                 '------Bild einsetzen---------
                 .ActiveDocument.Bookmarks("pic").Select()
@@ -98,7 +98,7 @@ Partial Public Class frmQuoteSales
                     dblSum_e += Math.Round(dr_sum("Price") * dr_sum("Qty"), 2)
                 Next
                 'Preisinfo einsetzen
-                .Selection.GoTo(What:=-1, Name:="PricingSum")
+                .Selection.GoTo(What:=wdGoToBookmark, Name:="PricingSum")
                 ' Only non-optional items are totalled here. Optional items never enter the price
                 ' summary.
                 PrintPriceSummary(wdApp, dblSum_e)
@@ -128,7 +128,7 @@ Partial Public Class frmQuoteSales
                 '2. If description is set externally as ".TEXT", the Rtf is auto-generated, but the text is cut! Setting the text ALWAYS uses clipboard data!
 
                 'Artikel_long einfügen
-                .Selection.GoTo(What:=-1, Name:="Artikel_lang")
+                .Selection.GoTo(What:=wdGoToBookmark, Name:="Artikel_lang")
 
                 dtArtikeldaten = GetDataSet("Select T_Quote_Det.Pos,T_Part.Part_n,T_Quote_Det.Qty,T_Quote_Det.ItemDesc,T_Quote_Det.Price,DescLong from T_Quote_Det inner join T_Part on T_Quote_Det.Part_ID=T_Part.ID where Optional=0 and Quot_ID=" & intID).Tables(0)
 
@@ -192,7 +192,7 @@ Partial Public Class frmQuoteSales
                 Next
 
                 'Artikel einfügen
-                .Selection.GoTo(What:=-1, Name:="Optional")
+                .Selection.GoTo(What:=wdGoToBookmark, Name:="Optional")
                 For Each dr_o In dtArtikeldaten.Rows
                     .Selection.TypeText(Text:=dr_o("Pos").ToString)
                     .Selection.MoveRight(Unit:=wdCell)
@@ -234,7 +234,7 @@ Partial Public Class frmQuoteSales
                 Next
 
                 'Konditionen einfügen
-                .Selection.GoTo(What:=-1, Name:="Conditions")
+                .Selection.GoTo(What:=wdGoToBookmark, Name:="Conditions")
 
                 '-----Vorgang-----
 
@@ -284,7 +284,7 @@ Partial Public Class frmQuoteSales
                 'AGBs hier im Dokument suchen und ändern
                 If chkAGB.Checked Then
                     ' When unchecked, the bookmark keeps whatever text the template has there.
-                    .Selection.GoTo(What:=-1, Name:="AGBs")
+                    .Selection.GoTo(What:=wdGoToBookmark, Name:="AGBs")
                     .Selection.TypeText(Text:="Our 'General Terms of Sale and Delivery' apply (available upon request)")
                 End If
 
