@@ -40,7 +40,7 @@ Public Class clsDataGridView
     ''' Only the right button opens the menu. The point is converted to client coordinates because
     ''' Show places the menu relative to this grid.
     ''' </summary>
-    Private Sub clsDatagrid_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseUp
+    Private Sub clsDataGridView_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseUp
         If e.Button = Windows.Forms.MouseButtons.Right Then
             mnuContext.Show(Me, PointToClient(MousePosition))
 

@@ -63,7 +63,7 @@ Public Class frmMaschineSuchenklein
         End If
     End Sub
 
-    Private Sub txtKunde_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtName.KeyDown
+    Private Sub txtName_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtName.KeyDown
         If e.KeyCode = Keys.Enter Then
             btnSuchen.PerformClick()
         End If

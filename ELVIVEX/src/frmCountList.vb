@@ -10,7 +10,7 @@ Public Class frmCountList
 #End Region
 
 #Region "Event Handlers"
-    Private Sub frmDokumentSuchen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmCountList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' ID is the value so that it matches T_Warehouse_Part.Wrhs_ID.
         cboWarehouse.DataSource = GetDataSet("Select ID, Warehouse from T_Warehouse ").Tables(0)
         cboWarehouse.DisplayMember = "Warehouse"

@@ -146,7 +146,7 @@ Public Class frmDeliSuchen
         End If
     End Sub
 
-    Private Sub frmLoanSuchen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmDeliSuchen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         SetBenutzerrechte()
     End Sub
 

@@ -414,7 +414,7 @@ Public Class frmHelpdesk
         frm.cboRespeng.SelectedValue = cboRespeng.SelectedValue
     End Sub
 
-    Private Sub frmOrder_Shown(sender As System.Object, e As System.EventArgs) Handles MyBase.Shown
+    Private Sub frmHelpdesk_Shown(sender As System.Object, e As System.EventArgs) Handles MyBase.Shown
         ' The lists are filled before the order's values are loaded into the controls.
         FillCbos()
         If intID Then

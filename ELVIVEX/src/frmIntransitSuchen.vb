@@ -1,5 +1,5 @@
 Public Class frmIntransitSuchen
-    Private Sub frmLoanSuchen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmIntransitSuchen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         SetBenutzerrechte()
     End Sub
 

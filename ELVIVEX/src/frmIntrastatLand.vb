@@ -28,7 +28,7 @@ Public Class frmIntrastatLand
         CType(frmListe, frmStammdaten).LoadGrid()
     End Sub
 
-    Private Sub frmStammEingabe_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmIntrastatLand_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If intID <> 0 Then
             FillForm("Select *,[2-Code]as [2Code],[3-Code] as [3Code] from T_Intrastat_Land where ID=" & intID, Me)
         End If

@@ -4,7 +4,7 @@ Public Class frmInventoryList
         InitializeComponent()
     End Sub
 
-    Private Sub frmDokumentSuchen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmInventoryList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         cboWarehouse.DataSource = GetDataSetC("Select ID, Warehouse from T_Warehouse ").Tables(0)
         cboWarehouse.DisplayMember = "Warehouse"
         cboWarehouse.ValueMember = "ID"

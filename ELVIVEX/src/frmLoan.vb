@@ -391,7 +391,7 @@ Partial Public Class frmLoan
         oFrm.Dispose()
     End Sub
 
-    Private Sub txtPart_ID_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPart_n.DoubleClick
+    Private Sub txtPart_n_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPart_n.DoubleClick
         Dim oFrm As New frmPart
         oFrm.MdiParent = Me.MdiParent
         ' Opens the part with intPartID, which is still zero when no part has been loaded or

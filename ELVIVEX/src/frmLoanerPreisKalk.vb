@@ -434,7 +434,7 @@ Public Class frmLoanerPreisKalk
     ''' The form starts in Repair mode with adjustment 1. The Repair button is disabled to match
     ''' intRLE 1. The short user name is stored with each price change.
     ''' </summary>
-    Private Sub frmPartsPreisKalk_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmLoanerPreisKalk_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         txtUser = GetWert("select UserShort from T_User where Id =" & intGetUserID())
         txtAdjustFactor.Text = 1

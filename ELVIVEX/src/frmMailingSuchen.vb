@@ -89,7 +89,7 @@ Public Class frmMailingSuchen
         End If
     End Sub
 
-    Private Sub grdKunde_DoubleClick(ByVal sender As Object, ByVal e As EventArgs) Handles grdMailing.DoubleClick
+    Private Sub grdMailing_DoubleClick(ByVal sender As Object, ByVal e As EventArgs) Handles grdMailing.DoubleClick
         Call Bearbeiten()
     End Sub
 

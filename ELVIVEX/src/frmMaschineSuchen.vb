@@ -106,7 +106,7 @@ Public Class frmMaschineSuchen
 
     End Sub
 
-    Private Sub frmDokumentSuchen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMaschineSuchen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         SetBenutzerrechte()
 
     End Sub

@@ -121,7 +121,7 @@ Public Class frmMitarbeiter
         Close()
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAdresse.Click
+    Private Sub btnAdresse_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAdresse.Click
         Dim frm As New frmEmailSuchen
         If frm.ShowDialog() = DialogResult.OK Then
             ' Column 0 of the chosen grid row holds the address ID; the text is then reloaded from

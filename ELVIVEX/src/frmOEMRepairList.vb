@@ -94,7 +94,7 @@ Public Class frmOEMRepairList
     End Sub
 
 
-    Private Sub frmLoanSuchen_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmOEMRepairList_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         SetBenutzerrechte()
     End Sub
 
@@ -112,7 +112,7 @@ Public Class frmOEMRepairList
         End If
     End Sub
 
-    Private Sub txtMachine_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtItem_n.KeyDown
+    Private Sub txtItem_n_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtItem_n.KeyDown
         If e.KeyCode = Keys.Enter Then
             Me.btnSuchen.PerformClick()
         End If

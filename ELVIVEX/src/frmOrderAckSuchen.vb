@@ -96,7 +96,7 @@ Public Class frmOrderAckSuchen
         End If
     End Sub
 
-    Private Sub frmLoanSuchen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmOrderAckSuchen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         SetBenutzerrechte()
     End Sub
 

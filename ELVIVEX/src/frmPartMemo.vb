@@ -56,7 +56,7 @@ Public Class frmPartMemo
     ''' <summary>
     ''' For an existing row, intPartID is read from the row, so the caller only needs to set intID.
     ''' </summary>
-    Private Sub frmCustomsTarif_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmPartMemo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim strSql As String
         If intID <> 0 Then
 

@@ -132,7 +132,7 @@ Public Class frmPartSuchen
         End If
     End Sub
 
-    Private Sub frmDokumentSuchen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmPartSuchen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Rights are applied before anything else on load.
         SetBenutzerrechte()
 

@@ -60,7 +60,7 @@ Public Class frmPartSuchenklein
         End If
     End Sub
 
-    Private Sub txtKunde_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtPart_n.KeyDown
+    Private Sub txtPart_n_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtPart_n.KeyDown
         If e.KeyCode = Keys.Enter Then
             Me.btnSuchen.PerformClick()
         End If

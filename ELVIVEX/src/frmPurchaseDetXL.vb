@@ -4,7 +4,7 @@ Public Class frmPurchaseDetXL
     Public frmListe As Form
 
 #Region "Form Events"
-    Private Sub frmPurch_Det_XL_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmPurchaseDetXL_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         FillCbos()
         ' intID 0 means a new record. The caller sets intID and intPurch_ID before showing the
         ' form.

@@ -342,7 +342,7 @@ Partial Public Class frmQuoteSales
         PrintQuote("QuoteContLogo.lst")
     End Sub
 
-    Private Sub frmQuote_Shown(sender As System.Object, e As System.EventArgs) Handles Me.Shown
+    Private Sub frmQuoteSales_Shown(sender As System.Object, e As System.EventArgs) Handles Me.Shown
         Dim strSQL As String
         If intID <> 0 Then
             strSQL = "SELECT T_Quote.* "

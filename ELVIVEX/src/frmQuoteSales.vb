@@ -105,7 +105,7 @@ Partial Public Class frmQuoteSales
         Return blnSaved
     End Function
 
-    Private Sub frmQuote_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmQuoteSales_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         FillCbos()
         SetBenutzerrechte()
     End Sub

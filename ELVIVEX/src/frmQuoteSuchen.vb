@@ -130,7 +130,7 @@ Public Class frmQuoteSuchen
 
     End Sub
 
-    Private Sub frmLoanSuchen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmQuoteSuchen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.cboAct.DataSource = GetDataSetC("Select T_MasterData.GShort,T_MasterData.GLong " & _
                     " from T_MasterData inner join T_MasterType on T_MasterData.Type_ID=T_MasterType.ID" & _
                     " where T_MasterType.PrgType='ActC' and T_MasterData.Aktiv = 1 order by 2").Tables(0)
@@ -193,7 +193,7 @@ Public Class frmQuoteSuchen
         End If
     End Sub
 
-    Private Sub cboOrder_type_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cboAct.KeyDown
+    Private Sub cboAct_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles cboAct.KeyDown
         If e.KeyCode = Keys.Enter Then
             btnSuchen.PerformClick()
         End If

@@ -7,7 +7,7 @@ Public Class frmRepair
 
 
     '------------------------------------------------------------------------------------------------------------
-    Private Sub frmPurchaseSuchen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmRepair_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         FillCbos()
 

@@ -44,7 +44,7 @@ Public Class frmRepairEdit
 
     End Function
 
-    Private Sub frmOrderDet_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmRepairEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' The caller must set these fields before showing the form, because Load copies them only
         ' once.

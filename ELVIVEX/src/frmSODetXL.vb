@@ -35,7 +35,7 @@ Public Class frmSODetXL
             Return ExecuteSQL(strSQL, 30)
         End If
     End Function
-    Private Sub frmOrderDetXL_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSODetXL_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         FillCbos()
         If intID <> 0 Then

@@ -68,7 +68,7 @@ Public Class frmSOOrderDet
 
     End Function
 
-    Private Sub frmOrderDet_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSOOrderDet_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim strSQL As String
 
         FillCbos()

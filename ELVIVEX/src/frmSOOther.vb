@@ -81,7 +81,7 @@ Public Class frmSOOther
 
 	End Sub
 
-	Private Sub frmSODiem_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+	Private Sub frmSOOther_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 		If Me.intID <> 0 Then
             Dim sql As String

@@ -115,7 +115,7 @@ Public Class frmSOSuchen
         End If
     End Sub
 
-    Private Sub frmLoanSuchen_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSOSuchen_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Call FillCbos()
         ' Preselects the logged-in user's engineer, because GLong is both the displayed text and

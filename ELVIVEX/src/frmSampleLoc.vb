@@ -9,13 +9,13 @@ Public Class frmSampleLoc
         Me.Close()
     End Sub
 
-    Private Sub frmSample_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSampleLoc_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         cboLoca.DataSource = basDataAccess.GetDataSetC("Select T_MasterData.ID,T_MasterData.GLong from T_MasterData inner join T_MasterType on T_MasterData.Type_ID=T_MasterType.ID where T_MasterType.PrgType='SaLo' and T_MasterData.Aktiv = 1 order by 2").Tables(0)
         cboLoca.DisplayMember = "GLong"
         cboLoca.ValueMember = "ID"
     End Sub
 
-    Private Sub frmSample_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Private Sub frmSampleLoc_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         ' Set only after Shown, so the SelectedIndexChanged raised when Load binds the DataSource
         ' does not fill in dates.
         blnLoaded = True

@@ -106,7 +106,7 @@ Public Class frmSampleSuchen
     End Sub
 
 
-    Private Sub frm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSampleSuchen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call SetBenutzerrechte()
     End Sub
 
@@ -139,7 +139,7 @@ Public Class frmSampleSuchen
         frmSample.Show()
     End Sub
 
-    Private Sub txtSystem_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtCustomer.KeyDown
+    Private Sub txtCustomer_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtCustomer.KeyDown
         If e.KeyCode = Keys.Enter Then
             btnSuchen.PerformClick()
         End If

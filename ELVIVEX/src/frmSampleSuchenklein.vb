@@ -51,7 +51,7 @@ Public Class frmSampleSuchenklein
     End Sub
 
     'Wenn im Suchfeld die Taste Return gedrückt wurde, gleich als Klick auf den Suchbutton listen
-    Private Sub txtKunde_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtSample_n.KeyDown
+    Private Sub txtSample_n_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtSample_n.KeyDown
         If e.KeyCode = Windows.Forms.Keys.Enter Then
             btnSuchen.PerformClick()
         End If

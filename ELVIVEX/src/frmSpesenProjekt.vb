@@ -6,7 +6,7 @@ Public Class frmSpesenProjekt
     ''' </summary>
     Public intPrStID As Integer
 
-    Private Sub frmSpesen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSpesenProjekt_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Dim strSQL As String
         If intPrStID <> 0 Then

@@ -31,7 +31,7 @@ Public Class frmStammTexte
         CType(frmListe, frmStammdaten).LoadGrid()
     End Sub
 
-    Private Sub frmStammEingabe_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmStammTexte_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim FrmStamm As New frmStammEingabe
         Me.Text = "Emailtext-pflege"
         If intID <> 0 Then

@@ -69,7 +69,7 @@ Public Class frmUser
 
     End Sub
 
-    Private Sub frmStammEingabe_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmUser_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim dt As DataTable
 
         'Usergruppen laden für die ComboBox

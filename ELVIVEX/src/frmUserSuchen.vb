@@ -33,7 +33,7 @@ Public Class frmUserSuchen
             grdKunde.Select(grdKunde.CurrentCell.RowNumber)
         End If
     End Sub
-    Private Sub txtKunde_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtUser.KeyDown
+    Private Sub txtUser_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtUser.KeyDown
         ' Enter runs the search like the button.
         If e.KeyCode = Keys.Enter Then
             btnSuchen.PerformClick()

@@ -109,7 +109,7 @@ Public Class frmVendorSuchen
 
     End Sub
 
-    Private Sub frmDokumentSuchen_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmVendorSuchen_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         SetBenutzerrechte()
 

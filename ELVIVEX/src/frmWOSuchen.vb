@@ -115,7 +115,7 @@ Public Class frmWOSuchen
         btnBearbeiten.PerformClick()
     End Sub
 
-    Private Sub frmLoanSuchen_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmWOSuchen_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Me.WindowState = FormWindowState.Maximized
 

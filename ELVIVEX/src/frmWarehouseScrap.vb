@@ -73,7 +73,7 @@ Public Class frmWarehouseScrap
         Me.Close()
     End Sub
 
-    Private Sub frmWarehouse_Part_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmWarehouseScrap_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         FillCbos()
 
         ' With intID 0 nothing is loaded, so Save stops at the empty quantity check.

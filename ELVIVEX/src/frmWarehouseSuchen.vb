@@ -112,7 +112,7 @@ Public Class frmWarehouseSuchen
         End If
     End Sub
 
-    Private Sub frmDokumentSuchen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmWarehouseSuchen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim ds As DataSet
         Dim strSQL As String
 
