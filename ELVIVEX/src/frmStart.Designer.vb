@@ -17,7 +17,7 @@ Partial Class frmStart
     Friend WithEvents picHintergrund As System.Windows.Forms.PictureBox
     Friend WithEvents lnkMandant As BriteVan.clsLinkLabel
     Friend WithEvents lnkParameter As BriteVan.clsLinkLabel
-    Friend WithEvents lnkAnrede As BriteVan.clsLinkLabel
+    Friend WithEvents lnkPart As BriteVan.clsLinkLabel
     Friend WithEvents lnkWiedervorlage As BriteVan.clsLinkLabel
     Friend WithEvents lblExtras As System.Windows.Forms.Label
     Friend WithEvents lblStammdaten As System.Windows.Forms.Label
@@ -40,10 +40,10 @@ Partial Class frmStart
     Friend WithEvents lnkOutlook As BriteVan.clsLinkLabel
     Friend WithEvents lnkSyncro As BriteVan.clsLinkLabel
     Friend WithEvents lnkMaschine As BriteVan.clsLinkLabel
-    Friend WithEvents InkLoans As BriteVan.clsLinkLabel
-    Friend WithEvents InkQuote As BriteVan.clsLinkLabel
-    Friend WithEvents InkOrder As BriteVan.clsLinkLabel
-    Friend WithEvents InkVendor As BriteVan.clsLinkLabel
+    Friend WithEvents lnkLoans As BriteVan.clsLinkLabel
+    Friend WithEvents lnkQuote As BriteVan.clsLinkLabel
+    Friend WithEvents lnkOrder As BriteVan.clsLinkLabel
+    Friend WithEvents lnkVendor As BriteVan.clsLinkLabel
     Friend WithEvents picLoans As BriteVan.clsLinkPictureBox
     Friend WithEvents picQuote As BriteVan.clsLinkPictureBox
     Friend WithEvents picOrder As BriteVan.clsLinkPictureBox
@@ -60,7 +60,7 @@ Partial Class frmStart
       Me.picHintergrund = New System.Windows.Forms.PictureBox
       Me.lnkMandant = New BriteVan.clsLinkLabel
       Me.lnkParameter = New BriteVan.clsLinkLabel
-      Me.lnkAnrede = New BriteVan.clsLinkLabel
+      Me.lnkPart = New BriteVan.clsLinkLabel
       Me.lnkMaschine = New BriteVan.clsLinkLabel
       Me.lnkSuchen = New BriteVan.clsLinkLabel
       Me.lnkWiedervorlage = New BriteVan.clsLinkLabel
@@ -83,13 +83,13 @@ Partial Class frmStart
       Me.lnkOutlook = New BriteVan.clsLinkLabel
       Me.picSyncro = New BriteVan.clsLinkPictureBox
       Me.lnkSyncro = New BriteVan.clsLinkLabel
-      Me.InkLoans = New BriteVan.clsLinkLabel
-      Me.InkQuote = New BriteVan.clsLinkLabel
-      Me.InkOrder = New BriteVan.clsLinkLabel
+      Me.lnkLoans = New BriteVan.clsLinkLabel
+      Me.lnkQuote = New BriteVan.clsLinkLabel
+      Me.lnkOrder = New BriteVan.clsLinkLabel
       Me.picLoans = New BriteVan.clsLinkPictureBox
       Me.picQuote = New BriteVan.clsLinkPictureBox
       Me.picOrder = New BriteVan.clsLinkPictureBox
-      Me.InkVendor = New BriteVan.clsLinkLabel
+      Me.lnkVendor = New BriteVan.clsLinkLabel
       Me.picVendor = New BriteVan.clsLinkPictureBox
       Me.lnkSearch = New BriteVan.clsLinkLabel
       Me.picSearch = New BriteVan.clsLinkPictureBox
@@ -153,15 +153,15 @@ Partial Class frmStart
       Me.lnkParameter.TabIndex = 13
       Me.lnkParameter.Text = "Parameter"
       '
-      'lnkAnrede
+      'lnkPart
       '
-      Me.lnkAnrede.Font = New System.Drawing.Font("Tahoma", 10.0!)
-      Me.lnkAnrede.ImeMode = System.Windows.Forms.ImeMode.NoControl
-      Me.lnkAnrede.Location = New System.Drawing.Point(488, 176)
-      Me.lnkAnrede.Name = "lnkAnrede"
-      Me.lnkAnrede.Size = New System.Drawing.Size(120, 23)
-      Me.lnkAnrede.TabIndex = 6
-      Me.lnkAnrede.Text = "Search Parts"
+      Me.lnkPart.Font = New System.Drawing.Font("Tahoma", 10.0!)
+      Me.lnkPart.ImeMode = System.Windows.Forms.ImeMode.NoControl
+      Me.lnkPart.Location = New System.Drawing.Point(488, 176)
+      Me.lnkPart.Name = "lnkPart"
+      Me.lnkPart.Size = New System.Drawing.Size(120, 23)
+      Me.lnkPart.TabIndex = 6
+      Me.lnkPart.Text = "Search Parts"
       '
       'lnkMaschine
       '
@@ -386,35 +386,35 @@ Partial Class frmStart
       Me.lnkSyncro.TabIndex = 15
       Me.lnkSyncro.Text = "Synchronization"
       '
-      'InkLoans
+      'lnkLoans
       '
-      Me.InkLoans.Font = New System.Drawing.Font("Tahoma", 10.0!)
-      Me.InkLoans.ImeMode = System.Windows.Forms.ImeMode.NoControl
-      Me.InkLoans.Location = New System.Drawing.Point(488, 272)
-      Me.InkLoans.Name = "InkLoans"
-      Me.InkLoans.Size = New System.Drawing.Size(112, 23)
-      Me.InkLoans.TabIndex = 8
-      Me.InkLoans.Text = "Search Loaner"
+      Me.lnkLoans.Font = New System.Drawing.Font("Tahoma", 10.0!)
+      Me.lnkLoans.ImeMode = System.Windows.Forms.ImeMode.NoControl
+      Me.lnkLoans.Location = New System.Drawing.Point(488, 272)
+      Me.lnkLoans.Name = "lnkLoans"
+      Me.lnkLoans.Size = New System.Drawing.Size(112, 23)
+      Me.lnkLoans.TabIndex = 8
+      Me.lnkLoans.Text = "Search Loaner"
       '
-      'InkQuote
+      'lnkQuote
       '
-      Me.InkQuote.Font = New System.Drawing.Font("Tahoma", 10.0!)
-      Me.InkQuote.ImeMode = System.Windows.Forms.ImeMode.NoControl
-      Me.InkQuote.Location = New System.Drawing.Point(488, 320)
-      Me.InkQuote.Name = "InkQuote"
-      Me.InkQuote.Size = New System.Drawing.Size(112, 23)
-      Me.InkQuote.TabIndex = 9
-      Me.InkQuote.Text = "Search Quote"
+      Me.lnkQuote.Font = New System.Drawing.Font("Tahoma", 10.0!)
+      Me.lnkQuote.ImeMode = System.Windows.Forms.ImeMode.NoControl
+      Me.lnkQuote.Location = New System.Drawing.Point(488, 320)
+      Me.lnkQuote.Name = "lnkQuote"
+      Me.lnkQuote.Size = New System.Drawing.Size(112, 23)
+      Me.lnkQuote.TabIndex = 9
+      Me.lnkQuote.Text = "Search Quote"
       '
-      'InkOrder
+      'lnkOrder
       '
-      Me.InkOrder.Font = New System.Drawing.Font("Tahoma", 10.0!)
-      Me.InkOrder.ImeMode = System.Windows.Forms.ImeMode.NoControl
-      Me.InkOrder.Location = New System.Drawing.Point(488, 368)
-      Me.InkOrder.Name = "InkOrder"
-      Me.InkOrder.Size = New System.Drawing.Size(112, 23)
-      Me.InkOrder.TabIndex = 10
-      Me.InkOrder.Text = "Search Order"
+      Me.lnkOrder.Font = New System.Drawing.Font("Tahoma", 10.0!)
+      Me.lnkOrder.ImeMode = System.Windows.Forms.ImeMode.NoControl
+      Me.lnkOrder.Location = New System.Drawing.Point(488, 368)
+      Me.lnkOrder.Name = "lnkOrder"
+      Me.lnkOrder.Size = New System.Drawing.Size(112, 23)
+      Me.lnkOrder.TabIndex = 10
+      Me.lnkOrder.Text = "Search Order"
       '
       'picLoans
       '
@@ -446,15 +446,15 @@ Partial Class frmStart
       Me.picOrder.TabIndex = 63
       Me.picOrder.TabStop = False
       '
-      'InkVendor
+      'lnkVendor
       '
-      Me.InkVendor.Font = New System.Drawing.Font("Tahoma", 10.0!)
-      Me.InkVendor.ImeMode = System.Windows.Forms.ImeMode.NoControl
-      Me.InkVendor.Location = New System.Drawing.Point(488, 416)
-      Me.InkVendor.Name = "InkVendor"
-      Me.InkVendor.Size = New System.Drawing.Size(112, 23)
-      Me.InkVendor.TabIndex = 11
-      Me.InkVendor.Text = "Search Vendor"
+      Me.lnkVendor.Font = New System.Drawing.Font("Tahoma", 10.0!)
+      Me.lnkVendor.ImeMode = System.Windows.Forms.ImeMode.NoControl
+      Me.lnkVendor.Location = New System.Drawing.Point(488, 416)
+      Me.lnkVendor.Name = "lnkVendor"
+      Me.lnkVendor.Size = New System.Drawing.Size(112, 23)
+      Me.lnkVendor.TabIndex = 11
+      Me.lnkVendor.Text = "Search Vendor"
       '
       'picVendor
       '
@@ -495,13 +495,13 @@ Partial Class frmStart
       Me.Controls.Add(Me.picSearch)
       Me.Controls.Add(Me.lnkSearch)
       Me.Controls.Add(Me.picVendor)
-      Me.Controls.Add(Me.InkVendor)
+      Me.Controls.Add(Me.lnkVendor)
       Me.Controls.Add(Me.picOrder)
       Me.Controls.Add(Me.picQuote)
       Me.Controls.Add(Me.picLoans)
-      Me.Controls.Add(Me.InkOrder)
-      Me.Controls.Add(Me.InkQuote)
-      Me.Controls.Add(Me.InkLoans)
+      Me.Controls.Add(Me.lnkOrder)
+      Me.Controls.Add(Me.lnkQuote)
+      Me.Controls.Add(Me.lnkLoans)
       Me.Controls.Add(Me.picSyncro)
       Me.Controls.Add(Me.lnkSyncro)
       Me.Controls.Add(Me.picOutlook)
@@ -520,7 +520,7 @@ Partial Class frmStart
       Me.Controls.Add(Me.lnkNeu)
       Me.Controls.Add(Me.lnkMandant)
       Me.Controls.Add(Me.lnkParameter)
-      Me.Controls.Add(Me.lnkAnrede)
+      Me.Controls.Add(Me.lnkPart)
       Me.Controls.Add(Me.lnkMaschine)
       Me.Controls.Add(Me.lnkSuchen)
       Me.Controls.Add(Me.lnkWiedervorlage)

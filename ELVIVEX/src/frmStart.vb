@@ -26,23 +26,23 @@ Public Class frmStart
       Me.lnkBaum.Enabled = False
     End If
     If Not blnGetRecht("QuoteR") Then
-      Me.InkQuote.Enabled = False
+      Me.lnkQuote.Enabled = False
     End If
     If Not blnGetRecht("OrderR") Then
-      Me.InkOrder.Enabled = False
+      Me.lnkOrder.Enabled = False
     End If
     If Not blnGetRecht("LoanerR") Then
-      Me.InkLoans.Enabled = False
+      Me.lnkLoans.Enabled = False
     End If
     If Not blnGetRecht("VendorR") Then
-      Me.InkVendor.Enabled = False
+      Me.lnkVendor.Enabled = False
     End If
     If Not blnGetRecht("MachineR") Then
       Me.lnkMaschine.Enabled = False
     End If
-    ' Despite its name, lnkAnrede is the "Search Parts" link, so TPartR guards part search.
+    ' TPartR guards part search.
     If Not blnGetRecht("TPartR") Then
-      Me.lnkAnrede.Enabled = False
+      Me.lnkPart.Enabled = False
     End If
     If Not blnGetRecht("ClientC") Then
       Me.lnkMandant.Enabled = False
@@ -91,7 +91,7 @@ Public Class frmStart
     Form1.Show() '-> SHOW THE FORM.
   End Sub
 
-  Private Sub lnkAnrede_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lnkAnrede.Click
+  Private Sub lnkPart_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lnkPart.Click
     Dim Form1 As New frmPartSuchen       '-> CREATE AN INSTANCE OF THE FORM.
 
     Form1.MdiParent = Me.MdiParent
@@ -181,17 +181,17 @@ Public Class frmStart
     Form1.ShowDialog()
   End Sub
 
-  Private Sub InkStatistik_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lnkStatistik.Click
+  Private Sub lnkStatistik_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lnkStatistik.Click
     Dim Form1 As New frmStatistik
     Form1.ShowDialog()
   End Sub
 
-  Private Sub InkOutlook_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lnkOutlook.Click
+  Private Sub lnkOutlook_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lnkOutlook.Click
     Dim Form1 As New frmOutlookImport
     Form1.ShowDialog()
   End Sub
 
-  Private Sub InkSyncro_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lnkSyncro.Click
+  Private Sub lnkSyncro_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lnkSyncro.Click
     Dim Form1 As New frmReplikation
     Form1.ShowDialog()
   End Sub
@@ -221,7 +221,7 @@ Public Class frmStart
   End Sub
 
   Private Sub picAnrede_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picAnrede.Click
-    lnkAnrede.PerformClick()
+    lnkPart.PerformClick()
   End Sub
 
   ''' <summary>
@@ -251,28 +251,28 @@ Public Class frmStart
 
   End Sub
 
-  Private Sub InkLoans_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles InkLoans.Click
+  Private Sub lnkLoans_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lnkLoans.Click
     Dim Form1 As New frmLoanSuchen '-> CREATE AN INSTANCE OF THE FORM.
 
     Form1.MdiParent = Me.MdiParent
     Form1.Show() '-> SHOW THE FORM.
   End Sub
 
-  Private Sub InkQuote_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles InkQuote.Click
+  Private Sub lnkQuote_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lnkQuote.Click
     Dim Form1 As New frmQuoteSuchen
 
     Form1.MdiParent = Me.MdiParent
     Form1.Show() '-> SHOW THE FORM.
   End Sub
 
-  Private Sub InkOrder_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles InkOrder.Click
+  Private Sub lnkOrder_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lnkOrder.Click
     Dim Form1 As New frmOrderSuchen
 
     Form1.MdiParent = Me.MdiParent
     Form1.Show() '-> SHOW THE FORM.
   End Sub
 
-  Private Sub InkVendor_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles InkVendor.Click
+  Private Sub lnkVendor_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lnkVendor.Click
     Dim Form1 As New frmVendorSuchen '-> CREATE AN INSTANCE OF THE FORM.
 
     Form1.MdiParent = Me.MdiParent
@@ -280,19 +280,19 @@ Public Class frmStart
   End Sub
 
   Private Sub picLoans_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picLoans.Click
-    InkLoans.PerformClick()
+    lnkLoans.PerformClick()
   End Sub
 
   Private Sub picQuote_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picQuote.Click
-    InkQuote.PerformClick()
+    lnkQuote.PerformClick()
   End Sub
 
   Private Sub picOrder_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picOrder.Click
-    InkOrder.PerformClick()
+    lnkOrder.PerformClick()
   End Sub
 
   Private Sub picVendor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picVendor.Click
-    InkVendor.PerformClick()
+    lnkVendor.PerformClick()
   End Sub
 
   Private Sub lnkSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lnkSearch.Click

@@ -88,7 +88,7 @@ Public Class JobsStockTests
     <Fact>
     Public Sub Leihgeraet_NeuGespeichertWiedergeoeffnetUndEtikettGedruckt()
         intEinfuegen("T_Part", "Part_n, ItemDesc", "LG-7", "Leihmonitor")
-        Child(Of frmStart)(frmHaupt).InkLoans.PerformClick()
+        Child(Of frmStart)(frmHaupt).lnkLoans.PerformClick()
         Dim frmS As frmLoanSuchen = Child(Of frmLoanSuchen)(frmHaupt)
         frmS.btnNew.PerformClick()
         Dim frmL As frmLoan = Child(Of frmLoan)(frmHaupt)
@@ -121,7 +121,7 @@ Public Class JobsStockTests
         intEinfuegen("T_Adresse", "Name, Inaktiv", "Angebotskunde AG", 0)
         intEinfuegen("T_Part", "Part_n, ItemDesc", "AG-0", "frmQuoteDet refuses part ID 1")
         intEinfuegen("T_Part", "Part_n, ItemDesc, ListPrice", "AG-1", "Angebotsteil", 40)
-        Child(Of frmStart)(frmHaupt).InkQuote.PerformClick()
+        Child(Of frmStart)(frmHaupt).lnkQuote.PerformClick()
         Application.DoEvents()
         Dim frmS As frmQuoteSuchen = Child(Of frmQuoteSuchen)(frmHaupt)
         frmS.btnNeu.PerformClick()
