@@ -8,7 +8,7 @@ Partial Public Class frmOrder
         ' creditAmount is a percentage kept as a String; creditAmount / 100 turns it into a
         ' factor, so the default "100" gives 1 and credits the full price.
         Dim creditAmount As String = 100
-        Dim frmInvoice As frmCredit
+        Dim frmCreditNote As frmCredit
         Dim bln As Boolean
         Dim tmpSQL As String
         Dim newID As Integer
@@ -91,10 +91,10 @@ Partial Public Class frmOrder
             basDataAccess.RollbackTransaction()
         End If
 
-        frmInvoice = New frmCredit
-        frmInvoice.MdiParent = Me.MdiParent
-        frmInvoice.intID = newID
-        frmInvoice.Show()
+        frmCreditNote = New frmCredit
+        frmCreditNote.MdiParent = Me.MdiParent
+        frmCreditNote.intID = newID
+        frmCreditNote.Show()
 
     End Sub
 

@@ -147,14 +147,14 @@ Partial Public Class frmOrder
     End Function
 
     Private Sub SetBenutzerrechte()
-        Dim testAddrRW As Boolean
+        Dim blnRW As Boolean
 
         blnGetRecht("OrderR")   'User has access: OrderR
-        testAddrRW = blnGetRecht("OrderRW")  'User has Read and Wright access: OrderRW
+        blnRW = blnGetRecht("OrderRW")  'User has Read and Wright access: OrderRW
 
         ' Without OrderRW, every button that changes the order or its lines is disabled. Only the
         ' work-order edit button stays enabled, and only when the user holds WOrderR.
-        If testAddrRW = False Then
+        If blnRW = False Then
             btnInvoice.Enabled = False
             btnAck.Enabled = False
             btnCreditNote.Enabled = False

@@ -180,7 +180,7 @@ Public Class frmOrderDetXL
             ' the part linked to the loaner.
             intPartID = GetWert("Select Part_ID from T_Warehouse_Loan where ID= " & intLoanID)
             If Not TypeOf (cboPrice_Type.SelectedValue) Is DBNull Then
-                txtPrice.Text = strGetPriceByType(cboPrice_Type.SelectedValue)
+                txtPrice.Text = dblGetPriceByType(cboPrice_Type.SelectedValue)
             End If
             GetPopUp()
         End If
@@ -189,11 +189,11 @@ Public Class frmOrderDetXL
 
 
     ''' <summary>
-    ''' The name suggests a string, but the return type is Double. An unknown or empty type code
+    ''' An unknown or empty type code
     ''' falls through the Select and returns 0. The database lookups depend on intPartID being set
     ''' first.
     ''' </summary>
-    Private Function strGetPriceByType(ByVal Type As String) As Double
+    Private Function dblGetPriceByType(ByVal Type As String) As Double
         Select Case Type
             Case "S" : Return GetWert("Select ListPrice from T_Part where T_Part.ID= " & intPartID)
             Case "C" : Return GetWert("Select ContractPrice from T_Part where T_Part.ID= " & intPartID)
@@ -209,7 +209,7 @@ Public Class frmOrderDetXL
         ' SelectedValue is DBNull while no price type is chosen. Looking up a price then would
         ' fail the String conversion.
         If TypeOf (cboPrice_Type.SelectedValue) Is DBNull Or Not blnStart Then Exit Sub
-        txtPrice.Text = strGetPriceByType(cboPrice_Type.SelectedValue)
+        txtPrice.Text = dblGetPriceByType(cboPrice_Type.SelectedValue)
     End Sub
 
     Private Sub btnSpeichern_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSpeichern.Click
@@ -258,7 +258,7 @@ Public Class frmOrderDetXL
             ' edit, validating refills the loaner data but keeps the saved price. The flag is
             ' reset once a new price is taken.
             If blnChange And Not TypeOf (cboPrice_Type.SelectedValue) Is DBNull Then
-                txtPrice.Text = strGetPriceByType(cboPrice_Type.SelectedValue)
+                txtPrice.Text = dblGetPriceByType(cboPrice_Type.SelectedValue)
                 blnChange = False
             End If
 
@@ -286,7 +286,7 @@ Public Class frmOrderDetXL
             txtPart_n.Text = lng.grdListe.Item(lng.grdListe.CurrentRowIndex, 1)
             txtItemDesc.Text = lng.grdListe.Item(lng.grdListe.CurrentRowIndex, 2)
             If Not TypeOf (cboPrice_Type.SelectedValue) Is DBNull Then
-                txtPrice.Text = strGetPriceByType(cboPrice_Type.SelectedValue)
+                txtPrice.Text = dblGetPriceByType(cboPrice_Type.SelectedValue)
             End If
             ' GetPopUp reads intLoanID, so this shows the note of the loaner chosen earlier, if
             ' there is one.

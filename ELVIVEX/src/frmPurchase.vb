@@ -357,9 +357,7 @@ Public Class frmPurchase
     End Sub
 
     Private Sub cboVend_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cboVend.SelectedIndexChanged
-        Dim intTax As Double
-        intTax = mvn(cboVend.SelectedValue)
-        If intTax > 0 Then txtTax.Text = mvn(GetWert("Select Tax from T_Vendor where ID=" & cboVend.SelectedValue))
+        If mvn(cboVend.SelectedValue) > 0 Then txtTax.Text = mvn(GetWert("Select Tax from T_Vendor where ID=" & cboVend.SelectedValue))
 
     End Sub
 

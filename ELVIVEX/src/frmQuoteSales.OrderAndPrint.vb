@@ -14,17 +14,17 @@ Partial Public Class frmQuoteSales
     ''' </summary>
     Private Function QuoteToOrderNewMachine(Quon As String, QuotId As Integer, WarehId As Integer, MachID As Integer) As Integer
         Dim strSQL As String
-        Dim stractiv As String
+        Dim strOrderTyp As String
         Dim blnSucess As Boolean
         Dim intID As Integer
         ' Order_type is taken from the activity text: PC gives V, PA gives A, anything else gives
         ' W.
         If cboActivity.Text = "PC" Then
-            stractiv = "V"
+            strOrderTyp = "V"
         ElseIf cboActivity.Text = "PA" Then
-            stractiv = "A"
+            strOrderTyp = "A"
         Else
-            stractiv = "W"
+            strOrderTyp = "W"
         End If
         BeginTransaction()
 
@@ -35,7 +35,7 @@ Partial Public Class frmQuoteSales
         strSQL = strSQL & "Po,Problem,OpenIssue,Termin_d,Dateout_d,Datein_d,Priority,Currency,ExRate,DeliTime,"
         strSQL = strSQL & "Shipping,Prices,Payment,Warranty,Validity,Status,DT,Others,"
         strSQL = strSQL & "Print_Rem,Vat_Num,Tax,Discount,ProdLine,OrderAdress,SONumber,SalesDok,SYSTEM) "
-        strSQL = strSQL & "SELECT '" & Replace(Quon, "'", "''") & "',T_Machine.Id,T_Quote.Adre_ID,T_Quote.Activity,'" & stractiv & "',"
+        strSQL = strSQL & "SELECT '" & Replace(Quon, "'", "''") & "',T_Machine.Id,T_Quote.Adre_ID,T_Quote.Activity,'" & strOrderTyp & "',"
         strSQL = strSQL & "T_Quote.Quote_n,T_Quote.Contact,T_Quote.Contact,('') as Backupeng,"
         strSQL = strSQL & "T_Quote.Po,T_Quote.Problem,(Null) as OpenIssue,T_Quote.Termin_d,('01.01.1900') as Dateout_d,"
         strSQL = strSQL & "T_Quote.Datein_d,T_Quote.Priority,T_Quote.Currency,T_Quote.ExRate,T_Quote.DeliTime,"

@@ -333,13 +333,13 @@ Partial Public Class frmQuoteSales
         ' Order numbers equal quote numbers, so a match here means the quote was already converted
         ' and nothing is created.
         Dim strOderCheck As String = GetWert("SELECT Order_n FROM T_Order WHERE T_Order.Order_n  = " & TxtToDB(txtQUOTE_n.Text))
-        Dim strMaschineNr As String
+        Dim strQuote_n As String
         If strOderCheck = "" Then
             ' This returns the quote number only if the quote's Machine_n matches an existing
             ' machine; an empty result means a machine must be picked first.
-            strMaschineNr = GetWert("SELECT Quote_n FROM T_Quote INNER JOIN T_Machine ON (T_Quote.Machine_n = T_Machine.Machine_n) WHERE T_Quote.ID  = " & intID)
+            strQuote_n = GetWert("SELECT Quote_n FROM T_Quote INNER JOIN T_Machine ON (T_Quote.Machine_n = T_Machine.Machine_n) WHERE T_Quote.ID  = " & intID)
             'order newly create
-            If strMaschineNr = "" Then 'When no machine is asign
+            If strQuote_n = "" Then 'When no machine is asign
                 MsgBox("No machine availible. Please select machine for the order in the next screen. ")
                 'Machine Select
                 Dim frmMaschine As New frmMaschineSuchenklein
@@ -366,7 +366,7 @@ Partial Public Class frmQuoteSales
                     Me.Close()
                 End If
             Else
-                intNewID = QuoteToOrder(strMaschineNr, intID, intWrhsID)
+                intNewID = QuoteToOrder(strQuote_n, intID, intWrhsID)
             End If
 
             Dim frmOrder As New frmOrder

@@ -76,10 +76,10 @@ Public Class frmReceiveNote
     ''' Whether the print button stays enabled depends on the ReceiveRW result alone.
     ''' </summary>
     Private Sub SetBenutzerrechte()
-        Dim blnNo As Boolean
-        blnNo = basDataAccess.blnGetRecht("ReceiveR")
-        blnNo = basDataAccess.blnGetRecht("ReceiveRW")
-        If blnNo = False Then
+        Dim blnRW As Boolean
+        blnRW = basDataAccess.blnGetRecht("ReceiveR")
+        blnRW = basDataAccess.blnGetRecht("ReceiveRW")
+        If blnRW = False Then
             btnRecNote.Enabled = False
         End If
     End Sub

@@ -248,7 +248,7 @@ Public Class frmReceiven
         Dim strSQL As String
         Dim intNewID As Integer
         Dim blnOK As Boolean
-        Dim intPurch_Det_ID As Integer
+        Dim intPart_ID As Integer
         Dim dblNo As Double = 0
         Dim newMDIChild As New frmReceiveNote
         blnOK = True
@@ -320,12 +320,12 @@ Public Class frmReceiven
                         blnOK = blnOK And ExecuteSQL(strSQL, 30)
 
                         'Berechnung des Ave-Price Negativ Zahlen noch bebaubar z.B: Storno eines Receives 
-                        intPurch_Det_ID = basDataAccess.GetWert("Select ID from T_Part where Part_n = " & basGlobaleFunktionen.TxtToDB(Me.grdListe.Item(i, 2)))
+                        intPart_ID = basDataAccess.GetWert("Select ID from T_Part where Part_n = " & basGlobaleFunktionen.TxtToDB(Me.grdListe.Item(i, 2)))
                         strSQL = "update T_Part "
                         ' LastStdCost is the grid cost converted with the exchange rate. Example:
                         ' cost 20 at rate 1.1 stores 22.
                         strSQL &= "set LastStdCost = " & basGlobaleFunktionen.NumToDB(Me.grdListe.Item(i, 5) * Me.txtExRate.Text) & ", "
-                        strSQL &= "AveCost = " & basGlobaleFunktionen.NumToDB(basDataAccess.dblGetAverage(intPurch_Det_ID)) & " "
+                        strSQL &= "AveCost = " & basGlobaleFunktionen.NumToDB(basDataAccess.dblGetAverage(intPart_ID)) & " "
                         strSQL &= "where Part_n = " & basGlobaleFunktionen.TxtToDB(Me.grdListe.Item(i, 2))
                         blnOK = blnOK And ExecuteSQL(strSQL, 30)
 

@@ -31,26 +31,26 @@ Public Class frmSOOther
 		' An intID of 0 means a new entry; any other value is the ID of an existing row.
 		If Me.intID <> 0 Then
 
-            Dim stxUpdate As String
-            stxUpdate = "Update T_Order_Det_W_Cost set "
-            stxUpdate = stxUpdate & "Work_ID=" & NumToDB(Me.intWorkID) & ", "
-            stxUpdate = stxUpdate & "Day_d=" & TxtToDB(Me.txtDay_d.Text) & ", "
-            stxUpdate = stxUpdate & "Description=" & TxtToDB(Me.txtDescription.Text) & ", "
-            stxUpdate = stxUpdate & "Cost=" & NumToDB(Me.txtCost.Text) & " "
-			stxUpdate = stxUpdate & "where ID= " & Me.intID
+            Dim strUpdate As String
+            strUpdate = "Update T_Order_Det_W_Cost set "
+            strUpdate = strUpdate & "Work_ID=" & NumToDB(Me.intWorkID) & ", "
+            strUpdate = strUpdate & "Day_d=" & TxtToDB(Me.txtDay_d.Text) & ", "
+            strUpdate = strUpdate & "Description=" & TxtToDB(Me.txtDescription.Text) & ", "
+            strUpdate = strUpdate & "Cost=" & NumToDB(Me.txtCost.Text) & " "
+			strUpdate = strUpdate & "where ID= " & Me.intID
 
-			SaveData = ExecuteSQL(stxUpdate, 30)
+			SaveData = ExecuteSQL(strUpdate, 30)
 		Else
 
-            Dim stxInsert As String
-            stxInsert = "insert into T_Order_Det_W_Cost ( Work_ID,Day_d,Description,Cost) values("
-            stxInsert = stxInsert & NumToDB(Me.intWorkID) & ", "
-            stxInsert = stxInsert & TxtToDB(Me.txtDay_d.Text) & ", "
-            stxInsert = stxInsert & TxtToDB(Me.txtDescription.Text) & ", "
-            stxInsert = stxInsert & NumToDB(Me.txtCost.Text) & ") "
+            Dim strInsert As String
+            strInsert = "insert into T_Order_Det_W_Cost ( Work_ID,Day_d,Description,Cost) values("
+            strInsert = strInsert & NumToDB(Me.intWorkID) & ", "
+            strInsert = strInsert & TxtToDB(Me.txtDay_d.Text) & ", "
+            strInsert = strInsert & TxtToDB(Me.txtDescription.Text) & ", "
+            strInsert = strInsert & NumToDB(Me.txtCost.Text) & ") "
 
 
-            SaveData = ExecuteSQL(stxInsert, 30)
+            SaveData = ExecuteSQL(strInsert, 30)
 
             If SaveData Then
 				' Keeps the new row's identity in intID, so a second save from this open form

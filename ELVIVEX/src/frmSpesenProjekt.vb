@@ -23,10 +23,10 @@ Public Class frmSpesenProjekt
 
     Public Sub LoadGrid()
 
-        Dim strWhere As String
+        Dim strSQL As String
 
-        strWhere = "Select T_Spesen.ID,T_Spesen.Beschreibung,Betrag,Extern from T_Spesen inner join T_ProjektStunden on T_ProjektStunden.ID=T_Spesen.PrSt_ID where T_ProjektStunden.ID=" & intPrStID
-        FillGrid(strWhere, grdSpesen)
+        strSQL = "Select T_Spesen.ID,T_Spesen.Beschreibung,Betrag,Extern from T_Spesen inner join T_ProjektStunden on T_ProjektStunden.ID=T_Spesen.PrSt_ID where T_ProjektStunden.ID=" & intPrStID
+        FillGrid(strSQL, grdSpesen)
         ' Width 0 hides the ID column but keeps it at index 0, where the edit and delete handlers
         ' read it.
         grdSpesen.TableStyles(0).GridColumnStyles(0).Width = 0

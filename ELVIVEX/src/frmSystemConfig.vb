@@ -49,14 +49,14 @@ Public Class frmSystemConfig
     End Sub
 
     Private Sub frmSystemConfig_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim ausg As String
+        Dim strSQL As String
         FillCbos()
 
         If intID Then
-            ausg = "SELECT T_Machine_SystemConf.*,Part_n, ItemDesc "
-            ausg = ausg & "FROM T_Machine_SystemConf inner join T_Part on T_Machine_SystemConf.Part_ID=T_Part.ID where T_Machine_SystemConf.ID = " & intID
+            strSQL = "SELECT T_Machine_SystemConf.*,Part_n, ItemDesc "
+            strSQL = strSQL & "FROM T_Machine_SystemConf inner join T_Part on T_Machine_SystemConf.Part_ID=T_Part.ID where T_Machine_SystemConf.ID = " & intID
 
-            FillForm(ausg, Me)
+            FillForm(strSQL, Me)
 
             ' The save writes these IDs, so they come from the stored row and not from the text
             ' fields.

@@ -14,17 +14,17 @@ Public Class frmTextbau
     End Sub
 
     Public Function SaveData() As Boolean
-        Dim strType_ID As Integer
+        Dim intType_ID As Integer
         Dim ok As Boolean
         Dim strSQL As String
 
-        strType_ID = CInt(basDataAccess.GetWert("SELECT ID from T_Textbau_Typ where PrgType='" & strType & "'"))
+        intType_ID = CInt(basDataAccess.GetWert("SELECT ID from T_Textbau_Typ where PrgType='" & strType & "'"))
 
         If intID <> 0 Then
             strSQL = "Update T_Textbau_Det set "
             strSQL += "GShort=" & TxtToDB(txtGShort.Text) & ", "
             strSQL += "Baustein=" & TxtToDB(txtBaustein.Text) & ", "
-            strSQL += "Type_ID=" & NumToDB(strType_ID) & " "
+            strSQL += "Type_ID=" & NumToDB(intType_ID) & " "
             strSQL += "where ID= " & intID
 
             ok = basDataAccess.ExecuteSQL(strSQL, 30)
@@ -32,7 +32,7 @@ Public Class frmTextbau
             strSQL = "insert into T_Textbau_Det ( GShort,Baustein,Type_ID) values("
             strSQL += TxtToDB(txtGShort.Text) & ", "
             strSQL += TxtToDB(txtBaustein.Text) & ", "
-            strSQL += NumToDB(strType_ID) & ") "
+            strSQL += NumToDB(intType_ID) & ") "
 
             ok = basDataAccess.ExecuteSQL(strSQL, 30)
 

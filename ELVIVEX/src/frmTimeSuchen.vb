@@ -39,62 +39,60 @@ Public Class frmTimeSuchen
 
     End Sub
     Public Function GetSQL() As String
-        Dim strDescription As String
         Dim strSQL As String
         ' There are four UNION ALL branches, one per Type value: SO, Tel, Other and Sales. Each
         ' must return the same twelve columns in the same order, or the union and the grid widths
         ' no longer line up.
-        strDescription = "Select T_ProjektStunden.ID,Type,T_Order.Order_n as [SO/Ref],T_Machine.Machine_n as Machine,T_part.Part_n as Comp, "
-        strDescription = strDescription & "Beschreibung as Description,T_ProjektStunden.Activity,T_MasterData.GLong as [Time Type], "
-        strDescription = strDescription & "Tag as Date,von as [From], bis as [To],Stunden as Time "
-        strDescription = strDescription & "from T_ProjektStunden  "
-        strDescription = strDescription & "left join T_Order on  T_ProjektStunden.Proj_ID=T_Order.ID "
-        strDescription = strDescription & "Left Join T_MasterData on (T_ProjektStunden.Typ_ID = T_MasterData.ID) "
-        strDescription = strDescription & "left join T_Machine on T_Order.Mach_ID=T_Machine.ID "
-        strDescription = strDescription & "left join T_Order_Det_Work on T_ProjektStunden.WOrd_ID=T_Order_Det_Work.ID "
-        strDescription = strDescription & "left join T_part on T_Order_Det_Work.Part_ID=T_Part.ID "
+        strSQL = "Select T_ProjektStunden.ID,Type,T_Order.Order_n as [SO/Ref],T_Machine.Machine_n as Machine,T_part.Part_n as Comp, "
+        strSQL = strSQL & "Beschreibung as Description,T_ProjektStunden.Activity,T_MasterData.GLong as [Time Type], "
+        strSQL = strSQL & "Tag as Date,von as [From], bis as [To],Stunden as Time "
+        strSQL = strSQL & "from T_ProjektStunden  "
+        strSQL = strSQL & "left join T_Order on  T_ProjektStunden.Proj_ID=T_Order.ID "
+        strSQL = strSQL & "Left Join T_MasterData on (T_ProjektStunden.Typ_ID = T_MasterData.ID) "
+        strSQL = strSQL & "left join T_Machine on T_Order.Mach_ID=T_Machine.ID "
+        strSQL = strSQL & "left join T_Order_Det_Work on T_ProjektStunden.WOrd_ID=T_Order_Det_Work.ID "
+        strSQL = strSQL & "left join T_part on T_Order_Det_Work.Part_ID=T_Part.ID "
         ' Both date bounds are inclusive.
-        strDescription = strDescription & "where Type='SO' and Tag>=" & TxtToDB(txtFrom.Text) & " and Tag<=" & TxtToDB(txtTo.Text)
+        strSQL = strSQL & "where Type='SO' and Tag>=" & TxtToDB(txtFrom.Text) & " and Tag<=" & TxtToDB(txtTo.Text)
         ' The user filter is added only when a user is shown in the combo. After Clear it is left
         ' out, so entries of all users are listed.
         If Not cboUser.Text = "" Then
-            strDescription = strDescription & "and T_ProjektStunden.User_ID=" & cboUser.SelectedValue & " "
+            strSQL = strSQL & "and T_ProjektStunden.User_ID=" & cboUser.SelectedValue & " "
         End If
-        strDescription = strDescription & "union all Select T_ProjektStunden.ID,Type,'' as [SO/Ref],T_Machine.Machine_n as Machine,T_part.Part_n, "
-        strDescription = strDescription & "Beschreibung as Description,T_ProjektStunden.Activity,'', "
-        strDescription = strDescription & "Tag as Date,von , bis ,Stunden "
-        strDescription = strDescription & "from T_ProjektStunden  "
+        strSQL = strSQL & "union all Select T_ProjektStunden.ID,Type,'' as [SO/Ref],T_Machine.Machine_n as Machine,T_part.Part_n, "
+        strSQL = strSQL & "Beschreibung as Description,T_ProjektStunden.Activity,'', "
+        strSQL = strSQL & "Tag as Date,von , bis ,Stunden "
+        strSQL = strSQL & "from T_ProjektStunden  "
         ' For Tel entries, Proj_ID is joined to a machine ID. In the other branches it points to
         ' T_Order, T_MasterData or T_Projekt, so its meaning depends on Type.
-        strDescription = strDescription & "left join T_Machine on T_ProjektStunden.Proj_ID=T_Machine.ID "
-        strDescription = strDescription & "left join T_Machine_SystemConf on T_ProjektStunden.SysC_ID=T_Machine_SystemConf.ID "
-        strDescription = strDescription & "left join T_part on T_Machine_SystemConf.Part_ID=T_Part.ID "
-        strDescription = strDescription & "where Type='Tel' and Tag>=" & TxtToDB(txtFrom.Text) & " and Tag<=" & TxtToDB(txtTo.Text)
+        strSQL = strSQL & "left join T_Machine on T_ProjektStunden.Proj_ID=T_Machine.ID "
+        strSQL = strSQL & "left join T_Machine_SystemConf on T_ProjektStunden.SysC_ID=T_Machine_SystemConf.ID "
+        strSQL = strSQL & "left join T_part on T_Machine_SystemConf.Part_ID=T_Part.ID "
+        strSQL = strSQL & "where Type='Tel' and Tag>=" & TxtToDB(txtFrom.Text) & " and Tag<=" & TxtToDB(txtTo.Text)
         If Not cboUser.Text = "" Then
-            strDescription = strDescription & "and T_ProjektStunden.User_ID=" & cboUser.SelectedValue & " "
+            strSQL = strSQL & "and T_ProjektStunden.User_ID=" & cboUser.SelectedValue & " "
         End If
-        strDescription = strDescription & "union all Select T_ProjektStunden.ID,Type,T_MasterData.GLong as [SO/Ref],'' Machine,'', "
-        strDescription = strDescription & "Beschreibung as Description,T_ProjektStunden.Activity,'', "
-        strDescription = strDescription & "Tag as Date,von as [From], bis as [To],Stunden as Time "
-        strDescription = strDescription & "from T_ProjektStunden  "
-        strDescription = strDescription & "Left Join T_MasterData on (T_ProjektStunden.Proj_ID = T_MasterData.ID) "
-        strDescription = strDescription & "where Type='Other' and Tag>=" & TxtToDB(txtFrom.Text) & " and Tag<=" & TxtToDB(txtTo.Text)
+        strSQL = strSQL & "union all Select T_ProjektStunden.ID,Type,T_MasterData.GLong as [SO/Ref],'' Machine,'', "
+        strSQL = strSQL & "Beschreibung as Description,T_ProjektStunden.Activity,'', "
+        strSQL = strSQL & "Tag as Date,von as [From], bis as [To],Stunden as Time "
+        strSQL = strSQL & "from T_ProjektStunden  "
+        strSQL = strSQL & "Left Join T_MasterData on (T_ProjektStunden.Proj_ID = T_MasterData.ID) "
+        strSQL = strSQL & "where Type='Other' and Tag>=" & TxtToDB(txtFrom.Text) & " and Tag<=" & TxtToDB(txtTo.Text)
         If Not cboUser.Text = "" Then
 
-            strDescription = strDescription & "and T_ProjektStunden.User_ID=" & cboUser.SelectedValue & " "
+            strSQL = strSQL & "and T_ProjektStunden.User_ID=" & cboUser.SelectedValue & " "
         End If
-        strDescription = strDescription & "union all Select T_ProjektStunden.ID,Type,T_Projekt.Projekt as [SO/Ref],'' Machine,'', "
-        strDescription = strDescription & "T_ProjektStunden.Beschreibung as Description,T_ProjektStunden.Activity,T_MasterData.GLong, "
-        strDescription = strDescription & "Tag as Date,von as [From], bis as [To],T_ProjektStunden.Stunden as Time "
-        strDescription = strDescription & "from T_ProjektStunden  "
-        strDescription = strDescription & "Left Join T_Projekt on (T_ProjektStunden.Proj_ID = T_Projekt.ID) "
-        strDescription = strDescription & "Left Join T_MasterData on (T_ProjektStunden.Typ_ID = T_MasterData.ID) "
-        strDescription = strDescription & "where Type='Sales' and Tag>=" & TxtToDB(txtFrom.Text) & " and Tag<=" & TxtToDB(txtTo.Text)
+        strSQL = strSQL & "union all Select T_ProjektStunden.ID,Type,T_Projekt.Projekt as [SO/Ref],'' Machine,'', "
+        strSQL = strSQL & "T_ProjektStunden.Beschreibung as Description,T_ProjektStunden.Activity,T_MasterData.GLong, "
+        strSQL = strSQL & "Tag as Date,von as [From], bis as [To],T_ProjektStunden.Stunden as Time "
+        strSQL = strSQL & "from T_ProjektStunden  "
+        strSQL = strSQL & "Left Join T_Projekt on (T_ProjektStunden.Proj_ID = T_Projekt.ID) "
+        strSQL = strSQL & "Left Join T_MasterData on (T_ProjektStunden.Typ_ID = T_MasterData.ID) "
+        strSQL = strSQL & "where Type='Sales' and Tag>=" & TxtToDB(txtFrom.Text) & " and Tag<=" & TxtToDB(txtTo.Text)
         If Not cboUser.Text = "" Then
-            strDescription = strDescription & "and T_ProjektStunden.User_ID=" & cboUser.SelectedValue & " "
+            strSQL = strSQL & "and T_ProjektStunden.User_ID=" & cboUser.SelectedValue & " "
         End If
 
-        strSQL = strDescription
         Return strSQL
     End Function
 

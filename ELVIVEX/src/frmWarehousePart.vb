@@ -68,12 +68,12 @@ Public Class frmWarehousePart
 
     Private Sub SetBenutzerrechte()
 
-        Dim blnNurLesen As Boolean
+        Dim blnRW As Boolean
 
-        blnNurLesen = blnGetRecht("PartInWaR")
-        blnNurLesen = blnGetRecht("PartInWaRW")
+        blnRW = blnGetRecht("PartInWaR")
+        blnRW = blnGetRecht("PartInWaRW")
 
-        If blnNurLesen = False Then
+        If blnRW = False Then
             btnSpeichern.Enabled = False
         Else
             ' Only for new records do the part and warehouse become editable. Qty is read-only, so
