@@ -450,7 +450,6 @@ Public Class frmLoanerPreisKalk
     ''' </summary>
     Public Function strGetCalcFactor(ByVal dblPrice As Double) As String
         Dim intRange As Integer
-        Dim inCalc As String = 1
         If dblPrice >= 0.01 And dblPrice < 100 Then
             intRange = 1
         End If
@@ -470,8 +469,7 @@ Public Class frmLoanerPreisKalk
             intRange = 6
         End If
 
-        inCalc = GetWert("Select Factor from T_ParamPriceCalc where Range=" & intRange)
-        Return inCalc
+        Return GetWert("Select Factor from T_ParamPriceCalc where Range=" & intRange)
     End Function
 
     Private Sub btnFactor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFactor.Click

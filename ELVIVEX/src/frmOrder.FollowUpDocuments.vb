@@ -240,13 +240,11 @@ Partial Public Class frmOrder
     End Sub
 
     Private Sub btnSalesDok_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSalesDok.Click
-        Dim a As String
         dlgOpen.Title = "Neues Dokument auswählen"
         If Me.dlgOpen.ShowDialog = DialogResult.OK Then
             ' Only the chosen path is stored. Cancelling the dialog leaves the existing path
             ' unchanged.
             Me.txtSalesDok.Text = Me.dlgOpen.FileName
-            a = Me.txtSalesDok.Text
         End If
     End Sub
 

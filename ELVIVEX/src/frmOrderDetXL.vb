@@ -165,9 +165,7 @@ Public Class frmOrderDetXL
 
     Private Sub btnItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnItem.Click
         Dim lng As frmLoanSuchenklein = New frmLoanSuchenklein()
-        Dim H As DialogResult
-        H = lng.ShowDialog
-        If H = Windows.Forms.DialogResult.OK Then
+        If lng.ShowDialog = Windows.Forms.DialogResult.OK Then
             ' This depends on the column order of the search grid: 0 ID, 1 Loan_n, 2 Part_n, 3
             ' ItemDesc, 4 Place, 5 SN.
             intLoanID = lng.grdListe.Item(lng.grdListe.CurrentRowIndex, 0)
@@ -279,9 +277,7 @@ Public Class frmOrderDetXL
 
     Private Sub btnPart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPart.Click
         Dim lng As New frmPartSuchenklein()
-        Dim H As DialogResult
-        H = lng.ShowDialog
-        If H = DialogResult.OK Then
+        If lng.ShowDialog = DialogResult.OK Then
             intPartID = lng.grdListe.Item(lng.grdListe.CurrentRowIndex, 0)
             txtPart_n.Text = lng.grdListe.Item(lng.grdListe.CurrentRowIndex, 1)
             txtItemDesc.Text = lng.grdListe.Item(lng.grdListe.CurrentRowIndex, 2)

@@ -57,10 +57,8 @@ Public Class frmPartsPreisKalk
     End Sub
 
     Public Sub LoadGrid()
-        Dim txtSql As String
         If GetSQL() = "" Then Me.Close() : Exit Sub
-        txtSql = GetSQL()
-        FillGrid(txtSql, grdListe)
+        FillGrid(GetSQL(), grdListe)
         ' A width of 0 hides the ID column, but handlers still read it as index 0. Only columns 0
         ' to 9 get a width here.
         grdListe.TableStyles(0).GridColumnStyles(0).Width = 0
@@ -78,7 +76,6 @@ Public Class frmPartsPreisKalk
         intSelect = 0
     End Sub
     Public Function GetSQL() As String
-        Dim txtSqlErg As String
         Dim txtSql As String
         ' The column order here fixes the grid indexes used by every handler: 0 ID, 3 Selected, 6
         ' CostFC, 8 Factor, 9 CalcPrice. Moving a column shifts those reads and the updates then
@@ -98,9 +95,8 @@ Public Class frmPartsPreisKalk
         End If
         ' Every non-aggregated select column is repeated here so the sum can group per part. A new
         ' plain column must be added in both places.
-        txtSqlErg = txtSql & " group by T_PART.ID,Part_n, ItemDesc,cast(ListP_c as bit) , Listprice,CostFC" & _
+        GetSQL = txtSql & " group by T_PART.ID,Part_n, ItemDesc,cast(ListP_c as bit) , Listprice,CostFC" & _
                  ", LastStdCost, Factor,cast(dbo.getCost(T_Part.ID)*Factor as int) "
-        GetSQL = txtSqlErg
     End Function
     Private Sub btnNull_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNull.Click
         ' Disabling the clicked button marks the active band. Every other button is enabled again.

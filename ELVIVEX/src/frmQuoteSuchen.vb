@@ -61,9 +61,7 @@ Public Class frmQuoteSuchen
         End If
 
         ' Every column in the SELECT that is not summed must be listed in the GROUP BY.
-        Dim strsql As String = sqlSelect & sqlFrom & sqlWhere & " group by T_Quote.ID,Order_type,Quote_n,T_Quote.Activity ,Machine_n ,Problem ,Status,Datein_d  "
-
-        Return strsql
+        Return sqlSelect & sqlFrom & sqlWhere & " group by T_Quote.ID,Order_type,Quote_n,T_Quote.Activity ,Machine_n ,Problem ,Status,Datein_d  "
     End Function
 
     Private Sub btnSuchen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSuchen.Click

@@ -39,34 +39,31 @@ Public Class frmReceiveSuchen
     End Sub
 
     Public Function GetSQL() As String
-        Dim sql1, sql2, sql3 As String
-        Dim sql As String
+        Dim sqlSelect, sqlFrom, sqlWhere As String
 
-        sql1 = "Select T_Rec.ID,Purch_n as PurchNo,T_Rec.Purch_type as Type,T_Rec.Rec_n,T_Rec.Rec_d "
-        sql2 = "from T_Rec "
+        sqlSelect = "Select T_Rec.ID,Purch_n as PurchNo,T_Rec.Purch_type as Type,T_Rec.Rec_n,T_Rec.Rec_d "
+        sqlFrom = "from T_Rec "
         ' The always-true "1=1" lets each optional filter start with "and", whatever combination
         ' is set.
-        sql3 = "where  1=1 "
+        sqlWhere = "where  1=1 "
 
         If txtPurch_n.Text <> "" Then
             ' Single quotes are doubled so the text stays inside the literal. The trailing % makes
             ' this a prefix match.
-            sql3 = sql3 & "and Purch_n like '" & txtPurch_n.Text.Replace("'", "''") & "%' "
+            sqlWhere = sqlWhere & "and Purch_n like '" & txtPurch_n.Text.Replace("'", "''") & "%' "
         End If
 
         If txtRec_n.Text <> "" Then
-            sql3 = sql3 & "and Rec_n like '" & txtRec_n.Text.Replace("'", "''") & "%' "
+            sqlWhere = sqlWhere & "and Rec_n like '" & txtRec_n.Text.Replace("'", "''") & "%' "
         End If
 
         If cboPurch_type.Text <> "" Then
-            sql3 = sql3 & "and T_Rec.Purch_type = '" & cboPurch_type.Text.Replace("'", "''") & "' "
+            sqlWhere = sqlWhere & "and T_Rec.Purch_type = '" & cboPurch_type.Text.Replace("'", "''") & "' "
         End If
         If cboType.Text <> "" Then
-            sql3 = sql3 & "and Type ='" & cboType.Text.Replace("'", "''") & "' "
+            sqlWhere = sqlWhere & "and Type ='" & cboType.Text.Replace("'", "''") & "' "
         End If
-        sql = sql1 & sql2 & sql3
-
-        Return sql
+        Return sqlSelect & sqlFrom & sqlWhere
     End Function
 
     Private Sub btnSuchen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSuchen.Click

@@ -28,11 +28,7 @@ Public Class frmReceiven
     End Sub
 
     Public Sub FillCbos()
-        Dim DAT As DataTable
-        DAT = basDataAccess.GetDataSet("select ID, Currency, ExRate from T_Currency order by 1 ").Tables(0)
-
-
-        Me.cboCurrency.DataSource = DAT
+        Me.cboCurrency.DataSource = basDataAccess.GetDataSet("select ID, Currency, ExRate from T_Currency order by 1 ").Tables(0)
 
         Me.cboCurrency.DisplayMember = "Currency"
         Me.cboCurrency.ValueMember = "ID"

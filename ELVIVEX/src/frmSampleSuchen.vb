@@ -31,7 +31,6 @@ Public Class frmSampleSuchen
     End Sub
 
     Function GetSQL() As String
-        Dim strSQL As String
         Dim strSelect As String
         Dim strFrom As String
         Dim strWhere As String
@@ -57,8 +56,7 @@ Public Class frmSampleSuchen
             strWhere = strWhere & "and (T_Sample.Scrap_d  is null and T_Sample.Return_d  is null) "
         End If
 
-        strSQL = strSelect & strFrom & strWhere
-        GetSQL = strSQL
+        GetSQL = strSelect & strFrom & strWhere
     End Function
 
     Private Sub btnSuchen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSuchen.Click
