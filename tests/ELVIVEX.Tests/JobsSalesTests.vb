@@ -58,7 +58,7 @@ Public Class JobsSalesTests
 
         ' The company goes with its contact person, in one transaction.
         strMeldungen(Sub() frm.btnLoeschen.PerformClick(), DialogResult.Yes)
-        Assert.Equal("0", CStr(basDataAccess.GetWert("select count(*) from T_Adresse where ID in (" & intFirma & "," & intPerson & ")")))
+        Assert.Equal("0", basDataAccess.GetWert("select count(*) from T_Adresse where ID in (" & intFirma & "," & intPerson & ")"))
         Assert.Empty(tblZeilen(frm.grdKunde))
     End Sub
 
@@ -73,7 +73,7 @@ Public Class JobsSalesTests
                                     d.btnHinzu.PerformClick()
                                 End Sub)
         frm.btnAddKenz2.PerformClick()
-        Assert.Equal(CStr(intKen2), CStr(basDataAccess.GetWert("select Mast_ID from T_Adre_Mast where Adre_ID = " & intFirma)))
+        Assert.Equal(CStr(intKen2), basDataAccess.GetWert("select Mast_ID from T_Adre_Mast where Adre_ID = " & intFirma))
         Assert.Equal(1, frm.lstKen2.Items.Count)
 
         Karte(frm.pagAspa)

@@ -43,8 +43,8 @@ Public Class JobsStockTests
         frmD.txtQtyShip.Text = "3"
         Assert.Equal("", strMeldungen(Sub() frmD.btnSpeichern.PerformClick()))
         Assert.Equal("", strMeldungen(Sub() frmI.btnNewDel.PerformClick()))
-        Assert.Equal("7", basDataAccess.GetWert("select Qty from T_Warehouse_Part where Part_ID=" & intPart & " and Wrhs_ID=" & intMain).ToString)
-        Assert.Equal("3", basDataAccess.GetWert("select Qty from T_Warehouse_Part where Part_ID=" & intPart & " and Wrhs_ID=" & intNord).ToString)
+        Assert.Equal("7", basDataAccess.GetWert("select Qty from T_Warehouse_Part where Part_ID=" & intPart & " and Wrhs_ID=" & intMain))
+        Assert.Equal("3", basDataAccess.GetWert("select Qty from T_Warehouse_Part where Part_ID=" & intPart & " and Wrhs_ID=" & intNord))
         Assert.Equal("Intra", basDataAccess.GetWert("select Type from T_Deli where Ref_n='UL-100'"))
         frmS.btnSuchen.PerformClick()
         Assert.Contains(CType(frmS.grdListe.DataSource, DataSet).Tables(0).Rows.Cast(Of DataRow)(), Function(r) r("Intra_n").ToString = "UL-100" And r("WarehsTo").ToString = "Nord")
@@ -82,7 +82,7 @@ Public Class JobsStockTests
                                       d.btnSpeichern.PerformClick()
                                   End Sub)
         frmS.btnChangeLoc.PerformClick()
-        Assert.Equal(CStr(Today), CStr(basDataAccess.GetWert("select Scrap_d from T_Sample where Sample_n=" & basGlobaleFunktionen.TxtToDB(strNr))))
+        Assert.Equal(CStr(Today), basDataAccess.GetWert("select Scrap_d from T_Sample where Sample_n=" & basGlobaleFunktionen.TxtToDB(strNr)))
     End Sub
 
     <Fact>
