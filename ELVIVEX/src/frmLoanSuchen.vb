@@ -35,34 +35,34 @@ Public Class frmLoanSuchen
     End Sub
     Function GetSQL() As String
 
-        Dim SQL1 As String = "Select T_Warehouse_Loan.ID,Loan_n,Part_n,SN, T_Warehouse_Loan.ItemDesc,Place,Bin "
-        Dim SQL2 As String = "from T_Warehouse_Loan inner join T_Part on T_Warehouse_Loan.Part_ID=T_Part.ID "
+        Dim strSelect As String = "Select T_Warehouse_Loan.ID,Loan_n,Part_n,SN, T_Warehouse_Loan.ItemDesc,Place,Bin "
+        Dim strFrom As String = "from T_Warehouse_Loan inner join T_Part on T_Warehouse_Loan.Part_ID=T_Part.ID "
         ' 1=1 lets every filter be appended as "and ...". Each fragment ends in a space, so
         ' further text can be appended directly.
-        Dim SQL3 As String = "where  1=1 "
+        Dim strWhere As String = "where  1=1 "
 
         If txtLoan_n.Text <> "" Then
             ' Loan_n and Part_n match from the start. Single quotes are doubled so they stay
             ' inside the literal, e.g. AB'1 becomes like 'AB''1%'.
-            SQL3 = SQL3 & "and Loan_n like '" & Replace(txtLoan_n.Text, "'", "''") & "%' "
+            strWhere = strWhere & "and Loan_n like '" & Replace(txtLoan_n.Text, "'", "''") & "%' "
         End If
 
         If txtPart_n.Text <> "" Then
-            SQL3 = SQL3 & "and Part_n like '" & Replace(txtPart_n.Text, "'", "''") & "%' "
+            strWhere = strWhere & "and Part_n like '" & Replace(txtPart_n.Text, "'", "''") & "%' "
         End If
 
         If txtItemDesc.Text <> "" Then
             ' Description, detail and SN match anywhere in the text.
-            SQL3 = SQL3 & "and T_Warehouse_Loan.ItemDesc like '%" & Replace(txtItemDesc.Text, "'", "''") & "%' "
+            strWhere = strWhere & "and T_Warehouse_Loan.ItemDesc like '%" & Replace(txtItemDesc.Text, "'", "''") & "%' "
         End If
         If txtDescDetail.Text <> "" Then
-            SQL3 = SQL3 & "and T_Warehouse_Loan.DescDetail like '%" & Replace(txtDescDetail.Text, "'", "''") & "%' "
+            strWhere = strWhere & "and T_Warehouse_Loan.DescDetail like '%" & Replace(txtDescDetail.Text, "'", "''") & "%' "
         End If
         If txtSN.Text <> "" Then
-            SQL3 = SQL3 & "and T_Warehouse_Loan.SN like '%" & Replace(txtSN.Text, "'", "''") & "%' "
+            strWhere = strWhere & "and T_Warehouse_Loan.SN like '%" & Replace(txtSN.Text, "'", "''") & "%' "
         End If
 
-        GetSQL = SQL1 & SQL2 & SQL3
+        GetSQL = strSelect & strFrom & strWhere
 
     End Function
 

@@ -202,13 +202,13 @@ Public Class frmOrderDet
         Return blnReturn
     End Function
     Private Sub btnItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnItem.Click
-        Dim i As New frmPartSuchenklein()
+        Dim frmSuche As New frmPartSuchenklein()
 
-        If i.ShowDialog = Windows.Forms.DialogResult.OK Then
-            intPartID = i.grdListe.Item(i.grdListe.CurrentRowIndex, 0)
-            txtPart_n.Text = i.grdListe.Item(i.grdListe.CurrentRowIndex, 1)
-            txtItemDesc.Text = i.grdListe.Item(i.grdListe.CurrentRowIndex, 2)
-            chkBook.Checked = i.grdListe.Item(i.grdListe.CurrentRowIndex, 4)
+        If frmSuche.ShowDialog = Windows.Forms.DialogResult.OK Then
+            intPartID = frmSuche.grdListe.Item(frmSuche.grdListe.CurrentRowIndex, 0)
+            txtPart_n.Text = frmSuche.grdListe.Item(frmSuche.grdListe.CurrentRowIndex, 1)
+            txtItemDesc.Text = frmSuche.grdListe.Item(frmSuche.grdListe.CurrentRowIndex, 2)
+            chkBook.Checked = frmSuche.grdListe.Item(frmSuche.grdListe.CurrentRowIndex, 4)
             cboWrhs.SelectedValue = CInt(GetWert("Select T_Vendor.Wrhs_ID from T_Vendor inner join T_Part on T_Part.Vend_ID=T_Vendor.ID where T_Part.ID=" & intPartID))
             If Not TypeOf cboPrice_Type.SelectedValue Is DBNull Then
                 txtPrice.Text = PriceType(cboPrice_Type.SelectedValue)
@@ -221,7 +221,7 @@ Public Class frmOrderDet
             Berechnen()
             GetPopUp()
         End If
-        i.Dispose()
+        frmSuche.Dispose()
     End Sub
 
     Private Sub txtPart_n_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtPart_n.Validating

@@ -164,16 +164,16 @@ Public Class frmOrderDetXL
     End Sub
 
     Private Sub btnItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnItem.Click
-        Dim lng As frmLoanSuchenklein = New frmLoanSuchenklein()
-        If lng.ShowDialog = Windows.Forms.DialogResult.OK Then
+        Dim frmSuche As frmLoanSuchenklein = New frmLoanSuchenklein()
+        If frmSuche.ShowDialog = Windows.Forms.DialogResult.OK Then
             ' This depends on the column order of the search grid: 0 ID, 1 Loan_n, 2 Part_n, 3
             ' ItemDesc, 4 Place, 5 SN.
-            intLoanID = lng.grdListe.Item(lng.grdListe.CurrentRowIndex, 0)
-            txtLoan_n.Text = mvs(lng.grdListe.Item(lng.grdListe.CurrentRowIndex, 1))
-            txtPart_n.Text = mvs(lng.grdListe.Item(lng.grdListe.CurrentRowIndex, 2))
-            txtItemDesc.Text = mvs(lng.grdListe.Item(lng.grdListe.CurrentRowIndex, 3))
-            txtPlace.Text = mvs(lng.grdListe.Item(lng.grdListe.CurrentRowIndex, 4))
-            txtSN.Text = mvs(lng.grdListe.Item(lng.grdListe.CurrentRowIndex, 5))
+            intLoanID = frmSuche.grdListe.Item(frmSuche.grdListe.CurrentRowIndex, 0)
+            txtLoan_n.Text = mvs(frmSuche.grdListe.Item(frmSuche.grdListe.CurrentRowIndex, 1))
+            txtPart_n.Text = mvs(frmSuche.grdListe.Item(frmSuche.grdListe.CurrentRowIndex, 2))
+            txtItemDesc.Text = mvs(frmSuche.grdListe.Item(frmSuche.grdListe.CurrentRowIndex, 3))
+            txtPlace.Text = mvs(frmSuche.grdListe.Item(frmSuche.grdListe.CurrentRowIndex, 4))
+            txtSN.Text = mvs(frmSuche.grdListe.Item(frmSuche.grdListe.CurrentRowIndex, 5))
             ' The part ID comes from the warehouse row, not from the grid, so price lookups use
             ' the part linked to the loaner.
             intPartID = GetWert("Select Part_ID from T_Warehouse_Loan where ID= " & intLoanID)
@@ -182,7 +182,7 @@ Public Class frmOrderDetXL
             End If
             GetPopUp()
         End If
-        lng.Dispose()
+        frmSuche.Dispose()
     End Sub
 
 
@@ -276,11 +276,11 @@ Public Class frmOrderDetXL
     End Sub
 
     Private Sub btnPart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPart.Click
-        Dim lng As New frmPartSuchenklein()
-        If lng.ShowDialog = DialogResult.OK Then
-            intPartID = lng.grdListe.Item(lng.grdListe.CurrentRowIndex, 0)
-            txtPart_n.Text = lng.grdListe.Item(lng.grdListe.CurrentRowIndex, 1)
-            txtItemDesc.Text = lng.grdListe.Item(lng.grdListe.CurrentRowIndex, 2)
+        Dim frmSuche As New frmPartSuchenklein()
+        If frmSuche.ShowDialog = DialogResult.OK Then
+            intPartID = frmSuche.grdListe.Item(frmSuche.grdListe.CurrentRowIndex, 0)
+            txtPart_n.Text = frmSuche.grdListe.Item(frmSuche.grdListe.CurrentRowIndex, 1)
+            txtItemDesc.Text = frmSuche.grdListe.Item(frmSuche.grdListe.CurrentRowIndex, 2)
             If Not TypeOf (cboPrice_Type.SelectedValue) Is DBNull Then
                 txtPrice.Text = dblGetPriceByType(cboPrice_Type.SelectedValue)
             End If
@@ -288,18 +288,18 @@ Public Class frmOrderDetXL
             ' there is one.
             GetPopUp()
         End If
-        lng.Dispose()
+        frmSuche.Dispose()
     End Sub
 
     Private Sub txtLoan_n_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtLoan_n.DoubleClick
         If txtLoan_n.Text = "" Then Exit Sub
-        Dim ass As New frmLoan
+        Dim frm As New frmLoan
         ' intLoanID is set only by the loaner search or by a successful warehouse match. Text
         ' typed without a match only beeps.
         If intLoanID > 0 Then
-            ass.MdiParent = Me.MdiParent
-            ass.intID = intLoanID
-            ass.Show()
+            frm.MdiParent = Me.MdiParent
+            frm.intID = intLoanID
+            frm.Show()
         Else
             Beep()
         End If
@@ -308,11 +308,11 @@ Public Class frmOrderDetXL
 
     Private Sub txtPart_n_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtPart_n.DoubleClick
         If txtPart_n.Text = "" Then Exit Sub
-        Dim ass As New frmPart
+        Dim frm As New frmPart
         If intPartID > 0 Then
-            ass.MdiParent = Me.MdiParent
-            ass.intID = intPartID
-            ass.Show()
+            frm.MdiParent = Me.MdiParent
+            frm.intID = intPartID
+            frm.Show()
         Else
             Beep()
         End If
