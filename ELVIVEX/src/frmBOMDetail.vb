@@ -9,8 +9,8 @@ Public Class frmBOMDetail
 
         If x.ShowDialog = Windows.Forms.DialogResult.OK Then
             ' Column 0 of the chosen row is the part ID, and column 1 is its display name.
-            intPaDeID = CType(x.grdListe, DataGrid)(CType(x.grdListe, DataGrid).CurrentRowIndex, 0)
-            btnItem.Text = CType(x.grdListe, DataGrid)(CType(x.grdListe, DataGrid).CurrentRowIndex, 1)
+            intPaDeID = x.grdListe(x.grdListe.CurrentRowIndex, 0)
+            btnItem.Text = x.grdListe(x.grdListe.CurrentRowIndex, 1)
         End If
     End Sub
 

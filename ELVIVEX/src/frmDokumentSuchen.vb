@@ -93,7 +93,7 @@ Public Class frmDokumentSuchen
                 End If
                 ' The row ID comes from hidden column 0. The reload refreshes both the grid and
                 ' the hit count.
-                ExecuteSQL(CStr("delete from T_Dokument where ID=" & .Item(.CurrentRowIndex, 0)), 30)
+                ExecuteSQL("delete from T_Dokument where ID=" & .Item(.CurrentRowIndex, 0), 30)
                 LoadGrid()
             Else
                 Beep()

@@ -20,21 +20,21 @@ Public Class frmIntrastat
         ' In January the range is the whole previous December; otherwise it is the whole previous
         ' month, with February ending on day 28 or 29 as DaysInMonth returns.
         If Month(Today) = 1 Then
-            txtVon_d.Text = CDate(New Date(Year(Today) - 1, 12, 1))
-            txtBis_d.Text = CDate(New Date(Year(Today) - 1, 12, Date.DaysInMonth(Year(Today) - 1, 12)))
+            txtVon_d.Text = New Date(Year(Today) - 1, 12, 1)
+            txtBis_d.Text = New Date(Year(Today) - 1, 12, Date.DaysInMonth(Year(Today) - 1, 12))
         Else
-            txtVon_d.Text = CDate(New Date(Year(Today), Month(Today) - 1, 1))
-            txtBis_d.Text = CDate(New Date(Year(Today), Month(Today) - 1, Date.DaysInMonth(Year(Today), Month(Today) - 1)))
+            txtVon_d.Text = New Date(Year(Today), Month(Today) - 1, 1)
+            txtBis_d.Text = New Date(Year(Today), Month(Today) - 1, Date.DaysInMonth(Year(Today), Month(Today) - 1))
         End If
 
     End Sub
     Private Sub btnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClear.Click
         If Month(Today) = 1 Then
-            txtVon_d.Text = CDate(New Date(Year(Today) - 1, 12, 1))
-            txtBis_d.Text = CDate(New Date(Year(Today) - 1, 12, Date.DaysInMonth(Year(Today) - 1, 12)))
+            txtVon_d.Text = New Date(Year(Today) - 1, 12, 1)
+            txtBis_d.Text = New Date(Year(Today) - 1, 12, Date.DaysInMonth(Year(Today) - 1, 12))
         Else
-            txtVon_d.Text = CDate(New Date(Year(Today), Month(Today) - 1, 1))
-            txtBis_d.Text = CDate(New Date(Year(Today), Month(Today) - 1, Date.DaysInMonth(Year(Today), Month(Today) - 1)))
+            txtVon_d.Text = New Date(Year(Today), Month(Today) - 1, 1)
+            txtBis_d.Text = New Date(Year(Today), Month(Today) - 1, Date.DaysInMonth(Year(Today), Month(Today) - 1))
         End If
         ' Removing the table styles empties the grid until the next search.
         grdListe.TableStyles.Clear()
