@@ -56,7 +56,7 @@ Public Class clsDataGridView
     ''' </summary>
     Friend Shared Sub ExportXL(ByVal strdata(,) As Object)
         Dim xlobj As Object
-        Dim xlwb As Object
+        Dim xlRange As Object
         Dim xlSheet As Object
 
         ' Excel is late bound, so it must be installed. Excel is made visible so the user can see
@@ -69,8 +69,8 @@ Public Class clsDataGridView
 
         ' The target range matches the array, so one Value assignment writes headers and data
         ' together. For example, 3 rows and 4 columns give a range from A1 to D4.
-        xlwb = xlSheet.Range(xlSheet.Cells(1, 1), xlSheet.Cells(strdata.GetLength(0), strdata.GetLength(1)))
-        xlwb.Value = strdata
+        xlRange = xlSheet.Range(xlSheet.Cells(1, 1), xlSheet.Cells(strdata.GetLength(0), strdata.GetLength(1)))
+        xlRange.Value = strdata
     End Sub
     ''' <summary>
     ''' Returns a zero-based array with the column headers in row 0 and grid row n in row n + 1. Its

@@ -34,7 +34,7 @@ Public Class AppSettingsManager
     ''' <summary>
     ''' The clients of ELVIVEX.exe.config (under Mono an entry there has no Source but is IsPresent).
     ''' </summary>
-    Public Shared Sub strGetList(ByVal lstIn As ListBox)
+    Public Shared Sub FillClientList(ByVal lstIn As ListBox)
         lstIn.Items.Clear()
         For Each cs As System.Configuration.ConnectionStringSettings In System.Configuration.ConfigurationManager.ConnectionStrings
             If cs.ElementInformation.Source IsNot Nothing OrElse cs.ElementInformation.IsPresent Then lstIn.Items.Add(cs.Name)

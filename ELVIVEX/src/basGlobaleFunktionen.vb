@@ -54,7 +54,7 @@ Partial Module basGlobaleFunktionen
         On Error Resume Next
         ' DBNull becomes the sentinel -32768, which CtoN, CtoNStr, CtoT, CtoCurrency and ClToTab
         ' read back as "no value".
-        Return IIf(TypeOf (varField) Is DBNull, "-32768", Trim(varField))
+        Return IIf(TypeOf (varField) Is DBNull, C_NULL, Trim(varField))
     End Function
     Public Function CtoN(ByVal varField As Object) As String
         On Error Resume Next
@@ -67,21 +67,21 @@ Partial Module basGlobaleFunktionen
         ' First removes the thousands separator (whichever of "." and "," is not g_DezTrenn), then
         ' replaces the decimal separator with ".". With g_DezTrenn = ",", "1.234,50" becomes
         ' 1234.50. The sentinel -32768 becomes SQL Null.
-        Return IIf(varField = "-32768", "Null", Replace(Replace(varField, Trenn, ""), g_DezTrenn, "."))
+        Return IIf(varField = C_NULL, "Null", Replace(Replace(varField, Trenn, ""), g_DezTrenn, "."))
     End Function
     Public Function CtoNStr(ByVal varField As Object) As String
         On Error Resume Next
-        Return IIf(varField = "-32768", "Null", "'" & varField & "'")
+        Return IIf(varField = C_NULL, "Null", "'" & varField & "'")
     End Function
     Public Function CtoT(ByVal varField As Object) As String
         On Error Resume Next
-        Return IIf(varField = "-32768", "", varField)
+        Return IIf(varField = C_NULL, "", varField)
     End Function
     Public Function CtoCurrency(ByVal varField As Object) As String
         On Error Resume Next
         ' Formats with the current culture, so 1234.5 under German settings shows as "1.234,50".
         ' The sentinel -32768 shows as empty.
-        Return IIf(varField = "-32768", "", Format(CType(varField, Double), "#,##0.00"))
+        Return IIf(varField = C_NULL, "", Format(CType(varField, Double), "#,##0.00"))
     End Function
     Public Function CheckToJN(ByVal intValue As Object) As String
         On Error Resume Next
@@ -156,7 +156,7 @@ Partial Module basGlobaleFunktionen
     ' Format ohne Sonderzeichen
     Public Function CtoFormat(ByVal varField As Object) As String
         On Error Resume Next
-        Return IIf(varField = "-32768", "", Format(varField, "#,##0.00"))
+        Return IIf(varField = C_NULL, "", Format(varField, "#,##0.00"))
     End Function
 
     ''' <summary>
@@ -203,7 +203,7 @@ Partial Module basGlobaleFunktionen
             If Left(objControl.Name, 3) = "cbo" Then
                 ' The sentinel -32768 clears the selection. Any other value is matched against the
                 ' combo's ValueMember.
-                If clsClass.m_dicVariables(Mid(objControl.Name, 4) & "_ID") = "-32768" Then
+                If clsClass.m_dicVariables(Mid(objControl.Name, 4) & "_ID") = C_NULL Then
                     CType(objControl, ComboBox).SelectedIndex = -1
                 Else
                     CType(objControl, ComboBox).SelectedValue = clsClass.m_dicVariables(Mid(objControl.Name, 4) & "_ID")
@@ -215,7 +215,7 @@ Partial Module basGlobaleFunktionen
 
     ' Formatüberprüfungen
     Public Function blnNumeric(ByVal txtBox As TextBox, ByVal e As System.ComponentModel.CancelEventArgs) As Boolean
-        Dim intReturn As Boolean = True
+        Dim blnReturn As Boolean = True
         ' Wenn der Input nicht numerisch ist
         If (txtBox.Text <> "") And (Not (IsNumeric(txtBox.Text))) Then
             ' selektiere die Eingabe
@@ -225,9 +225,9 @@ Partial Module basGlobaleFunktionen
             ' setzt das Cancel flag
             ' Damit der Focus der Box nicht verloren geht
             e.Cancel = True
-            intReturn = False
+            blnReturn = False
         End If
-        Return intReturn
+        Return blnReturn
     End Function
     Public Function blnCurrency(ByVal txtBox As TextBox, ByVal e As System.ComponentModel.CancelEventArgs) As Boolean
         ' Prüft die Eingabe auf die Währung
@@ -242,7 +242,7 @@ Partial Module basGlobaleFunktionen
     End Function
     Public Function blnDate(ByVal txtBox As TextBox, ByVal e As System.ComponentModel.CancelEventArgs) As Boolean
         ' Diese Funktion kann als Event-Rutine von einem der Datumsfelder aufgerufen werden.
-        Dim intReturn As Boolean = True
+        Dim blnReturn As Boolean = True
         ' überprüft, ob das Datumsformat ddmmyy angegeben wurde
         If (Len((txtBox.Text)) = 6) And (InStr(txtBox.Text, ".") = 0) And (InStr(txtBox.Text, "/") = 0) Then ' Fall 020805 - 020807
             ' Six digits without separators are read as ddmmyy and always placed in the 2000s:
@@ -254,15 +254,15 @@ Partial Module basGlobaleFunktionen
             txtBox.SelectAll()
             MsgBox("Input error! Date only")
             e.Cancel = True
-            intReturn = False
+            blnReturn = False
         End If
-        Return intReturn
+        Return blnReturn
     End Function
     Public Function blnTime(ByVal txtBox As TextBox, ByVal e As System.ComponentModel.CancelEventArgs) As Boolean
         ' Diese Funktion kann als Event-Rutine von einem der Zeitfelder aufgerufen werden.
         ' Überprüft die mögliche Eingabe
 
-        Dim intReturn As Boolean = True
+        Dim blnReturn As Boolean = True
         ' Wenn eine Nummer mit einer Länge von eins eingegeben wurde, füge 0 an den Anfang
         ' Wenn eine Nummer mit einer Länge von zwei eingegeben wurde, füge 00 an den Anfang
         If (Len(txtBox.Text) = 1) Then
@@ -289,9 +289,9 @@ Partial Module basGlobaleFunktionen
             txtBox.SelectAll()
             MsgBox("Input error! Time only")
             e.Cancel = True
-            intReturn = False
+            blnReturn = False
         End If
-        Return intReturn
+        Return blnReturn
     End Function
 
     Public Function intGetStatusID(ByVal strStatus As String) As Integer
@@ -832,11 +832,10 @@ verboten:
         Dim d As New DateTime
         d = CDate(strDate)
         Dim f As Double
-        f = CDbl(d.ToOADate)
-        f = CDbl(d.ToOADate)
+        f = d.ToOADate
+        f = d.ToOADate
         f = f + Ostern_
-        Dim d2 As Date = DateTime.FromOADate(f)
-        Return d2
+        Return DateTime.FromOADate(f)
 
     End Function
 
@@ -886,10 +885,10 @@ verboten:
         ' … und anpassen, AddTextbox(1,20,5,90,400) (Typ, Zeichenaustritt, Position links, position oben, breite, höhe)
 
         ' … Textbox anwählen und als Title einrichten, Befehl: AddTextbox- selection.shaperange.textframe.textrange.select bedeutet
-        Dim con As DataRow
+        Dim drwSample As DataRow
 
         ' Rows.Item(0) raises an exception if no sample with this ID exists.
-        con = basDataAccess.GetDataSet("Select T_Sample.*,T_Adresse.Name as Customer from T_Sample inner join T_Adresse on T_Sample.Adre_ID=T_Adresse.ID where T_Sample.ID=" & ID).Tables(0).Rows.Item(0)
+        drwSample = basDataAccess.GetDataSet("Select T_Sample.*,T_Adresse.Name as Customer from T_Sample inner join T_Adresse on T_Sample.Adre_ID=T_Adresse.ID where T_Sample.ID=" & ID).Tables(0).Rows.Item(0)
 
         oApp.Selection.ParagraphFormat.LeftIndent = oApp.CentimetersToPoints(0)
         oApp.Selection.ParagraphFormat.RightIndent = oApp.CentimetersToPoints(0)
@@ -923,18 +922,18 @@ verboten:
             ' typed.
             oApp.Selection.Collapse()
             oApp.Selection.Font.Size = 11
-            oApp.Selection.TypeText(Text:="Customer: " & con("Customer"))
+            oApp.Selection.TypeText(Text:="Customer: " & drwSample("Customer"))
             oApp.Selection.TypeParagraph()
             oApp.Selection.Font.Size = 12
             oApp.Selection.Font.Bold = True
-            oApp.Selection.TypeText(Text:="Nr.: " & con("Sample_n"))
+            oApp.Selection.TypeText(Text:="Nr.: " & drwSample("Sample_n"))
             oApp.Selection.Font.Bold = False
             oApp.Selection.TypeParagraph()
             oApp.Selection.Font.Size = 11
-            oApp.Selection.TypeText(Text:="Desc.: " & con("Description"))
+            oApp.Selection.TypeText(Text:="Desc.: " & drwSample("Description"))
             oApp.Selection.TypeParagraph()
             oApp.Selection.Font.Size = 10
-            oApp.Selection.TypeText(Text:="Date: " & CType(con("Create_d"), Date).ToString("d"))
+            oApp.Selection.TypeText(Text:="Date: " & CType(drwSample("Create_d"), Date).ToString("d"))
             oApp.Selection.TypeParagraph()
         End With
 
@@ -944,18 +943,18 @@ verboten:
             oApp.Selection.ShapeRange.TextFrame.TextRange.Select()
             oApp.Selection.Collapse()
             oApp.Selection.Font.Size = 18
-            oApp.Selection.TypeText(Text:="Customer: " & con("Customer"))
+            oApp.Selection.TypeText(Text:="Customer: " & drwSample("Customer"))
             oApp.Selection.TypeParagraph()
             oApp.Selection.Font.Size = 20
             oApp.Selection.Font.Bold = True
-            oApp.Selection.TypeText(Text:="Nr.: " & con("Sample_n"))
+            oApp.Selection.TypeText(Text:="Nr.: " & drwSample("Sample_n"))
             oApp.Selection.Font.Bold = False
             oApp.Selection.Font.Size = 18
             oApp.Selection.TypeParagraph()
-            oApp.Selection.TypeText(Text:="Desc.: " & con("Description"))
+            oApp.Selection.TypeText(Text:="Desc.: " & drwSample("Description"))
             oApp.Selection.TypeParagraph()
             oApp.Selection.Font.Size = 16
-            oApp.Selection.TypeText(Text:="Date: " & CType(con("Create_d"), Date).ToString("d"))
+            oApp.Selection.TypeText(Text:="Date: " & CType(drwSample("Create_d"), Date).ToString("d"))
             oApp.Selection.TypeParagraph()
         End With
     End Sub
@@ -975,7 +974,7 @@ verboten:
         Dim xnsSchemaLocation As XNamespace = "urn:oasis:names:specification:ubl:schema:xsd:Invoice-2 http://docs.oasis-open.org/ubl/os-UBL-2.1/xsd/maindoc/UBL-Invoice-2.1.xsd"
         Dim drwI, drwPos, drwMWST, drwILine As DataRow
         Dim strX As String
-        Dim strXPath As String
+        Dim strSQL As String
 
 
         strX = ""
@@ -997,7 +996,7 @@ verboten:
         ' Every line amount is rounded to 2 decimals before the sums are formed. The header totals
         ' therefore equal the sum of the shown line amounts, and the tax is taken on the rounded
         ' net total. Example: net 100.00 at Tax 0.19 gives UStBetrag 19.00 and Brutto 119.00.
-        strXPath = "select a.ID Kunde_ID, " &
+        strSQL = "select a.ID Kunde_ID, " &
                         "       r.Invoice_n Rechnungsnummer, " &
                         "       '' Stornobelegnummer, " &
                         "       r.Machine_n Lieferdefinition, " &
@@ -1042,7 +1041,7 @@ verboten:
                         "where  r.ID = " & intID
 
         ' Rows.Item(0) raises an exception if no invoice with this ID is joined to an address.
-        drwI = GetDataSet(strXPath).Tables(0).Rows.Item(0)
+        drwI = GetDataSet(strSQL).Tables(0).Rows.Item(0)
 
         root.Add(New XElement(xns2 + "ID", drwI("Rechnungsnummer")))
         root.Add(New XElement(xns2 + "IssueDate", drwI("IstDatum")))

@@ -30,10 +30,10 @@ Friend Module basTAPI
 
         If strNumber = "" Then Return False
         strParsed = strParseNumber(strNumber)
-        Dim lp As String = "RALDATIA CRM", ltemp As String = ""
+        Dim strAppName As String = "RALDATIA CRM", strComment As String = ""
         ' The converted number is what gets dialed, while the text as typed goes in as the called
         ' party's name.
-        lonRet = tapiRequestMakeCall(strParsed, lp, strNumber, ltemp)
+        lonRet = tapiRequestMakeCall(strParsed, strAppName, strNumber, strComment)
 
     End Function
 

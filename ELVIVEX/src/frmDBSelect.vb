@@ -23,6 +23,6 @@ Public Class frmDBSelect
     End Sub
 
     Private Sub frmDBSelect_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        AppSettingsManager.strGetList(lstDB)
+        AppSettingsManager.FillClientList(lstDB)
     End Sub
 End Class

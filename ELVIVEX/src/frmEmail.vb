@@ -35,7 +35,7 @@ Public Class frmEmail
         On Error GoTo L0
         Dim Outlook
         Dim OutlookMessage
-        Dim intType As Integer
+        Dim intLen As Integer
         Outlook = CreateObject("Outlook.application")
         OutlookMessage = Outlook.createitem(0)
 
@@ -48,13 +48,13 @@ Public Class frmEmail
             ' InStr gives 6, so the length is 5 and the name is "a.txt". Mid then continues from 7
             ' with "b.pdf". With no ";" left, InStr gives 0, so the length is -1 and the whole
             ' rest is taken.
-            intType = InStr(strAnhang, ";") - 1
-            If intType = -1 Then intType = Len(strAnhang)
-            OutlookMessage.attachments.add(Strings.Left(strAnhang, intType))
-            If intType = Len(strAnhang) Then
+            intLen = InStr(strAnhang, ";") - 1
+            If intLen = -1 Then intLen = Len(strAnhang)
+            OutlookMessage.attachments.add(Strings.Left(strAnhang, intLen))
+            If intLen = Len(strAnhang) Then
                 strAnhang = ""
             Else
-                strAnhang = Mid(strAnhang, intType + 2)
+                strAnhang = Mid(strAnhang, intLen + 2)
 
             End If
         End While

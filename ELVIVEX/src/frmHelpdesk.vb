@@ -278,11 +278,11 @@ Public Class frmHelpdesk
             If MsgBox("Do you really want to delete this line?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
                 Exit Sub
             End If
-            Dim lngVarray1 As Integer = 0
-            lngVarray1 = CInt(basDataAccess.GetWert("Select ID from T_Order_Det where Work_ID = " & grdWorkord.Item(grdWorkord.CurrentRowIndex, 0)))
-            If lngVarray1 = 0 Then lngVarray1 = CInt(basDataAccess.GetWert("Select ID from T_Projektstunden where WOrd_ID = " & grdWorkord.Item(grdWorkord.CurrentRowIndex, 0)))
-            If lngVarray1 = 0 Then lngVarray1 = CInt(basDataAccess.GetWert("Select ID from T_Order_Det_WPart where Work_ID = " & grdWorkord.Item(grdWorkord.CurrentRowIndex, 0)))
-            If lngVarray1 <> 0 Then
+            Dim intRefID As Integer = 0
+            intRefID = CInt(basDataAccess.GetWert("Select ID from T_Order_Det where Work_ID = " & grdWorkord.Item(grdWorkord.CurrentRowIndex, 0)))
+            If intRefID = 0 Then intRefID = CInt(basDataAccess.GetWert("Select ID from T_Projektstunden where WOrd_ID = " & grdWorkord.Item(grdWorkord.CurrentRowIndex, 0)))
+            If intRefID = 0 Then intRefID = CInt(basDataAccess.GetWert("Select ID from T_Order_Det_WPart where Work_ID = " & grdWorkord.Item(grdWorkord.CurrentRowIndex, 0)))
+            If intRefID <> 0 Then
                 MsgBox("Sie können diesen Eintrag nicht löschen. Es existieren zugehörige Datensätze.")
                 Exit Sub
             End If

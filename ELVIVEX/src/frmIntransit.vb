@@ -346,7 +346,7 @@ Public Class frmIntransit
         Dim strSQL, strCurr As String
         Dim strUser As String = strGetUserName()
         Dim strPurch_n As String = strGetNewNum()
-        Dim strRemark, strAdress, strDelAdr, strInvAdr As String
+        Dim strInsert, strAdress, strDelAdr, strInvAdr As String
         strDelAdr = basDataAccess.strGetParameter("Deli")
         strInvAdr = basDataAccess.strGetParameter("Invo")
         lngVend_ID = basDataAccess.GetWert("Select ID from T_Vendor where Vendor_n ='" & Replace(basDataAccess.strGetParameter("SVen"), "'", "''") & "'")
@@ -362,30 +362,30 @@ Public Class frmIntransit
             "Order now or reserve for weekly Order?")
         If var_Answer = MsgBoxResult.Yes Then
             basDataAccess.BeginTransaction()
-            strRemark = "insert into T_Purch (Purch_n, Vend_ID, Purch_type, Date_d, Purchased, Finished, Adress, Deli_Adress, Inv_Adress, Contact, DeliveryDate, Other, ExRate, Currency, Print_Rem)"
+            strInsert = "insert into T_Purch (Purch_n, Vend_ID, Purch_type, Date_d, Purchased, Finished, Adress, Deli_Adress, Inv_Adress, Contact, DeliveryDate, Other, ExRate, Currency, Print_Rem)"
             ' Selecting from T_Intra by ID inserts exactly one purchase header, dated with the
             ' server time.
-            strRemark &= "select '" & strPurch_n & "'," & _
+            strInsert &= "select '" & strPurch_n & "'," & _
                 lngVend_ID & ",'PCU',GETDATE(),0,0,'" & _
                 Replace(strAdress, "'", "''") & "','" & Replace(strDelAdr, "'", "''") & "','" & Replace(strInvAdr, "'", "''") & "','" & _
                 Replace(strUser, "'", "''") & "','','',"
-            strRemark &= NumToDB(dbl_ExRate) & ",'" & Replace(strCurr, "'", "''") & "','' "
-            strRemark &= "from T_Intra "
-            strRemark &= "where T_Intra.ID = " & intID
-            blnReturn = basDataAccess.ExecuteSQL(strRemark, 30)
+            strInsert &= NumToDB(dbl_ExRate) & ",'" & Replace(strCurr, "'", "''") & "','' "
+            strInsert &= "from T_Intra "
+            strInsert &= "where T_Intra.ID = " & intID
+            blnReturn = basDataAccess.ExecuteSQL(strInsert, 30)
 
             lngPurch_ID = basDataAccess.GetWert("SELECT IDENT_CURRENT('T_Purch')")
 
-            strRemark = "insert into T_Purch_Det (Purch_ID,Wrhs_ID,Qty,Item_n,ItemDesc,Order_n,Order_type,Qty_Rec,Qty_Rec_Tot,Cost,Cost_Purch,Pos,Sales_Memo,Rec_Rem,Discount,Machine_n)"
+            strInsert = "insert into T_Purch_Det (Purch_ID,Wrhs_ID,Qty,Item_n,ItemDesc,Order_n,Order_type,Qty_Rec,Qty_Rec_Tot,Cost,Cost_Purch,Pos,Sales_Memo,Rec_Rem,Discount,Machine_n)"
             ' Every line gets Pos 1 and CostFC as both cost values. The discount comes from the
             ' part's own vendor.
-            strRemark &= "select " & lngPurch_ID & ",T_Intra_Det.Wfro_ID,T_Intra_Det.Qty,T_Intra_Det.Part_n,T_Part.ItemDesc,'','',0,0,T_Part.CostFC,T_Part.CostFC,1,'','',T_Vendor.Discount,'' "
-            strRemark &= "From T_Intra_Det "
-            strRemark &= "Inner Join T_Part on (T_Part.Part_n = T_Intra_Det.Part_n) "
-            strRemark &= "Inner Join T_Vendor on (T_Vendor.ID = T_Part.Vend_ID) "
+            strInsert &= "select " & lngPurch_ID & ",T_Intra_Det.Wfro_ID,T_Intra_Det.Qty,T_Intra_Det.Part_n,T_Part.ItemDesc,'','',0,0,T_Part.CostFC,T_Part.CostFC,1,'','',T_Vendor.Discount,'' "
+            strInsert &= "From T_Intra_Det "
+            strInsert &= "Inner Join T_Part on (T_Part.Part_n = T_Intra_Det.Part_n) "
+            strInsert &= "Inner Join T_Vendor on (T_Vendor.ID = T_Part.Vend_ID) "
             ' Only the rows listed by strGetSelID(0) are ordered.
-            strRemark &= "where T_Intra_Det.Id in (" & grdListe.strGetSelID(0) & ")"
-            blnReturn = blnReturn And basDataAccess.ExecuteSQL(strRemark, 30)
+            strInsert &= "where T_Intra_Det.Id in (" & grdListe.strGetSelID(0) & ")"
+            blnReturn = blnReturn And basDataAccess.ExecuteSQL(strInsert, 30)
             If blnReturn Then
                 basDataAccess.CommitTransaction()
             Else

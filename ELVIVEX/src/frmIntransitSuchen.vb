@@ -35,27 +35,27 @@ Public Class frmIntransitSuchen
 
     Public Function GetSQL() As String
 
-        Dim strSQLPart1 As String
-        Dim strSQLPart2 As String
-        Dim strSQLPart3 As String
+        Dim strSelect As String
+        Dim strFrom As String
+        Dim strWhere As String
 
-        strSQLPart1 = "Select T_Intra.ID, Intra_Type as Typ, Intra_n, T_Warehouse.Warehouse as WarehsTo, Date_d as Date  "
-        strSQLPart2 = "from T_Intra inner join T_Warehouse on T_Intra.Wrto_ID = T_Warehouse.ID "
+        strSelect = "Select T_Intra.ID, Intra_Type as Typ, Intra_n, T_Warehouse.Warehouse as WarehsTo, Date_d as Date  "
+        strFrom = "from T_Intra inner join T_Warehouse on T_Intra.Wrto_ID = T_Warehouse.ID "
         ' "1=1" lets each optional filter start with "and", whether or not any filter is active.
-        strSQLPart3 = "where  1=1 "
+        strWhere = "where  1=1 "
 
 
         If txtRef_n.Text <> "" Then
             ' Quotes are doubled so typed text stays inside the literal, e.g. O'B becomes 'O''B'.
-            strSQLPart3 = strSQLPart3 & "and Intra_n like '%" & txtRef_n.Text.Replace("'", "''") & "%' "
+            strWhere = strWhere & "and Intra_n like '%" & txtRef_n.Text.Replace("'", "''") & "%' "
         End If
 
         If chkOpenIntra.Checked Then
             ' Finished = 0 marks an open transfer; the box is checked by default.
-            strSQLPart3 = strSQLPart3 & "and Finished = 0 "
+            strWhere = strWhere & "and Finished = 0 "
         End If
 
-        Return strSQLPart1 & strSQLPart2 & strSQLPart3
+        Return strSelect & strFrom & strWhere
     End Function
 
     Private Sub grdListe_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles grdListe.Paint

@@ -137,11 +137,11 @@ Public Class frmInvoiceSuchen
 
         Dim newMDIChild As New frmInvoice
         ' CurrentRowIndex is -1 when no row is selected.
-        Dim count As Integer = grdListe.CurrentRowIndex
+        Dim intRow As Integer = grdListe.CurrentRowIndex
 
-        If count >= 0 Then
+        If intRow >= 0 Then
             newMDIChild.MdiParent = Me.MdiParent
-            newMDIChild.intID = CInt(grdListe.Item(count, 0))
+            newMDIChild.intID = CInt(grdListe.Item(intRow, 0))
             newMDIChild.Show()
         Else
             Beep()
