@@ -5,15 +5,18 @@
 Public Class clsLinkLabel
     Inherits System.Windows.Forms.Label
 
+    Private Shared ReadOnly fntHover As New System.Drawing.Font("Tahoma", 10, FontStyle.Underline, GraphicsUnit.Point, CType(0, Byte))
+    Private Shared ReadOnly fntNormal As New System.Drawing.Font("Tahoma", 10, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
+
     Private Sub clsLinkLabel_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.MouseEnter
-        Me.Font = New System.Drawing.Font("Tahoma", 10, FontStyle.Underline, GraphicsUnit.Point, CType(0, Byte))
+        Me.Font = fntHover
         Me.ForeColor = Color.Red
         Me.Cursor = Cursors.Hand
     End Sub
 
 
     Private Sub clsLinkLabel_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.MouseLeave
-        Me.Font = New System.Drawing.Font("Tahoma", 10, FontStyle.Regular, GraphicsUnit.Point, CType(0, Byte))
+        Me.Font = fntNormal
         Me.ForeColor = Color.Black
         Me.Cursor = Cursors.Default
     End Sub
