@@ -25,6 +25,11 @@ Public Class frmSystem
         If intID <> 0 Then
 
             'Update
+            intResult = GetWert("Select ID From T_System where System = " & "'" & Replace(txtSystem.Text, "'", "''") & "' and ID <> " & intID)
+            If intResult > 0 Then
+                MsgBox("System allready exsist")
+                Exit Function
+            End If
             strSql = "Update T_System set "
             strSql = strSql & "System=" & TxtToDB(txtSystem.Text) & ", "
             strSql = strSql & "Part_n=" & TxtToDB(txtPart_n.Text) & ", "
@@ -35,7 +40,7 @@ Public Class frmSystem
 
             'Insert
             intResult = GetWert("Select ID From T_System where System = " & "'" & Replace(txtSystem.Text, "'", "''") & "'")
-            ' The duplicate check on the System name runs only on insert, not on update.
+            ' The duplicate check on the System name runs on insert and on update.
             If intResult > 0 Then
                 MsgBox("System allready exsist")
                 Exit Function
@@ -47,11 +52,11 @@ Public Class frmSystem
 
             SaveData = ExecuteSQL(strSql, 30)
 
-            ' After an insert, intID takes the table's current identity value, so later saves
+            ' After an insert, intID takes the new row's identity value, so later saves
             ' update this row and new lines attach to it.
             If SaveData Then
                 'aktuelle ID in intID schreiben und für alle manipulationen verwenden
-                intID = GetWert("SELECT IDENT_CURRENT('T_System')")
+                intID = GetWert("SELECT @@IDENTITY")
             End If
         End If
 
@@ -115,6 +120,7 @@ Public Class frmSystem
         Else
             Beep()
         End If
+        frm.Dispose()
 
     End Sub
     Private Sub btnNeu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNeu.Click
@@ -125,6 +131,7 @@ Public Class frmSystem
         frm.txtQtySug.Text = 1
         frm.intSystID = Me.intID
         If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then FillDet()
+        frm.Dispose()
     End Sub
     Private Sub btnLoeschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLoeschen.Click
 
