@@ -230,6 +230,7 @@ Module basDataAccess
 
             MessageBox.Show(myException.Message & "   SQL: " & strSQLMaster)
             frmMainForm.Close()
+            Return dasGrid
         End Try
 
         'das Detail einlesen 
@@ -404,7 +405,7 @@ Module basDataAccess
             End If
         End If
         If TypeOf ctlItem Is CheckBox Then
-            If dasDB.Tables(0).Columns.Contains(Mid(ctlItem.Name, 4)) Then
+            If dasDB.Tables(0).Columns.Contains(Mid(ctlItem.Name, 4)) AndAlso Not TypeOf dasDB.Tables(0).Rows(0).Item(Mid(ctlItem.Name, 4)) Is DBNull Then
                 CType(ctlItem, CheckBox).Checked = dasDB.Tables(0).Rows(0).Item(Mid(ctlItem.Name, 4))
             End If
         End If
@@ -660,7 +661,9 @@ Module basDataAccess
                     Exit For
                 End If
             Next
-            dblStdCost = dblStdCost / intPartQty
+            If intCurrentPartQty > 0 Then
+                dblStdCost = dblStdCost / intCurrentPartQty
+            End If
         End If
 
         Return Math.Round(dblStdCost, 2)
