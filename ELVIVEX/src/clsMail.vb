@@ -62,6 +62,9 @@ Public Class clsMail
             If strMailCC <> "" Then
                 .CcRecipient = strMailCC
                 .CcDisplayName = strMailCC
+            Else
+                .CcRecipient = ""
+                .CcDisplayName = ""
             End If
             .Subject = strSubject
             .Message = strMailText
