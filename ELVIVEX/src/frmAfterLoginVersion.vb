@@ -38,15 +38,34 @@ Public Class frmAfterLoginVersion
         txtFEVersion.Text = AppSettingsManager.strGetVersion
         txtSetup.Text = strGetParameter("Setp")
 
-        ' Compares as text, not numbers: "1.10" counts as lower than "1.9". Equal strings take the
-        ' Else message.
-        If txtDBVersion.Text > txtFEVersion.Text Then
+        ' Compares each dot-separated part as a number, so "1.10" counts as higher than "1.9". Equal
+        ' versions take the Else message.
+        If CompareVersion(txtDBVersion.Text, txtFEVersion.Text) > 0 Then
             lblMeldung.Text = "Ihre Datenbank ist neuer als Ihr Client. Sie sollten eine neue Version installieren. (Button1)"
         Else
             lblMeldung.Text = "Ihr Client ist neuer als Ihre Datenbank. Sie sollten die Synchronisation ausführen. (Button2)"
         End If
 
     End Sub
+
+    Private Function CompareVersion(ByVal a As String, ByVal b As String) As Integer
+        Dim pa() As String = a.Split("."c)
+        Dim pb() As String = b.Split("."c)
+        For i As Integer = 0 To Math.Max(pa.Length, pb.Length) - 1
+            Dim sa As String = "0"
+            Dim sb As String = "0"
+            If i < pa.Length Then sa = pa(i)
+            If i < pb.Length Then sb = pb(i)
+            Dim na, nb As Integer
+            If Integer.TryParse(sa, na) AndAlso Integer.TryParse(sb, nb) Then
+                If na <> nb Then Return na.CompareTo(nb)
+            Else
+                Dim c As Integer = String.CompareOrdinal(sa, sb)
+                If c <> 0 Then Return c
+            End If
+        Next
+        Return 0
+    End Function
 
 
 End Class
