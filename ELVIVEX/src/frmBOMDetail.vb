@@ -61,7 +61,7 @@ Public Class frmBOMDetail
             If boolOK Then
                 ' Keeps the new row's ID so that a second Save in this dialog updates the same row
                 ' instead of inserting another.
-                intID = GetWert("SELECT IDENT_CURRENT('T_Part_Structure')")
+                intID = GetWert("SELECT @@IDENTITY")
             End If
         End If
 
