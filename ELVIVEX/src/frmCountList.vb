@@ -92,6 +92,10 @@ Public Class frmCountList
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
         Dim strText As String = "Please use in any case this form for your inventory count and send it back to RENRIVAN-MUC by e-mail."
+        If cboWarehouse.SelectedValue Is Nothing Then
+            MsgBox("Keine Suchergebnisse!")
+            Exit Sub
+        End If
         ' Covers only the selected warehouse, ignores the part filter, and sorts by bin so the
         ' sheet follows the shelves. Text repeats the instruction on every row.
         llaReport.DataSource = GetDataSet("SELECT '" & strText & "' as Text,T_Warehouse_Part.Bin,T_Warehouse.Warehouse,T_PART.Part_n,T_Warehouse_Part.Qty,T_PART.ItemDesc,T_Warehouse_Part.Min,T_Warehouse_Part.Max,T_PART.Listprice FROM T_Warehouse INNER JOIN T_Warehouse_Part ON T_Warehouse.ID = T_Warehouse_Part.Wrhs_ID INNER JOIN T_PART ON T_PART.ID = T_Warehouse_Part.Part_ID WHERE (T_Warehouse.ID = " & cboWarehouse.SelectedValue & ") AND T_Warehouse_Part.Qty > 0 ORDER BY T_Warehouse.Warehouse,T_Warehouse_Part.Bin,T_PART.Part_n")
