@@ -160,22 +160,23 @@ Public Class frmCredit
         strSQL &= "from T_Order_Det inner join T_Credit_Det on T_Credit_Det.ODet_ID = T_Order_Det.ID "
         ' Counts lines that would credit more than was invoiced minus what is already credited.
         ' With 10 invoiced, 7 already credited and 4 on this note, 10-7-4 = -1, so booking stops.
-        strSQL &= "where QtyInvoiceTot-QtyCreditTot-qty<0 and Cred_ID = " & Me.intID
+        strSQL &= "where QtyInvoiceTot-IsNull(QtyCreditTot, 0)-qty<0 and Cred_ID = " & Me.intID
 
         If basDataAccess.GetWert(strSQL) > 0 Then
             MsgBox("It is not possible to credit more parts then there were invoiced")
             Exit Sub
         End If
 
+        basDataAccess.BeginTransaction()
+
         ' Neues Kreditnr. holen
-        Dim strKreditNr As String = basDataAccess.GetWert("select Value from T_Parameter where PrgValue = 'InvN'")
+        Dim strKreditNr As String = basDataAccess.GetWert("select Value from T_Parameter with (updlock) where PrgValue = 'InvN'")
         ' The counter keeps everything up to and including the first "/" and adds 1 to the number
         ' after it, so "AB/41" is stored as "AB/42". With no "/", IndexOf gives -1, the prefix is
-        ' empty and the whole value is parsed as a number. This update runs before
-        ' BeginTransaction, so a rollback leaves the counter advanced.
-        basDataAccess.ExecuteSQL("update T_Parameter set Value = '" & strKreditNr.Substring(0, strKreditNr.IndexOf("/") + 1) & CDbl(strKreditNr.Substring(strKreditNr.IndexOf("/") + 1)) + 1 & "' where PrgValue = 'InvN'", 30)
-
-        basDataAccess.BeginTransaction()
+        ' empty and the whole value is parsed as a number. The read locks the counter and this
+        ' update runs inside the transaction, so a rollback also restores the counter and two
+        ' bookings can't take the same number.
+        blnSuccess = basDataAccess.ExecuteSQL("update T_Parameter set Value = '" & strKreditNr.Substring(0, strKreditNr.IndexOf("/") + 1) & CDbl(strKreditNr.Substring(strKreditNr.IndexOf("/") + 1)) + 1 & "' where PrgValue = 'InvN'", 30)
 
         strSQL = "update T_Credit "
         ' This must build the same number as the counter update above and the text box below,
@@ -184,7 +185,7 @@ Public Class frmCredit
         strSQL &= "    Booked = 1 "
         strSQL &= "where ID = " & Me.intID
 
-        blnSuccess = basDataAccess.ExecuteSQL(strSQL, 30)
+        blnSuccess = blnSuccess And basDataAccess.ExecuteSQL(strSQL, 30)
 
         ' Abschlagsrechnung?
         If basDataAccess.GetWert("select Abschlag from T_Credit where ID = " & Me.intID) = 1 Then
@@ -208,15 +209,15 @@ Public Class frmCredit
 
         If blnSuccess = True Then
             basDataAccess.CommitTransaction()
+
+            ' This runs only when the transaction committed.
+            Me.txtCredit_n.Text = strKreditNr.Substring(0, strKreditNr.IndexOf("/") + 1) & CDbl(strKreditNr.Substring(strKreditNr.IndexOf("/") + 1)) + 1
+            Me.chkBooked.Checked = True
+
+            MsgBox("Booking successfull !!!", MsgBoxStyle.Information)
         Else
             basDataAccess.RollbackTransaction()
         End If
-
-        ' This runs whether the transaction committed or rolled back.
-        Me.txtCredit_n.Text = strKreditNr.Substring(0, strKreditNr.IndexOf("/") + 1) & CDbl(strKreditNr.Substring(strKreditNr.IndexOf("/") + 1)) + 1
-        Me.chkBooked.Checked = True
-
-        MsgBox("Booking successfull !!!", MsgBoxStyle.Information)
     End Sub
 
     Private Sub btnPrintCredit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrintCredit.Click
@@ -270,6 +271,7 @@ Public Class frmCredit
         Dim strSQL As String
 
 
+        If Not basDataAccess.llaReport Is Nothing Then basDataAccess.llaReport.Dispose()
         basDataAccess.llaReport = New ListLabel
         basDataAccess.llaReport.LicensingInfo = "YOUR_LICENSING_INFO"
 
