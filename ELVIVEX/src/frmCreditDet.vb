@@ -56,7 +56,7 @@ Public Class frmCreditDet
             strInsert &= TxtToDB(txtCustomtarifnr.Text) & ", "
             strInsert &= TxtToDB(txtRem.Text) & ") "
             blnSave = ExecuteSQL(strInsert, 30)
-            If blnSave Then intID = CInt(GetWert("SELECT IDENT_CURRENT('T_Credit_Det')"))
+            If blnSave Then intID = CInt(GetWert("SELECT @@IDENTITY"))
         End If
         DirectCast(frmListe, frmCredit).FillDet()
         Return blnSave
