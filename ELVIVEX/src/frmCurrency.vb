@@ -17,7 +17,7 @@ Public Class frmCurrency
             strSQL = strSQL & TxtToDB(Me.txtCurrency.Text) & ", "
             strSQL = strSQL & NumToDB(Me.txtExRate.Text) & ") "
             bolRueck = ExecuteSQL(strSQL, 30)
-            If bolRueck Then Me.intID = CInt(GetWert("SELECT IDENT_CURRENT('T_Currency')"))
+            If bolRueck Then Me.intID = CInt(GetWert("SELECT @@IDENTITY"))
         End If
         Return bolRueck
     End Function
