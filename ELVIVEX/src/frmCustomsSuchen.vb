@@ -97,9 +97,17 @@ Public Class frmCustomsSuchen
     End Function
 
     Private Sub btnSuchen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSuchen.Click
-        ' Setting the index raises SelectedIndexChanged, which clears the three filter boxes
-        ' before this search runs.
-        If cboType.Text = "" Then cboType.SelectedIndex = 0
+        ' Setting the index raises SelectedIndexChanged, which clears the three filter boxes,
+        ' so the typed values are kept and put back before this search runs.
+        If cboType.Text = "" Then
+            Dim strPurch_n As String = txtPurch_n.Text
+            Dim strCustoms_n As String = txtCustoms_n.Text
+            Dim strCustoms_AccInvNum As String = txtCustoms_AccInvNum.Text
+            cboType.SelectedIndex = 0
+            txtPurch_n.Text = strPurch_n
+            txtCustoms_n.Text = strCustoms_n
+            txtCustoms_AccInvNum.Text = strCustoms_AccInvNum
+        End If
         Call LoadGrid()
     End Sub
 
