@@ -18,6 +18,9 @@ Public Class frmDBSelect
     End Sub
 
     Private Sub lstDB_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstDB.DoubleClick
+        If lstDB.SelectedIndex = -1 Then
+            Return
+        End If
         Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
