@@ -10,12 +10,13 @@ Public Class frmDeliSuchen
     End Sub
 
     Private Sub btnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClear.Click
-        ' cboType and txtID are not reset, so their filters still apply on the reload.
+        ' All filter fields are reset, so the reload shows every record.
         txtRef_n.Text = ""
         txtMachine.Text = ""
         txtDeli_n.Text = ""
         txtRMA.Text = ""
-
+        cboType.Text = ""
+        txtID.Text = ""
 
         LoadGrid()
     End Sub
