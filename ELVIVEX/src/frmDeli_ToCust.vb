@@ -29,7 +29,7 @@ Partial Public Class frmDeli_ToCust
             strSql = strSql & "REF_n=" & TxtToDB(txtREF_n.Text) & ", "
             strSql = strSql & "REF_Type=" & TxtToDB(txtREF_Type.Text) & ", "
             strSql = strSql & "Activity=" & TxtToDB(txtActivity.Text) & ", "
-            strSql = strSql & "Date_d=" & NumToDB(txtDate_d.Text) & ", "
+            strSql = strSql & "Date_d=" & TxtToDB(txtDate_d.Text) & ", "
             strSql = strSql & "Contact=" & TxtToDB(txtContact.Text) & ", "
             strSql = strSql & "PO=" & TxtToDB(txtPO.Text) & ", "
             strSql = strSql & "PO_Ref=" & TxtToDB(txtPO_Ref.Text) & ", "
@@ -37,7 +37,7 @@ Partial Public Class frmDeli_ToCust
             strSql = strSql & "Size=" & TxtToDB(txtSize.Text) & ", "
             strSql = strSql & "Weight=" & NumToDB(txtWeight.Text) & ", "
             strSql = strSql & "ShipCosts=" & TxtToDB(txtShipCosts.Text) & ", "
-            strSql = strSql & "Deli_d=" & NumToDB(txtDeli_d.Text) & ", "
+            strSql = strSql & "Deli_d=" & TxtToDB(txtDeli_d.Text) & ", "
             strSql = strSql & "ShipAdress=" & TxtToDB(txtShipAdress.Text) & ", "
             strSql = strSql & "Print_Rem=" & TxtToDB(txtPrint_Rem.Text) & ", "
             strSql = strSql & "Item_n=" & TxtToDB(txtItem_n.Text) & ", "
@@ -45,7 +45,7 @@ Partial Public Class frmDeli_ToCust
             strSql = strSql & "SN=" & TxtToDB(txtSN.Text) & ", "
             strSql = strSql & "Qty=" & NumToDB(txtQty.Text) & ", "
             strSql = strSql & "Price=" & NumToDB(txtPrice.Text) & ", "
-            strSql = strSql & "Ship_d=" & NumToDB(txtShip_d.Text) & ", "
+            strSql = strSql & "Ship_d=" & TxtToDB(txtShip_d.Text) & ", "
             strSql = strSql & "ShipWith=" & TxtToDB(txtShipWith.Text) & ", "
             strSql = strSql & "IntArt=" & TxtToDB(txtIntArt.Text) & ", "
             strSql = strSql & "IntVerf=" & TxtToDB(txtIntVerf.Text) & " "
@@ -79,7 +79,7 @@ Partial Public Class frmDeli_ToCust
             strSql = strSql & TxtToDB(txtIntArt.Text) & ", "
             strSql = strSql & TxtToDB(txtIntVerf.Text) & ") "
             ExecuteSQL(strSql, 30)
-            intID = CInt(GetWert("SELECT IDENT_CURRENT('T_Deli_ToCust')"))
+            intID = CInt(GetWert("SELECT @@IDENTITY"))
         End If
 
         Return True
