@@ -168,6 +168,11 @@ Public Class frmDuplikateSuchen
     Private Sub btnXLExp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnXLExp.Click
         Dim oExcel As Object
 
+        If chkName.Checked = False And chkVorname.Checked = False And chkEmail.Checked = False And chkPLZ.Checked = False And chkAnrede.Checked = False Then
+            MsgBox("Es muß mindestens ein Kriterium ausgewählt sein")
+            Exit Sub
+        End If
+
         oExcel = CreateObject("Excel.Application")
         oExcel.Workbooks.Add()
         oExcel.Visible = True
@@ -186,7 +191,7 @@ Public Class frmDuplikateSuchen
     End Sub
 
     Private Sub btnSuchen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSuchen.Click
-        If chkName.Checked = False And chkVorname.Checked = False And chkEmail.Checked = False And chkPLZ.Checked = False Then
+        If chkName.Checked = False And chkVorname.Checked = False And chkEmail.Checked = False And chkPLZ.Checked = False And chkAnrede.Checked = False Then
             MsgBox("Es muß mindestens ein Kriterium ausgewählt sein")
             Exit Sub
         End If
