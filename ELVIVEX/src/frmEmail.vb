@@ -121,9 +121,8 @@ L0:
             ' The note is stored before sending so that its new ID can be written into tracked
             ' links in the body. Sending again after a failure stores a second note.
             basDataAccess.ExecuteSQL("insert into T_Notiz (User_ID,Proj_ID,UVon_ID, Datum_d, Wiedervorlage_d, Notiz,Adre_ID) values(" & IDToDB(cboUser.SelectedValue) & "," & IDToDB(cboProj.SelectedValue) & ", " & IDToDB(intGetUserID) & ", " & TxtToDB(Now) & "," & TxtToDB(txtWiedervorlage_d.Text) & ", " & TxtToDB("Email: " & txtWiedervorlage.Text & Chr(13) & Chr(10) & IIf(txtAnhang.Text <> "", "Anhang: " & txtAnhang.Text & Chr(13) & Chr(10), "") & txtMaintext.Text) & "," & intAdreID & ")", 30)
-            ' IDENT_CURRENT returns the last identity value of T_Notiz, so this assumes no other
-            ' insert into that table happens in between.
-            dblID = basDataAccess.GetWert("SELECT IDENT_CURRENT('T_Notiz')")
+            ' @@IDENTITY returns the ID that this connection's insert gave the note.
+            dblID = basDataAccess.GetWert("SELECT @@IDENTITY")
             If basDataAccess.strGetParameter("LSvr") <> "" Then
                 ' Adds the note ID after the first "?" of every link to the LSvr base. For
                 ' example, "LSvr?PA=7" with note 42 becomes "LSvr?NID=42&PA=7".
@@ -227,6 +226,7 @@ L0:
                 txtCC.Text &= ";" & frm.grdKunde(frm.grdKunde.CurrentRowIndex, 2)
             End If
         End While
+        frm.Dispose()
     End Sub
 
     Private Sub btnSpellCheck_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSpellCheck.Click
