@@ -90,8 +90,8 @@ Public Class frmHelpdesk
             strSQL = strSQL & TxtToDB(cboSystem.SelectedValue) & ") "
 
             If ExecuteSQL(strSQL, 30) Then
-                ' IDENT_CURRENT returns the last identity generated for T_Order in any session.
-                intID = GetWert("SELECT IDENT_CURRENT('T_Order')")
+                ' @@IDENTITY returns the identity that this insert generated on this connection.
+                intID = GetWert("SELECT @@IDENTITY")
                 Return True
             Else
                 Return False
@@ -111,6 +111,8 @@ Public Class frmHelpdesk
             btnWOrdNeu.Enabled = False
             btnWOrdBearbeiten.Enabled = False
             btnWOrdLoeschen.Enabled = False
+            btnWOrdNeuMach.Enabled = False
+            btnChangeStatus.Enabled = False
         End If
 
     End Sub
@@ -390,6 +392,8 @@ Public Class frmHelpdesk
             ' otherwise nothing is inserted and the editor is not opened.
             If GetWert("Select count(*) from T_Machine_SystemConf WHERE T_Machine_SystemConf.Level='1' and T_Machine_SystemConf.Mach_Id=" & lListe.grdListe.Item(lListe.grdListe.CurrentRowIndex, 0)) = 0 Then
                 MsgBox("Es wurde kein Level 1 gerät in der Systemkonfiguration gefunden. Bitte dort ein Part als Level 1 kennzeichnen.")
+                lListe.Dispose()
+                frm.Dispose()
                 Exit Sub
             End If
             strSQL = "INSERT INTO T_Order_Det_Work "
@@ -402,7 +406,7 @@ Public Class frmHelpdesk
             strSQL = strSQL & "inner Join T_Part on (T_Machine_SystemConf.Part_ID = T_Part.ID) "
             strSQL = strSQL & "WHERE T_Machine_SystemConf.Level='1' and T_Machine_SystemConf.Mach_Id=" & lListe.grdListe.Item(lListe.grdListe.CurrentRowIndex, 0)
             ExecuteSQL(strSQL, 30)
-            frm.intID = GetWert("SELECT IDENT_CURRENT('T_Order_Det_Work')")
+            frm.intID = GetWert("SELECT @@IDENTITY")
         End If
         lListe.Dispose()
         ' When the search is cancelled the editor still opens, with only intOrderID set.
