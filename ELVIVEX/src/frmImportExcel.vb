@@ -70,6 +70,8 @@ Public Class frmImportExcel
 
         Catch ex As Exception
             MsgBox(ex.Message)
+            Me.Close()
+            Return
         End Try
         cboKenType.DataSource = basDataAccess.GetDataSetC("Select T_MasterType.ID,T_MasterType.GType from T_MasterType where T_MasterType.Main_ID = (Select ID from T_MasterType where T_MasterType.PrgType='Kenz') order by T_MasterType.Sort").Tables(0)
         cboKenType.DisplayMember = "GType"
@@ -189,7 +191,7 @@ Public Class frmImportExcel
                 ' sub-address insert.
                 basDataAccess.ExecuteSQL(sql, 30)
                 'Kennzeichen auf Hauptadresse legen
-                i = CInt(basDataAccess.GetWert("SELECT IDENT_CURRENT('T_Adresse')"))
+                i = CInt(basDataAccess.GetWert("SELECT @@IDENTITY"))
 
                 ' The company gets the tag when tags go on every level (chkEbene off), or when no
                 ' sub-address is created for this row.
@@ -231,7 +233,7 @@ Public Class frmImportExcel
 
                     'Kennzeichen auf Subadresse legen, wenn Kennzeichem auch auf Subadresse geht und Subadresse vorhanden
 
-                    i = CInt(basDataAccess.GetWert("SELECT IDENT_CURRENT('T_Adresse')"))
+                    i = CInt(basDataAccess.GetWert("SELECT @@IDENTITY"))
                     ' A created sub-address always gets the tag, so with chkEbene on, only the
                     ' lowest level is tagged.
                     basDataAccess.ExecuteSQL("insert into T_Adre_Mast (Mast_ID, Adre_ID) values(" & cboKenSel.SelectedValue & ", " & i & ")", 30)
