@@ -157,7 +157,7 @@ Public Class frmIntransitDet
             If blnSaved = True Then
                 ' After an insert, intID holds the new row's ID, so a second Save updates that row
                 ' instead of inserting again.
-                intID = GetWert("SELECT IDENT_CURRENT('T_Intra_Det')")
+                intID = GetWert("SELECT @@IDENTITY")
             End If
 
         End If
@@ -226,7 +226,7 @@ Public Class frmIntransitDet
             ' strQty goes into the SQL text unquoted, so it must have passed IsNumeric. The cross
             ' join yields one row per matching item, and nothing is inserted if the item number is
             ' unknown.
-            strSQL = strSQL & "select T_Part.Vend_ID, T_Part.ID, " & NumToDB(cboWfro.SelectedValue) & ", " & strQty & ", T_Intra.Intra_n, 'IN' "
+            strSQL = strSQL & "select T_Part.Vend_ID, T_Part.ID, " & NumToDB(cboWfro.SelectedValue) & ", " & NumToDB(strQty) & ", T_Intra.Intra_n, 'IN' "
             strSQL = strSQL & "from T_Part cross join T_Intra "
             strSQL = strSQL & "where T_Part.Part_n = '" & Replace(txtPart_n.Text, "'", "''") & "' "
             strSQL = strSQL & "and T_Intra.ID = " & intIntrID
