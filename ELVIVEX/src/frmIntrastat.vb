@@ -246,8 +246,9 @@ Public Class frmIntrastat
                 sCSV = sCSV & tempRow("Country") & ";"
                 sCSV = sCSV & tempRow("Type") & ";"
                 ' Spaces are removed before taking 8 characters; a code shorter than that,
-                ' including an empty one, throws and ends the export before any file is written.
-                sCSV = sCSV & tempRow("Code").ToString().Replace(" ", "").Substring(0, 8) & ";"
+                ' including an empty one, is taken whole.
+                Dim sCode As String = tempRow("Code").ToString().Replace(" ", "")
+                sCSV = sCSV & sCode.Substring(0, Math.Min(8, sCode.Length)) & ";"
                 ' Semicolons inside descriptions become commas so they do not split the CSV field.
                 sCSV = sCSV & tempRow("Description").replace(";", ",") & ";"
                 sCSV = sCSV & Math.Round(CDbl(tempRow("Weight"))) & ";"
