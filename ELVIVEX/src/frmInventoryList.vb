@@ -57,9 +57,11 @@ Public Class frmInventoryList
         ' are never listed.
         SQLwhere = "where  1=1 AND T_Warehouse_Part.Qty > 0 "
 
-        If cboWarehouse.Text <> "" Then
+        If cboWarehouse.Text <> "" And cboWarehouse.SelectedValue IsNot Nothing Then
             ' SelectedValue is the warehouse ID, from ValueMember set at load.
             SQLwhere = SQLwhere & "and T_Warehouse_Part.Wrhs_ID =" & cboWarehouse.SelectedValue & " "
+        ElseIf cboWarehouse.Text <> "" Then
+            SQLwhere = SQLwhere & "and T_Warehouse.Warehouse = '" & Replace(cboWarehouse.Text, "'", "''") & "' "
         End If
         If txtPart_n.Text <> "" Then
             ' Quotes are doubled so they stay inside the literal; the trailing % makes this a
@@ -90,7 +92,7 @@ Public Class frmInventoryList
             Exit Sub
         End If
 
-        llaReport.DataSource = GetDataSet("SELECT T_Warehouse.Warehouse,T_PART.Part_n,T_Warehouse_Part.Qty,T_PART.ItemDesc,T_Warehouse_Part.Bin,ROUND(T_PART.LastStdCost,2) as LastStdCost,ROUND(T_PART.Avecost,2) as Avecost FROM T_Warehouse INNER JOIN T_Warehouse_Part ON T_Warehouse.ID = T_Warehouse_Part.Wrhs_ID INNER JOIN T_PART ON T_PART.ID = T_Warehouse_Part.Part_ID WHERE (T_Warehouse.Warehouse like '" & Replace(cboWarehouse.Text, "'", "''") & "%') AND T_Warehouse_Part.Qty > 0 ORDER BY T_Warehouse.Warehouse,T_PART.Part_n")
+        llaReport.DataSource = GetDataSet("SELECT T_Warehouse.Warehouse,T_PART.Part_n,T_Warehouse_Part.Qty,T_PART.ItemDesc,T_Warehouse_Part.Bin,ROUND(T_PART.LastStdCost,2) as LastStdCost,ROUND(T_PART.Avecost,2) as Avecost FROM T_Warehouse INNER JOIN T_Warehouse_Part ON T_Warehouse.ID = T_Warehouse_Part.Wrhs_ID INNER JOIN T_PART ON T_PART.ID = T_Warehouse_Part.Part_ID WHERE (T_Warehouse.Warehouse = '" & Replace(cboWarehouse.Text, "'", "''") & "') AND T_Warehouse_Part.Qty > 0 ORDER BY T_Warehouse.Warehouse,T_PART.Part_n")
 
         llaReport.AutoDesignerFile = AppSettingsManager.AppPath & "\PHIInventurListe.lst"
         llaReport.AutoShowSelectFile = False
