@@ -31,6 +31,12 @@ Public Class frmInvoiceSuchen
         txtOrder_n.Text = ""
         txtMachine.Text = ""
         txtInvoice_n.Text = ""
+        txtSystem.Text = ""
+        txtProdline.Text = ""
+        cboOrder_type.SelectedIndex = -1
+        cboOrder_type.Text = ""
+        cboActivity.SelectedIndex = -1
+        cboActivity.Text = ""
         LoadGrid()
     End Sub
 
