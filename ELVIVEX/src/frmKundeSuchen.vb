@@ -101,6 +101,7 @@ Public Class frmKundeSuchen
             Dim strSelected As String = strGetSelIDs(grdKunde, 5)
             If strSelected = "" Then
                 MsgBox("Keine Adressen selektiert")
+                Me.Cursor = Cursors.Hand
                 Exit Sub
             End If
             ExecuteSQL("delete from T_Adre_Mast where Mast_ID = " & cboKenSel.SelectedValue & " and Adre_ID in (" & strSelected & ")", 30)
@@ -236,8 +237,11 @@ Public Class frmKundeSuchen
         End If
 
         If txtNotiz.Text <> "" Then
-            strSqlSelect &= ", T_Notiz "
-            strSqlSearch &= "and T_Adresse.ID = T_Notiz.Adre_ID and Notiz like '%" & Replace(txtNotiz.Text, "'", "''") & "%' "
+            If InStr(strSqlSelect, "T_Notiz") = 0 Then
+                strSqlSelect &= ", T_Notiz "
+                strSqlSearch &= "and T_Adresse.ID = T_Notiz.Adre_ID "
+            End If
+            strSqlSearch &= "and Notiz like '%" & Replace(txtNotiz.Text, "'", "''") & "%' "
         End If
         If cboMailing.Text <> "" Then
             If InStr(strSqlSelect, "T_Notiz") = 0 Then
