@@ -41,6 +41,7 @@ Partial Public Class frmLoan
             MsgBox("Incorrect Part_n!")
             Return False
         End If
+        intPartID = intIDPart
 
         ' An empty description is taken from the part record.
         If txtItemDesc.Text = "" Then
@@ -52,9 +53,8 @@ Partial Public Class frmLoan
         If intID Then
             strSql = "Update T_Warehouse_Loan set "
             strSql = strSql & "LOAN_n=" & TxtToDB(txtLOAN_n.Text) & ", "
-            ' Part_ID is written from intPartID, which only load and the Item dialog set. The
-            ' intIDPart found above is used only to check txtPart_n and to fill an empty
-            ' description.
+            ' Part_ID is written from intPartID, which is set above to the intIDPart found for
+            ' txtPart_n.
             strSql = strSql & "Part_ID=" & NumToDB(intPartID) & ", "
             strSql = strSql & "Vend_ID=" & NumToDB(cboVend.SelectedValue) & ", "
             strSql = strSql & "SN=" & TxtToDB(txtSN.Text) & ", "
@@ -107,9 +107,8 @@ Partial Public Class frmLoan
             If blnSuccess Then
                 ' This sets intID to the new row's identity, so the next SaveData on this form,
                 ' for example from Print Label, takes the update branch instead of inserting
-                ' again. IDENT_CURRENT returns the last identity made for the table in any
-                ' session.
-                intID = GetWert("SELECT IDENT_CURRENT('T_Warehouse_Loan')")
+                ' again. @@IDENTITY returns the last identity made in this session.
+                intID = GetWert("SELECT @@IDENTITY")
             End If
         End If
         Return blnSuccess
@@ -382,8 +381,7 @@ Partial Public Class frmLoan
     Private Sub btnItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnItem.Click
         Dim oFrm As New frmPartSuchenklein
         If oFrm.ShowDialog = DialogResult.OK Then
-            ' The search grid's columns are ID, Part_n and description, in that order. The ID
-            ' chosen here is what SaveData writes as Part_ID.
+            ' The search grid's columns are ID, Part_n and description, in that order.
             intPartID = oFrm.grdListe(oFrm.grdListe.CurrentRowIndex, 0)
             txtPart_n.Text = oFrm.grdListe(oFrm.grdListe.CurrentRowIndex, 1)
             txtItemDesc.Text = oFrm.grdListe(oFrm.grdListe.CurrentRowIndex, 2)
@@ -412,9 +410,9 @@ Partial Public Class frmLoan
     Private Sub btnPrintLabel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrintLabel.Click
         Dim strSQL1, strSQL2 As String
 
-        ' Saving first makes the label print from the stored row and gives a new record an intID
-        ' to query.
-        If Not SaveData() Then Exit Sub
+        ' Saving first, when the user has the LoanerRW right, makes the label print from the
+        ' stored row and gives a new record an intID to query.
+        If blnGetRecht("LoanerRW") AndAlso Not SaveData() Then Exit Sub
 
         ' Master and detail use the same single-row query and are linked on ID.
         strSQL1 = "Select T_Warehouse_Loan.*,Part_n from T_Warehouse_Loan Inner Join T_Part on (T_Warehouse_Loan.Part_ID = T_Part.ID) where T_Warehouse_Loan.ID=" & intID
@@ -449,5 +447,6 @@ Partial Public Class frmLoan
             ' The new number is held only in the textbox until the next save.
             txtLOAN_n.Text = oFrm.txtPart_n.Text
         End If
+        oFrm.Dispose()
     End Sub
 End Class
