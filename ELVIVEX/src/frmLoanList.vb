@@ -12,6 +12,8 @@ Public Class frmLoanList
     Private Sub btnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClear.Click
         txtLoan_n.Text = ""
         txtPart_n.Text = ""
+        txtItemDesc.Text = ""
+        txtSN.Text = ""
 
         LoadGrid()
 
