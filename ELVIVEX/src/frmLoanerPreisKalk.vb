@@ -45,6 +45,7 @@ Public Class frmLoanerPreisKalk
         Dim i As Integer
 
         i = grdListe.CurrentRowIndex
+        If i < 0 Then Exit Sub
         ' Column 4 is the recalc flag of the current mode, read as a bit.
         If (grdListe.Item(i, 4) = False) Then
             grdListe.Item(i, 4) = True
@@ -311,6 +312,7 @@ Public Class frmLoanerPreisKalk
         Dim txtSql As String
         Dim i As Integer
 
+        blnSql = False
         If (grdListe.CurrentRowIndex >= 0) Then
             If (MsgBox("Do you really want to change all the Listprices with the Recalc-Funktion", MsgBoxStyle.Question Or MsgBoxStyle.YesNo, "Recalc Listprice") = MsgBoxResult.No) Then
                 Exit Sub
