@@ -12,9 +12,9 @@ Public Class frmMachineStatus
         BeginTransaction()
 
         If intID > 0 Then
-            ' T_Machine is overwritten only when its current Status_d matches exactly one of its
-            ' own history rows; otherwise only the history row changes.
-            If GetWert("Select count(*) from T_Machine inner join T_Machine_UpDown on T_Machine.ID=T_Machine_UpDown.Mach_ID and T_Machine.Status_d=T_Machine_UpDown.Status_d where T_Machine.ID= " & intMachID) = 1 Then
+            ' T_Machine is overwritten only when its current Status_d matches the edited
+            ' history row; otherwise only the history row changes.
+            If GetWert("Select count(*) from T_Machine inner join T_Machine_UpDown on T_Machine.ID=T_Machine_UpDown.Mach_ID and T_Machine.Status_d=T_Machine_UpDown.Status_d where T_Machine.ID= " & intMachID & " and T_Machine_UpDown.ID= " & intID) = 1 Then
                 strSQl = "Update T_Machine set "
                 strSQl = strSQl & "Status_d=" & TxtToDB(txtStatus_d.Text) & ", "
                 strSQl = strSQl & "SysStatus=" & TxtToDB(cboSysStatus.Text) & " "
