@@ -103,7 +103,9 @@ Public Class frmMailing
         objMail.Disconnect()
     End Sub
     Private Sub btnMailVersenden_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMailVersenden.Click
-        SaveData()
+        If Not SaveData() Then
+            Exit Sub
+        End If
 
         If MsgBox("Wollen Sie die Mails jetzt wirklich versenden?" & vbLf & vbCr & "Dabei wird das log für das vorherige Mailing gelöscht", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
             Exit Sub
@@ -137,8 +139,8 @@ Public Class frmMailing
             If chkPrivat_KZ.Checked Then
                 Anrede = Replace(txtPrivatAnrede.Text, "<Vorname>", mvs(row("Vorname")))
             Else
-                Anrede = Replace(row("Zusatz"), "<Titel>", mvs(row("Titel")))
-                Anrede = Replace(Anrede, "<Name>", row("Name"))
+                Anrede = Replace(mvs(row("Zusatz")), "<Titel>", mvs(row("Titel")))
+                Anrede = Replace(Anrede, "<Name>", mvs(row("Name")))
                 Anrede = Replace(Anrede, "<Vorname>", mvs(row("Vorname")))
             End If
             MailText = Anrede & vbNewLine & vbNewLine & Replace(txtMailText.Text, strGetParameter("LSvr") & "?", strGetParameter("LSvr") & "?MID=" & intID & "&UID=" & row("Adre_ID") & "&")
