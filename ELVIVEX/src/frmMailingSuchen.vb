@@ -5,6 +5,7 @@ Public Class frmMailingSuchen
         Call Bearbeiten()
     End Sub
     Private Sub Bearbeiten(Optional ByVal blnkopie As Boolean = False)
+        If grdMailing.CurrentRowIndex < 0 Then Exit Sub
         Dim frmM As New frmMailing
         frmM.MdiParent = Me.MdiParent
         frmM.frmListe = Me
@@ -31,6 +32,7 @@ Public Class frmMailingSuchen
             Exit Sub
         End If
         Dim strSQL As String
+        If grdMailing.CurrentRowIndex < 0 Then Exit Sub
         strSQL = "Delete from T_Mailing where ID=" & grdMailing(grdMailing.CurrentRowIndex, 0)
         ExecuteSQL(strSQL, 30)
         Call LoadGrid()
