@@ -34,9 +34,9 @@ Public Class frmMaschine
             MsgBox("Please insert DMSKDNR")
             Return False
         Else
-            ' Only a returned value equal to the typed text counts as a duplicate below. A Like
-            ' match on a different number therefore does not block the save.
-            MachID = GetWert("SELECT Machine_n FROM T_Machine where Machine_n Like '" & Replace(txtMachine_n.Text, "'", "''") & "'")
+            ' Only a returned value equal to the typed text counts as a duplicate below. The
+            ' query compares the number exactly.
+            MachID = GetWert("SELECT Machine_n FROM T_Machine where Machine_n = '" & Replace(txtMachine_n.Text, "'", "''") & "'")
             ' The duplicate check runs only for records not yet saved. Changing the number of an
             ' existing machine is not checked here.
             If txtMachine_n.Text = MachID And intID < 1 Then
@@ -209,6 +209,8 @@ Public Class frmMaschine
             btnConDel.Enabled = False
 
             btnChangeStatus.Enabled = False
+            btnEditStatus.Enabled = False
+            btnCopyContractDetails.Enabled = False
 
 
         End If
@@ -913,6 +915,10 @@ Public Class frmMaschine
     Private Sub btnEditStatus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEditStatus.Click
         Dim frmStatus As New frmMachineStatus
         frmStatus.intMachID = intID
+        If grdUpDown.CurrentRowIndex < 0 Then
+            Beep()
+            Exit Sub
+        End If
         frmStatus.intID = grdUpDown.Item(grdUpDown.CurrentRowIndex, 0)
 
         If frmStatus.ShowDialog() = Windows.Forms.DialogResult.OK Then
