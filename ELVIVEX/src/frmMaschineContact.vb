@@ -15,6 +15,7 @@ Public Class frmMaschineContact
 
     Private Sub btnSpeichern_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSpeichern.Click
         If SaveData() = False Then Exit Sub
+        Me.Close()
     End Sub
     Private Function SaveData() As Boolean
         Dim strSQL As String
