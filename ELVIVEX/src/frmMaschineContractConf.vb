@@ -73,7 +73,7 @@ Public Class frmMaschineContractConf
             If blnret Then
                 ' Reads back the new ID so that a second save from this dialog updates the row
                 ' instead of inserting it again.
-                intID = basDataAccess.GetWert("SELECT IDENT_CURRENT('T_Machine_ContractConf')")
+                intID = basDataAccess.GetWert("SELECT @@IDENTITY")
             End If
         End If
 
