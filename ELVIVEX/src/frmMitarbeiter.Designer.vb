@@ -471,7 +471,7 @@ Partial Class frmMitarbeiter
         'txtPicPath
         '
         Me.txtPicPath.Location = New System.Drawing.Point(408, 192)
-        Me.txtPicPath.MaxLength = 20
+        Me.txtPicPath.MaxLength = 32767
         Me.txtPicPath.Name = "txtPicPath"
         Me.txtPicPath.Size = New System.Drawing.Size(184, 20)
         Me.txtPicPath.TabIndex = 143
