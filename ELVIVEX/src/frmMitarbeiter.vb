@@ -106,7 +106,7 @@ Public Class frmMitarbeiter
             ' If the stored path no longer exists, the picture box stays empty and the path text
             ' is still kept.
             If System.IO.File.Exists(txtPicPath.Text) Then
-                picBild.Image = New Bitmap(txtPicPath.Text)
+                SetBild(txtPicPath.Text)
             End If
         End If
     End Sub
@@ -143,7 +143,7 @@ Public Class frmMitarbeiter
         dlgOpen.Title = "Select picture"
         dlgOpen.Filter = "Pictures (*.jpg)|*.jpg"
         If dlgOpen.ShowDialog() = DialogResult.OK Then
-            picBild.Image = New Bitmap(dlgOpen.FileName)
+            SetBild(dlgOpen.FileName)
             ' The form is resized so that its client area is as wide and high as picBild, not the
             ' image. Example: form 736 wide, client 720, picBild 144, giving 144 + 736 - 720 =
             ' 160.
@@ -151,6 +151,14 @@ Public Class frmMitarbeiter
             Me.Height = picBild.Height + Me.Height - ClientSize.Height
             txtPicPath.Text = dlgOpen.FileName
         End If
+    End Sub
+
+    Private Sub SetBild(ByVal strPath As String)
+        Dim imgAlt As Image = picBild.Image
+        Using bmpDatei As New Bitmap(strPath)
+            picBild.Image = New Bitmap(bmpDatei)
+        End Using
+        If imgAlt IsNot Nothing Then imgAlt.Dispose()
     End Sub
 
 End Class
