@@ -131,9 +131,10 @@ Partial Public Class frmOrder
             strSQL = strSQL & TxtToDB(cboSystem.SelectedValue) & ") "
             SaveData = ExecuteSQL(strSQL, 30)
             If SaveData Then
-                ' Reads the last identity value issued for T_Order. From here on intID is nonzero,
-                ' so the next SaveData call takes the update branch instead of inserting again.
-                intID = GetWert("SELECT IDENT_CURRENT('T_Order')")
+                ' Reads the last identity value issued in this session, the one of this insert. From
+                ' here on intID is nonzero, so the next SaveData call takes the update branch instead
+                ' of inserting again.
+                intID = GetWert("SELECT @@IDENTITY")
             End If
         End If
 
