@@ -306,9 +306,9 @@ Partial Class frmOrder
 
         success = ExecuteSQL(sql)
 
-        ' The new acknowledgement ID is read back as the table's last identity value right after
-        ' the header insert, so every detail line below is tagged with it.
-        int_New_OrdA = GetWert("SELECT IDENT_CURRENT('T_Order_Ack')")
+        ' The new acknowledgement ID is read back as this session's last identity value right
+        ' after the header insert, so every detail line below is tagged with it.
+        int_New_OrdA = GetWert("SELECT @@IDENTITY")
 
         sql = "insert into T_Order_Ack_Det (OrdA_ID, Item_n, ItemDesc, Price, Qty, Pos) "
         sql = sql & "select OrdA_ID, Part_n, ItemDesc, Price, QtyOrder, Pos from "
@@ -325,9 +325,9 @@ Partial Class frmOrder
         sql = sql & " inner join T_Order on T_Order_Det.Orde_ID = T_Order.ID "
         sql = sql & " where Orde_ID = " & intID & " "
 
-        ' UNION drops rows that match in all six columns, so identical lines from one source
-        ' collapse into a single acknowledgement line.
-        sql = sql & " union "
+        ' UNION ALL keeps rows that match in all six columns, so identical lines from one source
+        ' each become their own acknowledgement line.
+        sql = sql & " union all "
 
         ' Loaner lines are always quantity 1 at the fixed Pos 100. Their price is converted by
         ' ExRate but not discounted.
@@ -341,7 +341,7 @@ Partial Class frmOrder
         sql = sql & " inner join T_Order on T_Order_Det_XL.Orde_ID = T_Order.ID "
         sql = sql & " where Orde_ID = " & intID & " "
 
-        sql = sql & " union "
+        sql = sql & " union all "
 
         ' Work lines carry no price and take the fixed Pos 150, which keeps them apart from the
         ' numbered part positions.
@@ -364,9 +364,11 @@ Partial Class frmOrder
         Else
             RollbackTransaction()
         End If
-        frm.MdiParent = Me.MdiParent
-        frm.intID = int_New_OrdA
-        frm.Show()
+        If success Then
+            frm.MdiParent = Me.MdiParent
+            frm.intID = int_New_OrdA
+            frm.Show()
+        End If
 
     End Sub
 
