@@ -60,7 +60,7 @@ Partial Public Class frmOrder
                         "inner join T_Warehouse on T_Warehouse_Part.Wrhs_ID= T_Warehouse.ID " & _
                         "where T_Warehouse.Warehouse='Found' and Part_ID=" & tmp("Part_ID")) > 0 Then
 
-                strError &= GetWert("Select Part_n from T_Part where ID=" & tmp("Part_ID"))
+                strError &= IIf(strError = "", "", ", ") & GetWert("Select Part_n from T_Part where ID=" & tmp("Part_ID"))
 
             End If
         Next
@@ -118,9 +118,9 @@ Partial Public Class frmOrder
 
         blnOK = ExecuteSQL(strSQL, 30)
 
-        ' The latest identity value of T_Deli is taken as the ID of the note just inserted, and
-        ' every detail row below is keyed to it.
-        intDeliID = CInt(GetWert("SELECT IDENT_CURRENT('T_Deli')"))
+        ' The identity value last generated in this session is taken as the ID of the note just
+        ' inserted, and every detail row below is keyed to it.
+        intDeliID = CInt(GetWert("SELECT @@IDENTITY"))
 
         strSQL = "insert into T_Deli_Det (Deli_ID, Pos, Item_n, ItemDesc, Bin, QtyOrder, QtyShiped, QtyBackOrd, Price, Cost,AveCost, Activity, Netweight, CountryOrigin, Custtarif_n, QtyCredit, Warehouse) "
         strSQL += "select " & intDeliID & ", "
@@ -210,13 +210,12 @@ Partial Public Class frmOrder
         ' its lines and all stock deductions together.
         If blnOK Then
             CommitTransaction()
+            frmBuffer.MdiParent = Me.MdiParent
+            frmBuffer.intID = intDeliID
+            frmBuffer.Show()
         Else
             RollbackTransaction()
         End If
-
-        frmBuffer.MdiParent = Me.MdiParent
-        frmBuffer.intID = intDeliID
-        frmBuffer.Show()
 
         FillOrderDet()
 
@@ -288,7 +287,7 @@ Partial Public Class frmOrder
         strSQL += "where T_Order.ID = " & intID
 
         blnOK_total = ExecuteSQL(strSQL, 30)
-        intDeliID = CInt(GetWert("SELECT IDENT_CURRENT('T_Deli')"))
+        intDeliID = CInt(GetWert("SELECT @@IDENTITY"))
 
         ' Loaners on this note are marked as being at the customer, inside the same transaction as
         ' the note.
@@ -311,9 +310,10 @@ Partial Public Class frmOrder
         strSQL += "T_Part.CountryOrigin, "
         strSQL += "T_Part.Custtarif_n "
         strSQL += "from T_Order_Det_XL "
-        ' The join is on the part number text. A loaner whose part number is not in T_Part, or
-        ' whose loan number has no T_Warehouse_Loan row, is left off the note.
-        strSQL += "inner join T_Part on T_Order_Det_XL.Part_n = T_Part.Part_n "
+        ' The join is on the part number text. A loaner whose part number is not in T_Part goes on
+        ' the note without part data. One whose loan number has no T_Warehouse_Loan row is left
+        ' off the note.
+        strSQL += "left join T_Part on T_Order_Det_XL.Part_n = T_Part.Part_n "
         strSQL += "inner join T_Warehouse_Loan on T_Order_Det_XL.Loan_n = T_Warehouse_Loan.Loan_n "
         strSQL += "where T_Order_Det_XL.Booked = 0 "
         strSQL += "and T_Order_Det_XL.Book = 1 "
@@ -338,13 +338,12 @@ Partial Public Class frmOrder
 
         If blnOK_total Then
             CommitTransaction()
+            frmBuffer.MdiParent = Me.MdiParent
+            frmBuffer.intID = intDeliID
+            frmBuffer.Show()
         Else
             RollbackTransaction()
         End If
-
-        frmBuffer.MdiParent = Me.MdiParent
-        frmBuffer.intID = intDeliID
-        frmBuffer.Show()
 
         FillLoanerDet()
 
