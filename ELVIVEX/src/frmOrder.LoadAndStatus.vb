@@ -80,10 +80,10 @@ Partial Public Class frmOrder
 
         'insert deli det
 
-        intReturnID = basDataAccess.GetWert("SELECT IDENT_CURRENT('T_Deli')")
+        intReturnID = basDataAccess.GetWert("SELECT @@IDENTITY")
 
-        ' intReturnID is the T_Deli ID read just above through IDENT_CURRENT, and it links every
-        ' detail row to the new head.
+        ' intReturnID is the T_Deli ID read just above through @@IDENTITY, the last identity value
+        ' of this session, and it links every detail row to the new head.
         strSQL = "insert into T_Deli_Det (Deli_ID, Pos, Item_n, ItemDesc, Bin, QtyOrder, QtyShiped, QtyBackOrd, Price, Cost,AveCost, Activity, Netweight, CountryOrigin, Custtarif_n, QtyCredit, Warehouse) "
 
         strSQL = strSQL & "select " & intReturnID & ", " & _
@@ -120,7 +120,7 @@ Partial Public Class frmOrder
                     "inner join T_Warehouse on T_Order_Det.WhBa_ID = T_Warehouse.ID "
 
         ' This join exists only when booking. A part with no T_Warehouse_Part row for its
-        ' warehouse is then left off the note, although the stock loop still selects it.
+        ' warehouse is then left off the note, and the stock loop and final update skip it too.
         If lngAnswer = MsgBoxResult.Yes Then
             strSQL = strSQL & "inner join T_Warehouse_Part on T_Order_Det.Part_ID = T_Warehouse_Part.Part_ID and T_Order_Det.WhBa_ID = T_Warehouse_Part.Wrhs_ID "
         End If
@@ -174,6 +174,7 @@ Partial Public Class frmOrder
                         "from T_Order_Det " & _
                         "inner join T_Part on T_Order_Det.Part_ID = T_Part.ID " & _
                         "inner join T_Warehouse on T_Order_Det.WhBa_ID = T_Warehouse.ID " & _
+                        "inner join T_Warehouse_Part on T_Order_Det.Part_ID = T_Warehouse_Part.Part_ID and T_Order_Det.WhBa_ID = T_Warehouse_Part.Wrhs_ID " & _
                         "where T_Order_Det.QtyBackToStock > 0 " & _
                         "and T_Order_Det.Book = 1 " & _
                         "and T_Order_Det.Orde_ID = " & intID
@@ -204,6 +205,7 @@ Partial Public Class frmOrder
             ' the quantities stay pending and can still be booked later.
             strSQL = strSQL & "where T_Order_Det.QtyBackToStock > 0 " & _
                         "and T_Order_Det.Book = 1 " & _
+                        "and exists (select * from T_Warehouse_Part where T_Warehouse_Part.Part_ID = T_Order_Det.Part_ID and T_Warehouse_Part.Wrhs_ID = T_Order_Det.WhBa_ID) " & _
                         "and Orde_ID = " & intID
 
             myWork = myWork And basDataAccess.ExecuteSQL(strSQL, 30)
@@ -216,6 +218,8 @@ Partial Public Class frmOrder
             basDataAccess.CommitTransaction()
         Else
             basDataAccess.RollbackTransaction()
+            MsgBox("The Delivery Note could not be created, nothing was booked!", MsgBoxStyle.Exclamation)
+            Exit Sub
         End If
 
         '**************************************************************************
@@ -266,6 +270,8 @@ Partial Public Class frmOrder
             ' identity.
             If basDataAccess.GetWert("Select count(*) from T_Machine_SystemConf WHERE T_Machine_SystemConf.Level='1' and T_Machine_SystemConf.Mach_Id=" & frmMachine.grdListe.Item(frmMachine.grdListe.CurrentRowIndex, 0)) = 0 Then
                 MsgBox("Es wurde kein Level 1 gerät in der Systemkonfiguration gefunden. Bitte dort ein Part als Level 1 kennzeichnen.")
+                frmMachine.Dispose()
+                frmDetWork.Dispose()
                 Exit Sub
             End If
 
@@ -278,7 +284,7 @@ Partial Public Class frmOrder
             strSQL = strSQL + "WHERE T_Machine_SystemConf.Level='1' and T_Machine_SystemConf.Mach_Id=" & frmMachine.grdListe.Item(frmMachine.grdListe.CurrentRowIndex, 0)
             basDataAccess.ExecuteSQL(strSQL, 30)
 
-            frmDetWork.intID = basDataAccess.GetWert("SELECT IDENT_CURRENT('T_Order_Det_Work')")
+            frmDetWork.intID = basDataAccess.GetWert("SELECT @@IDENTITY")
         End If
 
         frmMachine.Dispose()
@@ -465,6 +471,11 @@ Partial Public Class frmOrder
 
     Private Sub btnEditStatus_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnEditStatus.Click
         Dim frmStatus As frmMachineStatus
+
+        If grdUpDown.CurrentRowIndex < 0 Then
+            Beep()
+            Exit Sub
+        End If
 
         frmStatus = New frmMachineStatus
         frmStatus.intMachID = intMachID
