@@ -95,7 +95,7 @@ Public Class frmOrderAck
             strSql = strSql & TxtToDB(txtPrint_Rem.Text) & ") "
             blnSaved = ExecuteSQL(strSql, 30)
             'AufNr ermitteln und in Form einsetzen
-            If blnSaved Then intID = CInt(GetWert("SELECT IDENT_CURRENT('T_Order_Ack')"))
+            If blnSaved Then intID = CInt(GetWert("SELECT @@IDENTITY"))
         End If
         Return blnSaved
     End Function
