@@ -101,7 +101,6 @@ Public Class frmOrderDet
                 Else
                     ExecuteSQL("insert into T_Warehouse_Part (Part_ID,Wrhs_ID,Bin,Qty) Values(" & intPartID & "," & _
                                 cboWhBa.SelectedValue & "," & TxtToDB(strBin) & ",0)", 30)
-                    Exit Function
                 End If
 
             End If
@@ -285,6 +284,7 @@ Public Class frmOrderDet
 
     Private Sub Berechnen()
         If txtQtyOrder.Text = "" Or txtPrice.Text = "" Or intPartID <= 0 Or txtPrice.Text = "-" Then Exit Sub
+        If Not IsNumeric(txtQtyOrder.Text) Or Not IsNumeric(txtPrice.Text) Then Exit Sub
         dblDiscount = GetWert("Select Discount from T_Order where T_Order.ID = " & intOrdeID)
         txtInclDisc.Text = dblDiscount * CDbl(txtPrice.Text)
         txtTotal.Text = CDbl(txtInclDisc.Text) * CDbl(txtQtyOrder.Text)
