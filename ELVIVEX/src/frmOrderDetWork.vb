@@ -458,6 +458,8 @@ Public Class frmOrderDetWork
                 If ExecuteSQL(strSQL, 30) Then
                     chkOEM_Repair.Checked = True
                     MsgBox("Part booked for Repairshipment")
+                Else
+                    Exit Sub
                 End If
             Case MsgBoxResult.No
                 strSQL = "insert into T_Warehouse_Rep ( Item_n,ItemDesc,Problem,Place,Qty,Ref_n,Ref_type,Activity,Priority,SN,PART_n,ProdLine) values("
@@ -475,6 +477,8 @@ Public Class frmOrderDetWork
                 strSQL = strSQL & TxtToDB(cboProdLine.SelectedValue) & ") "
                 If ExecuteSQL(strSQL, 30) Then
                     MsgBox("Part booked for Repair MUC")
+                Else
+                    Exit Sub
                 End If
         End Select
 
@@ -530,6 +534,7 @@ Public Class frmOrderDetWork
             CommitTransaction()
         Else
             RollbackTransaction()
+            Exit Sub
         End If
 
 
@@ -578,7 +583,7 @@ Public Class frmOrderDetWork
                     strSQL = strSQL & "INNER JOIN T_Order_Det_WPart ON T_Order_Det_Work.ID = T_Order_Det_WPart.Work_ID "
                     strSQL = strSQL & "INNER JOIN T_Part ON T_Order_Det_Work.Part_ID = T_Part.ID "
                     strSQL = strSQL & "WHERE CopiedToOrder=0 and T_Order_Det_Work.ID = " & intID & " and T_Order_Det_WPart.ID=" & grdPart.Item(intPart, 1)
-                    fg = ExecuteSQL(strSQL, 30)
+                    fg = fg And ExecuteSQL(strSQL, 30)
                     If fg Then
                         strSQL = "Update T_Order_Det_WPart set CopiedToOrder=1 "
                         strSQL = strSQL & "where Work_ID =" & intID & " and T_Order_Det_WPart.ID=" & grdPart.Item(intPart, 1)
@@ -591,7 +596,7 @@ Public Class frmOrderDetWork
 
         Dim intTime As Integer
         For intTime = 0 To CType(grdTime.DataSource, DataSet).Tables(0).Rows.Count - 1
-            If grdTime.VisibleRowCount > 0 Then
+            If grdTime.VisibleRowCount > 0 AndAlso GetWert("Select order_type from T_order where ID=" & intOrderID) <> "A" Then
                 If CBool(grdTime.Item(intTime, 8)) Then
                     If Not Booked Then
                         BeginTransaction()
@@ -609,7 +614,7 @@ Public Class frmOrderDetWork
                         fg = fg And ExecuteSQL(strSQL, 30)
                     Else
                         strSQL = "update T_Order_Det set QtyOrder = QtyOrder + " & NumToDB(grdTime.Item(intTime, 5)) & " where ID = " & lngT
-                        fg = ExecuteSQL(strSQL, 30)
+                        fg = fg And ExecuteSQL(strSQL, 30)
                     End If
 
                     If fg Then
@@ -652,6 +657,10 @@ Public Class frmOrderDetWork
     End Sub
 
     Private Sub btnPartLoeschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPartLoeschen.Click
+        If grdPart.CurrentRowIndex < 0 Then
+            Beep()
+            Exit Sub
+        End If
         If MsgBox("Do you really want to delete this line?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
         ExecuteSQL("Delete from T_Order_Det_WPart where ID = " & grdPart.Item(grdPart.CurrentRowIndex, 1), 30)
         FillParts()
