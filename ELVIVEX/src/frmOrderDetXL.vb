@@ -249,8 +249,8 @@ Public Class frmOrderDetXL
             txtItemDesc.Text = mvs(ds.Tables(0).Rows(0).Item("ItemDesc"))
             intPartID = ds.Tables(0).Rows(0).Item("Part_ID")
             txtPart_n.Text = GetWert("Select Part_n from T_Part where ID =" & intPartID)
-            txtSN.Text = ds.Tables(0).Rows(0).Item("SN")
-            txtPlace.Text = ds.Tables(0).Rows(0).Item("Place")
+            txtSN.Text = mvs(ds.Tables(0).Rows(0).Item("SN"))
+            txtPlace.Text = mvs(ds.Tables(0).Rows(0).Item("Place"))
 
             ' blnChange is only True after loaner or part text was edited since load. Without an
             ' edit, validating refills the loaner data but keeps the saved price. The flag is
