@@ -51,7 +51,7 @@ Public Class frmOrder_Det_Other
             blnRet = ExecuteSQL(strSql, 30)
             ' Keep the new row's identity so a second Save updates this row instead of inserting
             ' another.
-            If blnRet Then intID = CInt(GetWert("SELECT IDENT_CURRENT('T_Order_Det_Other')"))
+            If blnRet Then intID = CInt(GetWert("SELECT @@IDENTITY"))
             Return blnRet
         End If
     End Function
