@@ -83,6 +83,12 @@ Public Class frmOutlookImport
         Return Replace(CStr(value), "'", "''")
     End Function
 
+    Private Function SqlBirthday(ByVal value As Object) As String
+        ' Outlook reports 01.01.4501 when no birthday is set; that is stored as NULL.
+        If Year(value) = 4501 Then Return "NULL"
+        Return "'" & SqlText(value) & "'"
+    End Function
+
     Private Sub btnStart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStart.Click
         Dim fldFolder As Object
         ' Declare a variable to hold the Items collection.
@@ -153,7 +159,7 @@ Public Class frmOutlookImport
                     ExecuteSQL(strSQL, 30)
                     ' This must run right after the insert: intKen then holds the company's ID,
                     ' which the person record below uses as Main_ID.
-                    intKen = GetWert("SELECT IDENT_CURRENT('T_Adresse')")
+                    intKen = GetWert("SELECT @@IDENTITY")
                     ' With "lowest level" checked, the company is tagged only when no person
                     ' record is made under it (in the Else branch below).
                     If chkEbene.Checked = False Then
@@ -174,7 +180,7 @@ Public Class frmOutlookImport
                         ' Titel keeps Title only when it is not a salutation, e.g. "Dr." is kept,
                         ' and "Herr" gives an empty string.
                         strSQL = strSQL & "'" & SqlText(IIf(Contact.Title <> "Herr" And Contact.Title <> "Frau", Contact.Title, "")) & "',"
-                        strSQL = strSQL & "'" & SqlText(Contact.Birthday) & "',"
+                        strSQL = strSQL & SqlBirthday(Contact.Birthday) & ","
                         strSQL = strSQL & "'" & SqlText(Contact.MobileTelephoneNumber) & "',"
                         strSQL = strSQL & "'" & SqlText(Contact.Email1Address) & "',"
                         strSQL = strSQL & "'" & SqlText(Contact.BusinessHomePage) & "',"
@@ -189,10 +195,10 @@ Public Class frmOutlookImport
                         strSQL = strSQL & "'" & SqlText(Contact.Business2TelephoneNumber) & "',"
                         strSQL = strSQL & "'" & SqlText(Contact.BusinessFaxNumber) & "')"
                         ExecuteSQL(strSQL, 30)
-                        intKen = GetWert("SELECT IDENT_CURRENT('T_Adresse')")
+                        intKen = GetWert("SELECT @@IDENTITY")
                         ' The person is the lowest level, so it is tagged whatever chkEbene says.
                         ExecuteSQL("insert into T_Adre_Mast (Mast_ID, Adre_ID) values(" & cboKenSel.SelectedValue & ", " & intKen & ")", 30)
-                    Else
+                    ElseIf chkEbene.Checked = True Then
                         ExecuteSQL("insert into T_Adre_Mast (Mast_ID, Adre_ID) values(" & cboKenSel.SelectedValue & ", " & intKen & ")", 30)
                     End If
                 Else
@@ -207,7 +213,7 @@ Public Class frmOutlookImport
                     strSQL = strSQL & "'" & SqlText(Mid(Contact.LastName, 61)) & "',"
                     strSQL = strSQL & "'" & SqlText(Contact.FirstName) & "',"
                     strSQL = strSQL & "'" & SqlText(IIf(Contact.Title <> "Herr" And Contact.Title <> "Frau", Contact.Title, "")) & "',"
-                    strSQL = strSQL & "'" & SqlText(Contact.Birthday) & "',"
+                    strSQL = strSQL & SqlBirthday(Contact.Birthday) & ","
                     strSQL = strSQL & "'" & SqlText(Contact.MobileTelephoneNumber) & "',"
                     strSQL = strSQL & "'" & SqlText(Contact.Email1Address) & "',"
                     strSQL = strSQL & "'" & SqlText(Contact.BusinessHomePage) & "',"
@@ -222,7 +228,7 @@ Public Class frmOutlookImport
                     strSQL = strSQL & "'" & SqlText(Contact.Business2TelephoneNumber) & "',"
                     strSQL = strSQL & "'" & SqlText(Contact.BusinessFaxNumber) & "')"
                     ExecuteSQL(strSQL, 30)
-                    intKen = GetWert("SELECT IDENT_CURRENT('T_Adresse')")
+                    intKen = GetWert("SELECT @@IDENTITY")
                     ExecuteSQL("insert into T_Adre_Mast (Mast_ID, Adre_ID) values(" & cboKenSel.SelectedValue & ", " & intKen & ")", 30)
                 End If
             End If
