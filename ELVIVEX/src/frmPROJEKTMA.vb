@@ -48,7 +48,7 @@ Public Class frmProjektMA
             basDataAccess.ExecuteSQL(strSQL, 30)
             ' Storing the new key turns a second Save in the same dialog into an update of this
             ' row instead of a second insert.
-            intID = CInt(basDataAccess.GetWert("SELECT IDENT_CURRENT('T_ProjektMitarbeiter')"))
+            intID = CInt(basDataAccess.GetWert("SELECT @@IDENTITY"))
         End If
     End Sub
 
