@@ -377,6 +377,7 @@ Partial Public Class frmPart
         If objOBJ.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             FillDetail()
         End If
+        objOBJ.Dispose()
     End Sub
 
     Private Sub grdDetail_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdDetail.DoubleClick
@@ -399,6 +400,7 @@ Partial Public Class frmPart
         Else
             Beep()
         End If
+        objOBJ.Dispose()
 
     End Sub
 
