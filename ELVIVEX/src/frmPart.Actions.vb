@@ -84,7 +84,7 @@ Partial Public Class frmPart
     Private Sub btnOpenLink_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpenLink.Click
 
         ' Opens the path with the program Windows associates with it. An empty path is skipped.
-        If grdDetail.Item(grdDetail.CurrentRowIndex, 2) <> "" Then
+        If grdDetail.CurrentRowIndex >= 0 AndAlso grdDetail.Item(grdDetail.CurrentRowIndex, 2) <> "" Then
             Process.Start(grdDetail.Item(grdDetail.CurrentRowIndex, 2))
         End If
 
@@ -103,6 +103,7 @@ Partial Public Class frmPart
         If frmPart_n.ShowDialog() = DialogResult.OK Then
             txtPART_n.Text = frmPart_n.txtPart_n.Text
         End If
+        frmPart_n.Dispose()
     End Sub
 
     Private Sub grdCreditNotes_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdCreditNotes.DoubleClick
