@@ -148,7 +148,7 @@ Partial Public Class frmPart
             strSQL = strSQL & ChkToDB(chkOtherCost.Checked) & ") "
             blnSaved = ExecuteSQL(strSQL, 30)
             If blnSaved = True Then
-                intID = GetWert("SELECT IDENT_CURRENT(" & Chr(39) & "T_Part" & Chr(39) & ")")
+                intID = GetWert("SELECT @@IDENTITY")
             End If
         End If
 
