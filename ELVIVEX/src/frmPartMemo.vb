@@ -38,7 +38,7 @@ Public Class frmPartMemo
             SaveData = ExecuteSQL(strSql, 30)
             ' The new identity is read back into intID so a second save updates this row instead
             ' of inserting a duplicate.
-            intID = GetWert("SELECT IDENT_CURRENT('T_PartDetail')")
+            If SaveData Then intID = GetWert("SELECT @@IDENTITY")
         End If
     End Function
 
