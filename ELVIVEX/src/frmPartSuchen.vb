@@ -64,10 +64,8 @@ Public Class frmPartSuchen
         End If
 
         If txtDescDetail.Text <> "" Then
-            strSql = strSql & "and T_Warehouse_Loan.DescDetail like '%" & Replace(txtDescDetail.Text, "'", "''") & "%' "
-            ' This join is added only when the detail text is filtered on, so it does not multiply
-            ' rows otherwise.
-            strSQLOne = strSQLOne & "left outer join T_Warehouse_Loan on T_Warehouse_Loan.Part_ID=T_Part.ID "
+            ' Loan records are tested with a subquery, so they never multiply the part rows.
+            strSql = strSql & "and exists (Select T_Warehouse_Loan.ID from T_Warehouse_Loan where T_Warehouse_Loan.Part_ID=T_Part.ID and T_Warehouse_Loan.DescDetail like '%" & Replace(txtDescDetail.Text, "'", "''") & "%') "
         End If
 
         If chkProduct.Checked = True Then
