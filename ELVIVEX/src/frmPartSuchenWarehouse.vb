@@ -51,8 +51,10 @@ Public Class frmPartSuchenWarehouse
     End Sub
 
     Private Sub grdListe_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdListe.DoubleClick
-        Me.DialogResult = DialogResult.OK
-        Me.Close()
+        If Me.grdListe.CurrentRowIndex >= 0 Then
+            Me.DialogResult = DialogResult.OK
+            Me.Close()
+        End If
     End Sub
 
     Private Sub grdListe_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles grdListe.Paint
