@@ -214,6 +214,8 @@ Public Class frmPartsPreisKalk
 
     Private Sub btnRecalcListprice_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRecalcListprice.Click
         Me.Cursor = Cursors.WaitCursor
+        Dim blnFehler As Boolean = False
+        blnSql = False
         If grdListe.CurrentRowIndex >= 0 Then
             If MsgBox("Do you really want to change all the Listprices with the Recalc-Funktion", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Recalc Listprice") = MsgBoxResult.No Then Me.Cursor = Cursors.Default : Exit Sub
             Dim txtSql As String
@@ -233,15 +235,16 @@ Public Class frmPartsPreisKalk
                     txtSql = txtSql & "ListP_U='" & Replace(txtUser, "'", "''") & "'" 'User
                     txtSql = txtSql & "where ID=" & grdListe.Item(i, 0)
                     blnSql = ExecuteSQL(txtSql, 30)
+                    If blnSql = False Then blnFehler = True
                 End If
             Next
         Else
             Beep()
         End If
         Me.Cursor = Cursors.Default
-        ' blnSql holds only the result of the last update run, so this message says nothing about
-        ' the earlier rows.
-        If blnSql = True Then
+        ' blnSql holds the result of the last update run and blnFehler records any failed earlier
+        ' row.
+        If blnSql = True And Not blnFehler Then
             MsgBox("Recalc done!")
         End If
         ' The grid is reloaded so the flags and prices show what the database now holds.
