@@ -217,7 +217,7 @@ Public Class frmPurchMinMax
 
         ' The new header's ID. The detail insert, the numbering, the delete and the opened form
         ' all depend on it.
-        intPurch_ID = CInt(GetWert("select IDENT_CURRENT('T_Purch')"))
+        intPurch_ID = CInt(GetWert("SELECT @@IDENTITY"))
 
         '***************************** 
         'Update DB
@@ -230,8 +230,8 @@ Public Class frmPurchMinMax
         strInsertCommand &= "inner join T_Part on T_PurchMinMax.Part_id = T_Part.ID "
         strInsertCommand &= "Inner Join T_Vendor on (T_Vendor.ID = T_Part.Vend_ID) "
         strInsertCommand &= "where T_PurchMinMax.ID in " & GetSelectedIDs(grdListe) & " "
-        ' UNION merges identical rows from both sources into one order line.
-        strInsertCommand &= "union "
+        ' UNION ALL keeps every selected row from both sources as its own order line.
+        strInsertCommand &= "union all "
         strInsertCommand &= "select " & intPurch_ID & ", T_PurchCustOrd.Wrhs_ID, T_Part.Part_n, T_Part.ItemDesc, T_PurchCustOrd.Qty, T_PurchCustOrd.Ref_n, T_PurchCustOrd.Ref_type,T_Part.CostFC,T_Part.CostFC,T_Vendor.Discount,Machine_n "
         strInsertCommand &= "from T_PurchCustOrd "
         strInsertCommand &= "inner join T_Part on T_PurchCustOrd.Part_id = T_Part.ID "
@@ -265,6 +265,7 @@ Public Class frmPurchMinMax
         Else
 
             RollbackTransaction()
+            Exit Sub
         End If
 
         frmP.MdiParent = Me.MdiParent
@@ -399,9 +400,9 @@ Public Class frmPurchMinMax
     End Sub
 
     Private Sub btnSelectAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelectAll.Click
-        ' This statement has no WHERE, so every T_PurchMinMax row is marked, not only this
-        ' vendor's. Rows declined below are reset one by one.
-        ExecuteSQL("update T_PurchMinMax set Sel=1 ", 30)
+        ' Every T_PurchMinMax row of this vendor is marked. Rows declined below are reset one by
+        ' one.
+        ExecuteSQL("update T_PurchMinMax set Sel=1 where Vend_ID = " & intVend_ID, 30)
 
         ' Each row can raise two prompts, slow mover and 'Found' stock. Either No clears its
         ' selection.
@@ -433,8 +434,8 @@ Public Class frmPurchMinMax
         For i = 0 To CType(grdListe.DataSource, DataSet).Tables(0).Rows.Count - 1
             grdListe.Item(i, 2) = False
         Next
-        ' Clears Sel on every T_PurchMinMax row, not only the rows shown.
-        ExecuteSQL("update T_PurchMinMax set Sel=0 ", 30)
+        ' Clears Sel on every T_PurchMinMax row of this vendor.
+        ExecuteSQL("update T_PurchMinMax set Sel=0 where Vend_ID = " & intVend_ID, 30)
 
         For i = 0 To CType(grdCustOrd.DataSource, DataSet).Tables(0).Rows.Count - 1
             grdCustOrd.Item(i, 2) = False
