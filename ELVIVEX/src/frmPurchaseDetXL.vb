@@ -145,12 +145,13 @@ Public Class frmPurchaseDetXL
 
     Private Sub btnLoan_n_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLoan_n.Click
         Dim frmPDet As New frmPartNo
-        frmPDet.txtPart_n.Text = txtPart_n.Text
+        frmPDet.txtPart_n.Text = txtLoan_n.Text
         frmPDet.Text = "Change Loan_n"
         frmPDet.lblPart_n.Text = "Loan_n"
         ' frmPartNo's part-number box carries the loan number here.
         If frmPDet.ShowDialog = Windows.Forms.DialogResult.OK Then
             txtLoan_n.Text = frmPDet.txtPart_n.Text
         End If
+        frmPDet.Dispose()
     End Sub
 End Class
