@@ -105,9 +105,9 @@ Public Class frmQuote
             strSQL = strSQL & TxtToDB(cboSystem.SelectedValue) & ") "
             blnErg = ExecuteSQL(strSQL, 30)
             If blnErg Then
-                ' IDENT_CURRENT returns the last identity value issued for T_Quote in any session.
+                ' @@IDENTITY returns the new quote's ID, the last identity issued in this session.
                 ' After this, intID is non-zero, so later saves take the update branch.
-                intID = GetWert("SELECT IDENT_CURRENT('T_Quote')")
+                intID = GetWert("SELECT @@IDENTITY")
             End If
         End If
         Return blnErg
@@ -138,6 +138,9 @@ Public Class frmQuote
             btnQuoNeu.Enabled = False
             btnQuoBearbeiten.Enabled = False
             btnQuoDetLoeschen.Enabled = False
+            btnChangeAllQuantity.Enabled = False
+            btnPrintQuoteLogo.Enabled = False
+            btnPrintSCQLogo.Enabled = False
         End If
     End Sub
 
@@ -467,6 +470,7 @@ Public Class frmQuote
                 ' strQuote_n equals the quote number here and becomes the order number.
                 intOrdeID = QuoteToOrder(strQuote_n, Me.intID, intWarehID)
             End If
+            If intOrdeID = 0 Then Exit Sub
             frmA = New frmOrder
             frmA.MdiParent = Me.MdiParent
             frmA.intID = intOrdeID
@@ -516,7 +520,7 @@ Public Class frmQuote
         strSQL = strSQL & "WHERE T_Quote.ID = " & QuotId
         blnErg = ExecuteSQL(strSQL, 30)
 
-        intOrdeID = GetWert("SELECT IDENT_CURRENT('T_ORDER')")
+        intOrdeID = GetWert("SELECT @@IDENTITY")
 
         strSQL = "INSERT INTO T_ORDER_DET "
         strSQL = strSQL & "(Orde_ID,Part_ID,Wrhs_ID,ItemDesc,Price_type,Price,sales_memo,Pos,QtyOrder,"
@@ -543,6 +547,7 @@ Public Class frmQuote
             CommitTransaction()
         Else
             RollbackTransaction()
+            intOrdeID = 0
         End If
         Return intOrdeID
     End Function
@@ -589,7 +594,7 @@ Public Class frmQuote
         strSQL = strSQL & "WHERE T_Quote.ID = " & QuotId & " and T_Machine.Id=" & MachID
         blnErg = ExecuteSQL(strSQL, 30)
 
-        intOrdeID = GetWert("SELECT IDENT_CURRENT('T_ORDER')")
+        intOrdeID = GetWert("SELECT @@IDENTITY")
 
         strSQL = "INSERT INTO T_ORDER_DET "
         strSQL = strSQL & "(Orde_ID,Part_ID,Wrhs_ID,ItemDesc,Price_type,Price,sales_memo,Pos,QtyOrder,"
@@ -624,6 +629,7 @@ Public Class frmQuote
             CommitTransaction()
         Else
             RollbackTransaction()
+            intOrdeID = 0
         End If
         Return intOrdeID
     End Function
@@ -644,18 +650,18 @@ Public Class frmQuote
         strNewQuotN = strGetNewNum()
         BeginTransaction()
 
-        strSQL = "insert into T_Quote ( QUOTE_n,Adre_ID,Machine_n,Activity,Order_type,Contact,PO,Problem,Termin_d,Datein_d,PRIORITY,Currency,ExRate,DeliTime,Shipping,Prices,Payment,Validity,others,Discount,VAT_Num,Tax,Status,Quote_ad,ContrType,ContStart_d,ContEnd_d,Print_Rem,SalesDok,SYSTEM) "
+        strSQL = "insert into T_Quote ( QUOTE_n,Adre_ID,Machine_n,Activity,Order_type,Contact,PO,Problem,Termin_d,Datein_d,PRIORITY,Currency,ExRate,DeliTime,Shipping,Prices,Payment,Warranty,Validity,others,Discount,VAT_Num,Tax,Status,Quote_ad,ContrType,ContStart_d,ContEnd_d,Print_Rem,SalesDok,SYSTEM) "
         ' The copy gets the number from strGetNewNum and today's date as Datein_d. Every other
         ' listed field is taken from the current quote.
         strSQL = strSQL & "SELECT '" & strNewQuotN & "',Adre_ID,Machine_n,Activity,Order_type,Contact,PO,Problem,Termin_d,GETDATE()," _
-            & "PRIORITY,Currency,ExRate,DeliTime,Shipping,Prices,Payment,Validity,others," _
+            & "PRIORITY,Currency,ExRate,DeliTime,Shipping,Prices,Payment,Warranty,Validity,others," _
             & "Discount,VAT_Num,Tax,Status,Quote_ad,ContrType," _
             & "ContStart_d,ContEnd_d,Print_Rem,SalesDok,SYSTEM "
         strSQL = strSQL & "FROM T_Quote "
         strSQL = strSQL & "WHERE T_Quote.ID = " & intID
         blnErg = ExecuteSQL(strSQL, 30)
         ' This takes the copy's ID the same way SaveData does.
-        intQuotID = GetWert("SELECT IDENT_CURRENT('T_Quote')")
+        intQuotID = GetWert("SELECT @@IDENTITY")
 
         strSQL = "insert into T_Quote_Det ( Quot_ID,Part_ID,ItemDesc,Price_Type,Price,Qty,Comment,sales_memo,Activity,Markup,Pos) "
         strSQL = strSQL & "SELECT (" & intQuotID & ") AS Quot_ID,Part_ID,ItemDesc,Price_Type,Price,Qty,Comment,sales_memo,Activity,Markup,Pos "
@@ -673,6 +679,7 @@ Public Class frmQuote
             CommitTransaction()
         Else
             RollbackTransaction()
+            Exit Sub
         End If
 
         frmA = New frmQuote
@@ -708,6 +715,7 @@ Public Class frmQuote
         Else
             Exit Sub
         End If
+        intContPos = GetWert("Select isnull(max(Pos),0) from T_Quote_Det where Quot_ID=" & intID) + 1
         strSQL = "SELECT Part_ID,ItemDesc,ContractPrice "
         strSQL = strSQL & "from T_Machine_ContractConf inner join T_Machine on T_Machine_ContractConf.Mach_ID=T_Machine.ID "
         strSQL = strSQL & "inner join T_Part on T_Machine_ContractConf.Part_ID=T_Part.ID "
@@ -716,7 +724,7 @@ Public Class frmQuote
 
         For Each Zeile In Daten.Tables(0).Rows
             strSQL = "insert into T_Quote_Det ( Quot_ID,Part_ID,ItemDesc,Price_Type,Price,Qty,Activity,Order_d,Markup,Pos) "
-            strSQL = strSQL & "values(" & intID & "," & Zeile("Part_ID") & "," & TxtToDB(Zeile("ItemDesc")) & ",'C'," & Zeile("ContractPrice")
+            strSQL = strSQL & "values(" & intID & "," & Zeile("Part_ID") & "," & TxtToDB(Zeile("ItemDesc")) & ",'C'," & NumToDB(Zeile("ContractPrice"))
             strSQL = strSQL & ",1,'" & Replace(cboActivity.Text, "'", "''") & "',getdate(),1," & intContPos & ")"
             ExecuteSQL(strSQL, 30)
             intContPos = intContPos + 1
