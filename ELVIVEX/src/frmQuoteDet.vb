@@ -179,7 +179,7 @@ Public Class frmQuoteDet
             txtCurrency.Text = txtTotal.Text / GetWert("Select ExRate from T_Quote where T_Quote.ID = " & intQuotID)
         End If
         ' Only these four warehouses count toward the stock shown.
-        txtQtyWarehouse.Text = GetWert("select Qty from T_Warehouse_Part inner join T_Warehouse on T_Warehouse_Part.Wrhs_ID=T_Warehouse.ID where Part_ID =" & intPartID _
+        txtQtyWarehouse.Text = GetWert("select sum(Qty) from T_Warehouse_Part inner join T_Warehouse on T_Warehouse_Part.Wrhs_ID=T_Warehouse.ID where Part_ID =" & intPartID _
                                         & " and Warehouse in ('EUR', 'FOUND', 'HYS', 'SLOW-MOVER')")
         GetCost()
     End Sub
