@@ -49,9 +49,9 @@ Partial Public Class frmQuoteSales
         strSQL = strSQL & "WHERE T_Quote.ID = " & QuotId & " and T_Machine.Id=" & MachID
         blnSucess = ExecuteSQL(strSQL, 30)
 
-        ' IDENT_CURRENT reads the last identity generated for T_ORDER. It must run after the order
-        ' insert and before the detail inserts that take it as Orde_ID.
-        intID = GetWert("SELECT IDENT_CURRENT('T_ORDER')")
+        ' @@IDENTITY reads the last identity generated in this session, the new order's. It must
+        ' run after the order insert and before the detail inserts that take it as Orde_ID.
+        intID = GetWert("SELECT @@IDENTITY")
 
         strSQL = "INSERT INTO T_ORDER_DET "
         strSQL = strSQL & "(Orde_ID,Part_ID,Wrhs_ID,ItemDesc,Price_type,Price,sales_memo,Pos,QtyOrder,"
@@ -92,6 +92,7 @@ Partial Public Class frmQuoteSales
             CommitTransaction()
         Else
             RollbackTransaction()
+            intID = 0
         End If
 
         Return intID
@@ -120,7 +121,7 @@ Partial Public Class frmQuoteSales
         strSQL = strSQL & "WHERE T_Quote.ID = " & intID
         blnSucess = ExecuteSQL(strSQL, 30)
 
-        intNewID = GetWert("SELECT IDENT_CURRENT('T_Quote')")
+        intNewID = GetWert("SELECT @@IDENTITY")
 
         strSQL = "insert into T_Quote_Det ( Quot_ID,Part_ID,ItemDesc,Price_Type,Price,Qty,Comment,sales_memo,Activity,Markup,Pos) "
         strSQL = strSQL & "SELECT " & "(" & intNewID & ") AS Quot_ID" & ",Part_ID,ItemDesc,Price_Type,Price,Qty,Comment,sales_memo,Activity,Markup,Pos "
@@ -140,6 +141,7 @@ Partial Public Class frmQuoteSales
             CommitTransaction()
         Else
             RollbackTransaction()
+            Exit Sub
         End If
 
         frm = New frmQuote
@@ -173,9 +175,9 @@ Partial Public Class frmQuoteSales
     Private Sub btnAddProduct_Click(sender As System.Object, e As System.EventArgs) Handles btnAddProduct.Click
 
         Dim frm As frmPartSuchenklein
-        ' Pos counts from 1 within this add only: the product gets 1 and its components 2, 3, and
-        ' so on.
-        Dim intPos As Integer = 1
+        ' Pos continues after the highest existing Pos of the quote: the product gets the next
+        ' number and its components the following ones.
+        Dim intPos As Integer = GetWert("SELECT ISNULL(MAX(Pos),0)+1 FROM T_Quote_Det WHERE Quot_ID = " & Me.intID)
         Dim strSQL As String
         Dim dsts As DataSet
         Dim dr As DataRow
