@@ -78,10 +78,12 @@ Partial Public Class frmQuoteSales
                 .Selection.TypeText(Text:=txtProdukt.Text)
                 '------Bild einsetzen---------
                 .ActiveDocument.Bookmarks("pic").Select()
-                ' The picture comes from the part at position 1. If that lookup or the file load
-                ' fails, the exception ends the whole fill. The half-filled document stays open in
-                ' Word, because nothing closes it.
-                .Selection.InlineShapes.AddPicture(FileName:=GetWert("Select Pic from T_Part where ID=(Select Part_ID from T_Quote_Det where Pos=1 and Quot_ID=" & intID & ")"), LinkToFile:=False, SaveWithDocument:=True)
+                ' The picture comes from the part at position 1. If there is no stored picture or
+                ' its file is missing, the bookmark stays empty and the fill goes on.
+                Dim strPic As String = mvs(GetWert("Select Pic from T_Part where ID=(Select Part_ID from T_Quote_Det where Pos=1 and Quot_ID=" & intID & ")"))
+                If strPic <> "" AndAlso System.IO.File.Exists(strPic) Then
+                    .Selection.InlineShapes.AddPicture(FileName:=strPic, LinkToFile:=False, SaveWithDocument:=True)
+                End If
 
                 .ActiveDocument.Bookmarks("Artikelüberschrift").Select()
 
