@@ -99,7 +99,7 @@ Partial Public Class frmQuoteSales
             If blnSaved = True Then
                 ' Storing the new key here makes every later SaveData on this form update the same
                 ' row instead of inserting a second quote.
-                intID = GetWert("SELECT IDENT_CURRENT('T_Quote')")
+                intID = GetWert("SELECT @@IDENTITY")
             End If
         End If
         Return blnSaved
@@ -360,6 +360,7 @@ Partial Public Class frmQuoteSales
                     Dim FrmPoUp As New frmPopUp
                     FrmPoUp.intID = intMachID
                     FrmPoUp.ShowDialog()
+                    FrmPoUp.Dispose()
                     intNewID = QuoteToOrderNewMachine(txtQUOTE_n.Text, intID, intWrhsID, intMachID)
                     ExecuteSQL("update T_Quote set Machine_n=(Select Machine_n from T_Machine where ID=" & intMachID & ") where ID=" & intID, 30)
                     ' Close does not stop this method, so the order form below still opens.
@@ -369,6 +370,7 @@ Partial Public Class frmQuoteSales
                 intNewID = QuoteToOrder(strQuote_n, intID, intWrhsID)
             End If
 
+            If intNewID = 0 Then Exit Sub
             Dim frmOrder As New frmOrder
             frmOrder.MdiParent = Me.MdiParent
             frmOrder.intID = intNewID
@@ -420,7 +422,7 @@ Partial Public Class frmQuoteSales
         blnIO = ExecuteSQL(strSql, 30)
         ' The new order key must be read before the lines insert, since every line takes it as
         ' Orde_ID.
-        intID = GetWert("SELECT IDENT_CURRENT('T_ORDER')")
+        intID = GetWert("SELECT @@IDENTITY")
 
 
         'T_Order_Det
@@ -449,6 +451,7 @@ Partial Public Class frmQuoteSales
             CommitTransaction()
         Else
             RollbackTransaction()
+            intID = 0
         End If
         Return intID
     End Function
