@@ -38,8 +38,8 @@ Public Class frmQuoteSuchen
         ' Qty 2, Price 50 and Discount 0.9 give 90.
         Dim sqlSelect As String = "Select T_Quote.ID,Order_type as Type,Quote_n,T_Quote.Activity as Act,Machine_n as MachineNo,Problem as [Internal Note],Status,(Datein_d) as Date,sum(Qty * Price * Discount) as [Quote Total Net]  "
         Dim sqlFrom As String = "from T_Quote  "
-        ' This is an inner join, so a quote with no T_Quote_Det row does not appear in the list.
-        sqlFrom = sqlFrom & "inner join T_Quote_Det on T_Quote_Det.Quot_ID=T_Quote.ID "
+        ' This is a left join, so a quote with no T_Quote_Det row still appears in the list.
+        sqlFrom = sqlFrom & "left join T_Quote_Det on T_Quote_Det.Quot_ID=T_Quote.ID "
         ' "1=1" lets every optional filter below start with "and".
         Dim sqlWhere As String = "where  1=1 "
         If Me.txtQuote_n.Text <> "" Then
