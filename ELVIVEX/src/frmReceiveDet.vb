@@ -154,9 +154,10 @@ Public Class frmReceiveDet
                                vbLf & vbCr & _
                                vbLf & vbCr & _
                                "How many did you receive ?", "Strange input", txtQty_Rec.Text)
-            ' Only an empty answer (Cancel) changes the flow. It ends the save before the
-            ' transaction starts and returns True.
+            ' An empty answer (Cancel) ends the save before the transaction starts and returns
+            ' True. Otherwise the typed amount becomes the quantity received.
             If strResp = "" Then Return blnOK
+            txtQty_Rec.Text = strResp
         End If
 
         ' The transaction starts only after every prompt that can cancel the save, so those early
@@ -286,6 +287,7 @@ Public Class frmReceiveDet
             strTotalCost = InputBox("Insert Total Cost value !!! ", "Total cost", strTotalCost)
             ' Owwe, Cancel, dann raus
             If strTotalCost = "" Then Exit Sub
+            If Not IsNumeric(strTotalCost) Then Exit Sub
 
             ' Turns a delivered total into a unit cost. For example, a total of 150 with Qty_Rec 3
             ' gives a cost of 50.
