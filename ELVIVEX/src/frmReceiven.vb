@@ -590,6 +590,8 @@ Public Class frmReceiven
         ' The grid is reloaded so that Qty_Rec, Booked and the other values come from the
         ' committed data.
         Me.LoadGrid()
+        ' A rolled-back receipt does not exist, so no receipt note is opened for it.
+        If Not blnOK Then Exit Sub
         ' Ein neues Child-Fenster festlegen.
         newMDIChild.MdiParent = Me.MdiParent
         newMDIChild.intID = intNewID
@@ -621,17 +623,18 @@ Public Class frmReceiven
                 intWrhs_ID = basDataAccess.GetWert("Select Wrhs_ID from T_Purch_Det where T_Purch_Det.ID=" & Me.grdListe.Item(i, 0))
                 ' Receiving at cost 0 needs an explicit OK. Cancel stops the remaining rows.
                 If strCost = 0 Then        '2012-04-19 Receiven mit cost ==0 
-                    If MsgBox("Did you really want to receive Part: " & Me.grdListe.Item(i, 2) & " with Cost 0? ", MsgBoxStyle.OkCancel, "Strange input") = MsgBoxResult.Cancel Then Exit Sub
+                    If MsgBox("Did you really want to receive Part: " & Me.grdListe.Item(i, 2) & " with Cost 0? ", MsgBoxStyle.OkCancel, "Strange input") = MsgBoxResult.Cancel Then LoadGrid() : Exit Sub
                 End If
 
                 'Add new bin number
                 BeginTransaction() '2012-04-17
+                blnOK = True
                 ' Creates the missing bin row with Qty 0, so that receiving has a T_Warehouse_Part
                 ' row to add to and to join on. Leaving the prompt blank rolls back only this
                 ' row's transaction.
                 If basDataAccess.GetWert("select count(*) from T_Warehouse_Part where Part_ID=" & intPart_ID & " and Wrhs_ID = " & intWrhs_ID) = 0 Then
                     strBin = InputBox("There is no bin for " & Me.grdListe.Item(i, 2) & " in Warehouse " & ". Please insert bin:", "Bin for Part")
-                    If strBin = "" Then basDataAccess.RollbackTransaction() : Exit Sub
+                    If strBin = "" Then basDataAccess.RollbackTransaction() : LoadGrid() : Exit Sub
                     strSQL = "insert into T_Warehouse_Part (Part_ID, Wrhs_ID, Bin, Qty) values ("
                     strSQL = strSQL & NumToDB(intPart_ID) & ", "
                     strSQL = strSQL & NumToDB(intWrhs_ID) & ", "
