@@ -134,7 +134,7 @@ Public Class frmRepair
     Private Sub btnPart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPart.Click
         Dim _frmPart As New frmPart
 
-        If grdListe.CurrentRowIndex >= 0 Then
+        If grdListe.CurrentRowIndex >= 0 AndAlso Not IsDBNull(grdListe.Item(grdListe.CurrentRowIndex, 1)) Then
             _frmPart.MdiParent = Me.MdiParent
             _frmPart.intID = grdListe.Item(grdListe.CurrentRowIndex, 1)
             _frmPart.Show()
@@ -189,6 +189,7 @@ Public Class frmRepair
     '------------------------------------------------------------------------------------------------------------
     Private Sub grdListe_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdListe.Click
         ' Any click on a row flips its tick, so clicking the same row twice leaves it unticked.
+        If grdListe.CurrentRowIndex < 0 Then Exit Sub
         grdListe(grdListe.CurrentRowIndex, 3) = Not grdListe(grdListe.CurrentRowIndex, 3)
 
     End Sub
@@ -207,6 +208,7 @@ Public Class frmRepair
         Dim i As Integer
 
         ' Ticks by grid row index across every row of the bound table.
+        If grdListe.DataSource Is Nothing Then Exit Sub
         For i = 0 To CType(grdListe.DataSource, DataSet).Tables(0).Rows.Count - 1
             grdListe.Item(i, 3) = True
         Next i
@@ -215,6 +217,8 @@ Public Class frmRepair
 
     Private Sub btnSelNon_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelNon.Click
         Dim i As Integer
+
+        If grdListe.DataSource Is Nothing Then Exit Sub
 
         For i = 0 To CType(grdListe.DataSource, DataSet).Tables(0).Rows.Count - 1
             grdListe.Item(i, 3) = False
@@ -504,9 +508,11 @@ Public Class frmRepair
                 btnBackToOEM.PerformClick()
         End Select
 
+        If Not blnReturn Then Exit Sub
+
         'Detail Screen öffnen
         _frmDeli.MdiParent = Me.MdiParent
-        ' Both branches end here and open the delivery detail screen for lngDeli_ID.
+        ' Both branches end here and, once committed, open the delivery detail screen for lngDeli_ID.
         _frmDeli.intID = lngDeli_ID
         _frmDeli.Show()
 
@@ -519,7 +525,7 @@ Public Class frmRepair
         If Me.grdListe.CurrentRowIndex >= 0 Then
             ' The part ID (column 1) and part number (column 5) sit at the same index in both
             ' layouts.
-            _frmRepairEdit.intPartID = Me.grdListe.Item(Me.grdListe.CurrentRowIndex, 1)
+            If Not IsDBNull(Me.grdListe.Item(Me.grdListe.CurrentRowIndex, 1)) Then _frmRepairEdit.intPartID = Me.grdListe.Item(Me.grdListe.CurrentRowIndex, 1)
             If strSelectedButton = "CustOwnUnits" Then
                 ' Problem is column 9 and the table letter is column 12 only in the Customer/Own
                 ' Units layout; Back to OEM has Problem at column 7 and no table letter.
