@@ -310,6 +310,7 @@ Public Class frmSO
         If frmOrdDet.ShowDialog = Windows.Forms.DialogResult.OK Then
             FillPerDiem()
         End If
+        frmOrdDet.Dispose()
 
     End Sub
 
@@ -324,7 +325,7 @@ Public Class frmSO
         Dim frmOrdDet As New frmOrder_Det_Other
         If Me.grdDiem.CurrentRowIndex >= 0 Then
             frmOrdDet.intID = grdDiem.Item(grdDiem.CurrentRowIndex, 0)
-            frmOrdDet.txtAc = grdDiem.Item(grdDiem.CurrentRowIndex, 3)
+            frmOrdDet.txtAc = grdDiem.Item(grdDiem.CurrentRowIndex, 4)
             If frmOrdDet.ShowDialog = Windows.Forms.DialogResult.OK Then
                 FillPerDiem()
             End If
@@ -378,6 +379,7 @@ Public Class frmSO
         If MsgBox("Do you really want to delete this line?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
         ' CopiedToOrder=0 keeps copied lines. For such a line the delete affects no row and the
         ' grid simply reloads.
+        If Me.grdDiem.CurrentRowIndex < 0 Then Exit Sub
         SQL = "Delete from T_Order_Det_Other where ID = " & grdDiem.Item(Me.grdDiem.CurrentRowIndex, 0) & " and CopiedToOrder=0 "
         basDataAccess.ExecuteSQL(SQL, 30)
         FillPerDiem()
@@ -514,6 +516,7 @@ Public Class frmSO
 
         ' The delivery is found by its Ref_n matching the order number and by containing the
         ' loaner selected in grdLoaner (column 1 is Loan_n).
+        If grdLoaner.CurrentRowIndex < 0 Then Exit Sub
         intTemp = basDataAccess.GetWert("SELECT T_DELI.ID from T_DELI INNER JOIN T_DELI_XL_DET ON T_DELI.ID = T_DELI_XL_DET.DELI_ID where T_DELI.Ref_n=" & BriteVan.basGlobaleFunktionen.TxtToDB(txtOrder_n.Text) & " and T_DELI_XL_DET.Loan_n=" & BriteVan.basGlobaleFunktionen.TxtToDB(grdLoaner.Item(grdLoaner.CurrentRowIndex, 1)))
 
         SQL = "SELECT (Replace(T_DELI.ShipAdress,char(10),'')) as ShipAdr,* FROM T_Deli WHERE T_Deli.ID = " & CStr(intTemp)
@@ -574,6 +577,7 @@ Public Class frmSO
         Dim frmStatus As New frmMachineStatus
 
         frmStatus.intMachID = intMachID
+        If Me.grdUpDown.CurrentRowIndex < 0 Then Exit Sub
         frmStatus.intID = grdUpDown.Item(Me.grdUpDown.CurrentRowIndex, 0)
 
         If frmStatus.ShowDialog = Windows.Forms.DialogResult.OK Then
