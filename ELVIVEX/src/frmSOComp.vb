@@ -324,6 +324,7 @@ Public Class frmSOComp
     End Sub
 
     Private Sub btnPartLoeschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPartLoeschen.Click
+        If grdPart.CurrentRowIndex < 0 Then Beep() : Exit Sub
 
         If MsgBox("Do you really want to delete this line?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
 
@@ -333,6 +334,7 @@ Public Class frmSOComp
     End Sub
 
     Private Sub btnTimeLoeschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTimeLoeschen.Click
+        If grdTime.CurrentRowIndex < 0 Then Beep() : Exit Sub
 
         If MsgBox("Do you really want to delete this line?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
 
