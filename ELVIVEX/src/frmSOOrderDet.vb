@@ -59,7 +59,7 @@ Public Class frmSOOrderDet
             If basDataAccess.ExecuteSQL(strSql, 30) Then
                 ' The new row's ID is kept in intID so the caller can read it after the dialog
                 ' closes.
-                intID = basDataAccess.GetWert("SELECT IDENT_CURRENT('T_Order_Det_WPart')")
+                intID = basDataAccess.GetWert("SELECT @@IDENTITY")
             Else
                 Return False
             End If
