@@ -80,7 +80,7 @@ Public Class frmSample
             If blnOK Then
                 ' The new identity is kept so that printing and later saves address the inserted
                 ' row.
-                intID = GetWert("SELECT IDENT_CURRENT('T_Sample')")
+                intID = GetWert("SELECT @@IDENTITY")
             End If
         End If
         Return blnOK
