@@ -117,6 +117,9 @@ Public Class frmSampleSuchen
         If Not blnGetRecht("SampleRW") Then
             btnNeu.Enabled = False
             btnLoeschen.Enabled = False
+            btnCopy.Enabled = False
+            btnSub.Enabled = False
+            btnChangeLoc.Enabled = False
         End If
     End Sub
 
@@ -239,5 +242,6 @@ Public Class frmSampleSuchen
             LoadGrid()
 
         End If
+        frmSub.Dispose()
     End Sub
 End Class
