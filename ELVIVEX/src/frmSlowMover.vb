@@ -104,6 +104,7 @@ Public Class frmSlowMover
     Private Sub btnSelAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelAll.Click
         Dim intZ As Integer
 
+        If grdListe.DataSource Is Nothing Then Exit Sub
         For intZ = 0 To CType(grdListe.DataSource, DataSet).Tables(0).Rows.Count - 1
             ' The Slowmover=0 condition limits the update to parts whose flag actually changes, so
             ' parts already flagged keep their date and user stamp.
@@ -117,6 +118,7 @@ Public Class frmSlowMover
     Private Sub btnSelNon_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelNon.Click
         Dim intZ As Integer
 
+        If grdListe.DataSource Is Nothing Then Exit Sub
         For intZ = 0 To CType(grdListe.DataSource, DataSet).Tables(0).Rows.Count - 1
             grdListe.Item(intZ, 8) = False
             'Einträge sind bereits gesetzt via T_Part.SlowMover
@@ -140,7 +142,7 @@ Public Class frmSlowMover
 
     Private Sub grdListe_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdListe.Click
 
-        If Me.Cursor Is Cursors.Hand Then 'Nur Modus ändert T_Part.SlowMover
+        If Me.Cursor Is Cursors.Hand AndAlso grdListe.CurrentRowIndex >= 0 Then 'Nur Modus ändert T_Part.SlowMover
             'Gültige Einträge sind bereits gesetzt via T_Part.SlowMover
             If grdListe.Item(grdListe.CurrentRowIndex, 8) Then
                 grdListe.Item(grdListe.CurrentRowIndex, 8) = False
