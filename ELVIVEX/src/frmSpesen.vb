@@ -39,16 +39,17 @@ Public Class frmSpesen
     End Sub
 
     Private Sub btnÜbernehmen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnÜbernehmen.Click
-        ' Amount is kilometres times the rate read at load, e.g. 120 km at 0.30 gives 36. Both
-        ' fields must hold numbers.
+        ' Amount is kilometres times the rate read at load, e.g. 120 km at 0.30 gives 36. An
+        ' empty or non-numeric km field changes nothing.
+        If Not IsNumeric(txtKm.Text) Then Exit Sub
         txtBetrag.Text = CDbl(txtKm.Text) * CDbl(txtkmSatz.Text)
     End Sub
 
     Private Sub btnSpeichern_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSpeichern.Click
 
 
-        ' A zero amount keeps the dialog open and writes nothing.
-        If CDbl(txtBetrag.Text) = 0 Then
+        ' A missing or zero amount keeps the dialog open and writes nothing.
+        If Not IsNumeric(txtBetrag.Text) OrElse CDbl(txtBetrag.Text) = 0 Then
             MsgBox("Betrag eingeben")
             Exit Sub
         End If
