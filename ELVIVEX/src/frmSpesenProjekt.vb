@@ -128,8 +128,8 @@ Public Class frmSpesenProjekt
         If grdSpesen.Item(grdSpesen.CurrentRowIndex, 0) > 0 Then
             strSQL = "Delete from T_Spesen where ID=" & grdSpesen.Item(grdSpesen.CurrentRowIndex, 0)
             ExecuteSQL(strSQL, 30)
-            ' Removes the row from the bound DataSet instead of reloading the grid.
-            DirectCast(grdSpesen.DataSource(), DataSet).Tables(0).Rows(grdSpesen.CurrentCell.RowNumber).Delete()
+            ' Reloads the grid and the sum from the database after the delete.
+            LoadGrid()
         Else
             Beep()
         End If
