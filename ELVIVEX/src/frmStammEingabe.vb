@@ -40,10 +40,11 @@ Public Class frmStammEingabe
                         End If
 
                     Else
-                        ExecuteSQL("insert into T_MasterData (GShort,GLong,Type_ID,Aktiv) Values('" & Replace(txtGshort.Text, "'", "''") & "','" & Replace(txtEingabe.Text, "'", "''") & "'," & GetWert("Select ID from T_Mastertype where PrgType='" & Replace(strType, "'", "''") & "'") & "," & ChkToDB(chkAktiv.Checked) & ")", 30)
+                        ExecuteSQL("insert into T_MasterData (GShort,GLong,Type_ID,Aktiv,Sort,Zusatz) Values('" & Replace(txtGshort.Text, "'", "''") & "','" & Replace(txtEingabe.Text, "'", "''") & "'," & GetWert("Select ID from T_Mastertype where PrgType='" & Replace(strType, "'", "''") & "'") & "," & ChkToDB(chkAktiv.Checked) & "," & TxtToDB(txtSort.Text) & "," & TxtToDB(txtZusatz.Text) & ")", 30)
                     End If
             End Select
             MethodInvoke(frmListe, "LoadGrid")
+            If intID = 0 Then Me.Close()
         End If
 
     End Sub
@@ -113,8 +114,11 @@ Public Class frmStammEingabe
                 If strType = "Kenz" Or strType = "KenE" Then
                     txtSort.Text = GetWert("Select Sort from T_MasterType where ID = " & intID)
                     txtEingabe.Text = GetWert("Select GType from T_MasterType where ID = " & intID)
+                    txtZusatz.Text = GetWert("Select Zusatz from T_MasterType where ID = " & intID)
                 ElseIf strType = "MaTy" Then
                     txtEingabe.Text = GetWert("Select GType from T_MasterType where ID = " & intID)
+                    txtSort.Text = GetWert("Select Sort from T_MasterType where ID = " & intID)
+                    txtZusatz.Text = GetWert("Select Zusatz from T_MasterType where ID = " & intID)
                 Else
                     chkAktiv.Enabled = True
                     txtSort.Enabled = True
