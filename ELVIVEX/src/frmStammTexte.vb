@@ -29,6 +29,7 @@ Public Class frmStammTexte
 
         ' frmListe must be a frmStammdaten or the cast throws.
         CType(frmListe, frmStammdaten).LoadGrid()
+        If intID = 0 Then Close()
     End Sub
 
     Private Sub frmStammTexte_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
