@@ -191,6 +191,7 @@ Public Class frmStammdaten
 
         ' Answering No leaves before any SQL runs.
         If MsgBox("Do you really want to delete this line?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
+        If grdStamm.CurrentRowIndex < 0 Then Exit Sub
 
         Select Case strType
             Case "User"
