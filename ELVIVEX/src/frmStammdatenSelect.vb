@@ -201,10 +201,13 @@ Public Class frmStammdatenSelect
 
     Private Sub cboType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboType.SelectedIndexChanged
         ' The first type in the list (index 0) neither enables the buttons nor loads the grid.
+        ' Any other enables them, subject to the user's rights for its PrgType.
         If cboType.SelectedIndex > 0 Then
             btnNeu.Enabled = True
             btnBearbeiten.Enabled = True
             btnLoeschen.Enabled = True
+            strType = GetWert("Select PrgType from T_MasterType where ID=" & CInt(cboType.SelectedValue))
+            SetBenutzerrechte()
             LoadGrid()
         End If
 
