@@ -170,6 +170,7 @@ Public Class frmStart
       ' page.
       frmA.SetBenutzerrechte()
     End If
+    frmDB.Dispose()
   End Sub
 
   ''' <summary>
@@ -179,21 +180,25 @@ Public Class frmStart
   Private Sub lnkParameter_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lnkParameter.Click
     Dim Form1 As New frmParameter
     Form1.ShowDialog()
+    Form1.Dispose()
   End Sub
 
   Private Sub lnkStatistik_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lnkStatistik.Click
     Dim Form1 As New frmStatistik
     Form1.ShowDialog()
+    Form1.Dispose()
   End Sub
 
   Private Sub lnkOutlook_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lnkOutlook.Click
     Dim Form1 As New frmOutlookImport
     Form1.ShowDialog()
+    Form1.Dispose()
   End Sub
 
   Private Sub lnkSyncro_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lnkSyncro.Click
     Dim Form1 As New frmReplikation
     Form1.ShowDialog()
+    Form1.Dispose()
   End Sub
 
   ''' <summary>
