@@ -20,6 +20,7 @@ Public Class frmStatistik
     Private Sub btnDrucken_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDrucken.Click
         ' A new ListLabel object is made for each click, so no data source or layout file carries
         ' over from the previous report.
+        If llaReport IsNot Nothing Then llaReport.Dispose()
         llaReport = New combit.ListLabel11.ListLabel
         llaReport.LicensingInfo = "YOUR_LICENSING_INFO"
 
@@ -59,8 +60,9 @@ Public Class frmStatistik
                 llaReport.AutoDesignerFile = AppSettingsManager.AppPath & "\WarrantyList.lst"
             Case "17 Invoice Review"
                 ' Grouping by every invoice header column gives one row per invoice, with Gesamt
-                ' as the sum of its lines.
-                llaReport.DataSource = GetDataSet("SELECT T_INVOICE.Contact,'" & SqlText(txtDatumVon.Text) & "' as DatumVon,'" & SqlText(txtDatumBis.Text) & "' as DatumBis,T_INVOICE.Invoice_n,T_INVOICE.Rech_d,T_INVOICE.Order_Type,T_INVOICE.Order_n,T_INVOICE.Activity,T_INVOICE.Machine_n,sum(T_INVOICE_DET.Qty*T_INVOICE_DET.Price) as Gesamt FROM T_INVOICE INNER JOIN T_INVOICE_DET ON T_INVOICE.ID = T_INVOICE_DET.INVO_ID WHERE (T_INVOICE.Rech_D Between '" & SqlText(txtDatumVon.Text) & "' And '" & SqlText(txtDatumBis.Text) & "') AND (T_INVOICE.Invoice_n <>'non booked') AND (T_INVOICE.Order_Type <> 'S') AND (T_INVOICE.ACTIVITY Like 'p%' Or T_INVOICE.ACTIVITY = 's') AND (T_INVOICE.Booked=1) GROUP BY T_INVOICE.Contact,T_INVOICE.Invoice_n,T_INVOICE.Rech_d,T_INVOICE.Order_Type,T_INVOICE.Order_n,T_INVOICE.Activity,T_INVOICE.Machine_n ORDER BY T_INVOICE.Contact,T_INVOICE.Rech_D ASC")
+                ' as the sum of its lines. An empty machine box lists the invoices of every machine,
+                ' also those without one.
+                llaReport.DataSource = GetDataSet("SELECT T_INVOICE.Contact,'" & SqlText(txtDatumVon.Text) & "' as DatumVon,'" & SqlText(txtDatumBis.Text) & "' as DatumBis,T_INVOICE.Invoice_n,T_INVOICE.Rech_d,T_INVOICE.Order_Type,T_INVOICE.Order_n,T_INVOICE.Activity,T_INVOICE.Machine_n,sum(T_INVOICE_DET.Qty*T_INVOICE_DET.Price) as Gesamt FROM T_INVOICE INNER JOIN T_INVOICE_DET ON T_INVOICE.ID = T_INVOICE_DET.INVO_ID WHERE (T_INVOICE.Rech_D Between '" & SqlText(txtDatumVon.Text) & "' And '" & SqlText(txtDatumBis.Text) & "') " & If(txtMachine.Text = "", "", "AND (T_INVOICE.Machine_n Like '" & SqlText(txtMachine.Text) & "') ") & "AND (T_INVOICE.Invoice_n <>'non booked') AND (T_INVOICE.Order_Type <> 'S') AND (T_INVOICE.ACTIVITY Like 'p%' Or T_INVOICE.ACTIVITY = 's') AND (T_INVOICE.Booked=1) GROUP BY T_INVOICE.Contact,T_INVOICE.Invoice_n,T_INVOICE.Rech_d,T_INVOICE.Order_Type,T_INVOICE.Order_n,T_INVOICE.Activity,T_INVOICE.Machine_n ORDER BY T_INVOICE.Contact,T_INVOICE.Rech_D ASC")
                 llaReport.AutoDesignerFile = AppSettingsManager.AppPath & "\InvoiceReview.lst"
             Case "29 RENRIVAN Europe Inventur Liste"
                 ' Warehouse uses LIKE, so % lists all warehouses. An empty box matches only empty
@@ -175,8 +177,8 @@ Public Class frmStatistik
             End If
         Catch ex As Exception
             ' An empty result set is shown as "no results" rather than as the library's error
-            ' text. This assumes DataSource holds a DataSet with at least one table.
-            If CType(llaReport.DataSource, DataSet).Tables(0).Rows.Count = 0 Then
+            ' text. This assumes a DataSource that is set holds a DataSet with at least one table.
+            If llaReport.DataSource IsNot Nothing AndAlso CType(llaReport.DataSource, DataSet).Tables(0).Rows.Count = 0 Then
                 MsgBox("Keine Suchergebnisse!")
             Else
                 MsgBox(ex.Message)
