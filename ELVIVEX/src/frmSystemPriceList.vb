@@ -76,8 +76,8 @@ Public Class frmSystemPriceList
             '--- Load Consumable
             chkConsumable.Checked = GetWert("select Consumable from T_Part where ID = " & intPartID)
             txtPopUp.Text = mvs(GetWert("select PopUp from T_Part where ID = " & intPartID))
-            frmPartSuchen.Dispose()
         End If
+        frmPartSuchen.Dispose()
     End Sub
 
     Private Sub btnSpeichern_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSpeichern.Click
