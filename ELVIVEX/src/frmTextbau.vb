@@ -38,7 +38,7 @@ Public Class frmTextbau
 
             ' Keeping the new ID means a second Save on the same form updates this row instead of
             ' inserting another.
-            If ok Then intID = CInt(basDataAccess.GetWert("SELECT IDENT_CURRENT('T_Textbau_Det')"))
+            If ok Then intID = CInt(basDataAccess.GetWert("SELECT @@IDENTITY"))
 
         End If
         Return ok
