@@ -146,8 +146,8 @@ Public Class frmTimeSuchen
         ' week.
         txtFrom.Text = Format(Now().AddDays(1 - Now().DayOfWeek), "d")
         txtTo.Text = Format(Now().AddDays(7 - Now().DayOfWeek), "d")
-        ' Rights are applied before the first load. Without SOrderRW, New, Delete, Clear, Search
-        ' and Edit are disabled, while Copy and Close stay enabled.
+        ' Rights are applied before the first load. Without SOrderRW, New, Delete, Clear, Search,
+        ' Edit and Copy are disabled, while Close stays enabled.
         SetBenutzerrechte()
         LoadGrid()
     End Sub
@@ -162,6 +162,7 @@ Public Class frmTimeSuchen
             btnClear.Enabled = False
             btnSuchen.Enabled = False
             btnBearbeiten.Enabled = False
+            btnCopy.Enabled = False
         End If
     End Sub
     Private Sub btnSchliessen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSchliessen.Click
