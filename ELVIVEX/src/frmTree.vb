@@ -84,6 +84,7 @@ Public Class frmTree
         Dim frmKunde As frmKunde
 
         AdreNode = CType(trvBaum.GetNodeAt(trvBaum.PointToClient(MousePosition)), AdressNode)
+        If AdreNode Is Nothing Then Exit Sub
 
         frmKunde = New frmKunde
         frmKunde.MdiParent = Me.MdiParent
@@ -175,10 +176,14 @@ Public Class frmTree
 
 
         If nodAdreIDVon IsNot Nothing AndAlso nodAdreIDVon.intID <> 0 Then
-            If nodAdreID.intID = nodAdreIDVon.intID Then
-                MsgBox("Do not drop on itself.")
-                Exit Sub
-            End If
+            Dim nodTest As TreeNode = nodAdreID
+            Do While nodTest IsNot Nothing
+                If CType(nodTest, AdressNode).intID = nodAdreIDVon.intID Then
+                    MsgBox("Do not drop on itself.")
+                    Exit Sub
+                End If
+                nodTest = nodTest.Parent
+            Loop
 
 
             ' The database is updated first; the target's children are then reloaded from it, so
