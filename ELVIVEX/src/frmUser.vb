@@ -61,7 +61,8 @@ Public Class frmUser
              ChkToDB(Me.chkXInvoice.Checked) & ", " & _
            TxtToDB(Me.txtSignatur.Text) & ")"
 
-            ExecuteSQL(strSQL, 30)
+            ' Keeping the new ID makes a second Save update this user instead of inserting another.
+            If ExecuteSQL(strSQL, 30) Then intID = CInt(GetWert("SELECT @@IDENTITY"))
         End If
 
         'Liste neu laden
