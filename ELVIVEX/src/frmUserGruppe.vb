@@ -54,7 +54,7 @@ Public Class frmUserGruppe
                         & TxtToDB(txtBeschreibung.Text) & ")"
             ExecuteSQL(strSql, 30)
             ' The new ID is needed before SaveRechte, whose rows reference it.
-            intID = GetWert("SELECT IDENT_CURRENT('T_UserGruppe')")
+            intID = GetWert("SELECT @@IDENTITY")
         End If
         SaveRechte()
         ' frmListe must be a frmStammdaten, or this cast throws.
