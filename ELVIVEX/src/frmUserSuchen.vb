@@ -25,8 +25,10 @@ Public Class frmUserSuchen
         End If
     End Sub
     Private Sub grdKunde_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdKunde.DoubleClick
-        Me.DialogResult = Windows.Forms.DialogResult.OK
-        Me.Close()
+        If grdKunde.VisibleRowCount > 0 Then
+            Me.DialogResult = Windows.Forms.DialogResult.OK
+            Me.Close()
+        End If
     End Sub
     Private Sub grdKunde_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles grdKunde.Paint
         If grdKunde.VisibleRowCount > 0 Then
