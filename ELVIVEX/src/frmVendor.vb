@@ -157,6 +157,7 @@ Public Class frmVendor
             intAdreID = DlgKunde.grdKunde.Item(DlgKunde.grdKunde.CurrentRowIndex, 0)
             txtAdre.Text = GetWert("SELECT dbo.GetAdreText(ID) as Adre FROM T_Adresse where T_Adresse.ID = " & intAdreID)
         End If
+        DlgKunde.Dispose()
     End Sub
 
     Private Sub btnPurchBearbeiten_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPurchBearbeiten.Click
