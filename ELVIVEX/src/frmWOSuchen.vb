@@ -11,6 +11,7 @@ Public Class frmWOSuchen
         txtProblem.Text = ""
         txtSN.Text = ""
         cboRespeng.SelectedIndex = -1
+        cboOrder_type.SelectedIndex = -1
     End Sub
     '10.11.20 / neu
     Sub LoadGrid()
