@@ -25,7 +25,7 @@ Public Class frmWarehouse
             SaveData = ExecuteSQL(strSQL, 30)
             ' After a successful insert the new identity becomes intID, so pressing Save again
             ' updates this record instead of inserting another one.
-            If SaveData = True Then intID = CInt(GetWert("SELECT IDENT_CURRENT('T_Warehouse')"))
+            If SaveData = True Then intID = CInt(GetWert("SELECT @@IDENTITY"))
 
         End If
 
