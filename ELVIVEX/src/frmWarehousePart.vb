@@ -38,7 +38,7 @@ Public Class frmWarehousePart
             blnSuccess = ExecuteSQL(strSQL, 30)
             ' Storing the new identity makes the next save from this form update the row rather
             ' than insert it again.
-            If blnSuccess Then intID = CInt(GetWert("SELECT IDENT_CURRENT('T_Warehouse_Part')"))
+            If blnSuccess Then intID = CInt(GetWert("SELECT @@IDENTITY"))
         End If
         Return blnSuccess
 
