@@ -105,6 +105,11 @@ Public Class frmWarehouseScrap
             Exit Sub
         End If
 
+        If Not IsNumeric(txtScrap.Text) Then
+            MsgBox("Bitte geben Sie eine gültige Zahl ein")
+            Exit Sub
+        End If
+
         ' A zero entry does nothing and shows no message.
         If txtScrap.Text = 0 Then
             Exit Sub
@@ -118,6 +123,7 @@ Public Class frmWarehouseScrap
             End If
 
             If SaveDataScrap() = False Then Exit Sub
+            txtQty.Text = CStr(txtQty.Text - txtScrap.Text)
 
             ' The list refresh is best effort: the save is already done, and the dialog stays
             ' open.
@@ -130,6 +136,7 @@ Public Class frmWarehouseScrap
 
 
             If SaveDataUnscrap() = False Then Exit Sub
+            txtQty.Text = CStr(txtQty.Text - txtScrap.Text)
             Try
                 frmListe.LoadGrid()
             Catch ex As Exception
