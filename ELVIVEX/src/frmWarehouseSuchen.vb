@@ -41,8 +41,9 @@ Public Class frmWarehouseSuchen
         If Not chkAllParts.Checked Then
             strSQL = strSQL + "and Qty>0 "
         End If
-        ' The filter is keyed on the combo text, but the ID sent is SelectedValue.
-        If cboWarehouse.Text <> "" Then
+        ' The filter needs a warehouse chosen from the list: the empty first entry, or text that
+        ' matches no warehouse, drops it.
+        If cboWarehouse.Text <> "" And cboWarehouse.SelectedIndex >= 0 Then
             strSQL = strSQL & "and Wrhs_ID =" & cboWarehouse.SelectedValue & " "
         End If
         If txtPart_n.Text <> "" Then
@@ -77,7 +78,9 @@ Public Class frmWarehouseSuchen
     End Sub
 
     Private Sub grdDokument_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdDokument.DoubleClick
-        Bearbeiten()
+        If btnBearbeiten.Enabled Then
+            Bearbeiten()
+        End If
     End Sub
     Private Sub Bearbeiten()
         Dim frm As New frmWarehousePart
