@@ -114,9 +114,9 @@ Partial Public Class frmWiedervorlage
         Outlook = CreateObject("Outlook.Application")
         ' 1 is the Outlook appointment item type.
         objAppointment = Outlook.CreateItem(1)
-        objAppointment.Start = grdNotiz.Item(grdNotiz.CurrentRowIndex, 5)
+        objAppointment.Start = grdNotiz.Item(grdNotiz.CurrentRowIndex, 7)
         ' Same start and end with AllDayEvent gives a one-day entry.
-        objAppointment.End = grdNotiz.Item(grdNotiz.CurrentRowIndex, 5)
+        objAppointment.End = grdNotiz.Item(grdNotiz.CurrentRowIndex, 7)
         objAppointment.AllDayEvent = True
         objAppointment.Subject = grdNotiz.Item(grdNotiz.CurrentRowIndex, 2) & ", " & grdNotiz.Item(grdNotiz.CurrentRowIndex, 3) & ": " & grdNotiz.Item(grdNotiz.CurrentRowIndex, 6)
         objAppointment.Display()
