@@ -650,6 +650,7 @@ Public Class frmDeli
             intAdreID = CInt(frmSuche.grdKunde.Item(frmSuche.grdKunde.CurrentRowIndex, 0))
             txtShipAdress.Text = basDataAccess.GetWert("SELECT dbo.GetAdreText(ID) as Adre FROM T_Adresse where T_Adresse.ID = " & intAdreID)
         End If
+        frmSuche.Dispose()
 
     End Sub
 
