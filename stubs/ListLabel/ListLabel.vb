@@ -19,6 +19,8 @@ Namespace combit.ListLabel11
     End Enum
 
     Public Class ListLabel
+        Inherits System.ComponentModel.Component ' as the engine's component is; Dispose frees it
+
         Public LicensingInfo As String
         Public AutoDesignerFile As String
         Public AutoShowSelectFile As Boolean

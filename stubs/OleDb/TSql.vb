@@ -31,15 +31,20 @@ Namespace Global.System.Data.OleDb
             "Validity VAT Vat_Num VEN_d VENCurrency Vend_ID Vendor_n Warehouse Warehouse_Fr Warehouse_To Warehs Warranty " &
             "Weight WhBa_ID Wiedervorlage_d Work_ID Wrhs_ID"
         Private intParam As Integer
+        Private strInsertTable As String = "" ' the table of the last INSERT sent: @@IDENTITY gives its new identity value
 
         Friend Function Translate(strSQL As String, npg As Npgsql.NpgsqlConnection) As String
             intParam = 0
+            Dim mInsert = Text.RegularExpressions.Regex.Match(strSQL, "^\s*insert\s+into\s+\[?(\w+)", rxI)
+            If mInsert.Success Then strInsertTable = mInsert.Groups(1).Value
             Dim s = Xl(strSQL)
             Dim m = Text.RegularExpressions.Regex.Match(s, "^\s*set\s+dateformat\s+(\w+)\s*$", rxI)
             If m.Success Then Return "SET DateStyle = 'ISO, " & m.Groups(1).Value.ToUpper & "'"
             m = Text.RegularExpressions.Regex.Match(s, "^\s*(dbo\.\w+)\s+(.+)$", rxI)
             If m.Success Then Return "SELECT " & m.Groups(1).Value & "(" & m.Groups(2).Value & ")"
             s = Text.RegularExpressions.Regex.Replace(s, "^\s*delete\s+(?!from\b)", "DELETE FROM ", rxI)
+            ' select ... from T with (updlock) where ...: the rows read stay locked until the transaction ends
+            s = Text.RegularExpressions.Regex.Replace(s, "\s+with\s*\(\s*updlock\s*\)(.*)$", "$1 FOR UPDATE", rxI)
             ' after UNION, ORDER BY names output columns: T_Adresse.Name -> Name, Tag (selected as Date) -> Date
             m = Text.RegularExpressions.Regex.Match(s, "^(.*\bunion\b.*\border\s+by\b)([^()]*)$", rxI)
             If m.Success Then s = m.Groups(1).Value & Text.RegularExpressions.Regex.Replace(m.Groups(2).Value, "(?:\b\w+\.)?\b(\w+)\b",
@@ -95,6 +100,8 @@ Namespace Global.System.Data.OleDb
                         ElseIf lv = "top" AndAlso j < t.Count AndAlso Kind(t(j)) = "n"c Then ' TOP n -> LIMIT n at the end of its query
                             dicLimit(intDepth) = t(j).Value
                             i = j
+                        ElseIf lv = "@@identity" Then
+                            sb.Append("tsql_identity('" & strInsertTable & "')")
                         Else
                             sb.Append(If(lv = "like", "ilike", v)) ' SQL Server compares without case
                         End If

@@ -22,6 +22,11 @@ CREATE OPERATOR + (LEFTARG = text, RIGHTARG = text, FUNCTION = textcat);
 CREATE FUNCTION ident_current(text) RETURNS bigint LANGUAGE sql STABLE AS
   'SELECT pg_sequence_last_value(pg_get_serial_sequence($1, ''id'')::regclass)';
 
+-- @@IDENTITY (sent as tsql_identity('T_X') with the table of the last INSERT, see TSql.vb): the identity value this session
+-- last gave out for it, NULL before any; the triggers that stand in for the database's jobs don't change it
+CREATE FUNCTION tsql_identity(text) RETURNS bigint LANGUAGE plpgsql VOLATILE AS $$
+BEGIN RETURN currval(pg_get_serial_sequence($1, 'id')); EXCEPTION WHEN others THEN RETURN NULL; END $$;
+
 -- datepart/dateadd: TSql.vb quotes the unit (hour -> 'hour')
 CREATE FUNCTION tsql_unit(text) RETURNS text LANGUAGE sql IMMUTABLE AS $$
   SELECT CASE lower($1) WHEN 'yy' THEN 'year' WHEN 'mm' THEN 'month' WHEN 'dd' THEN 'day' WHEN 'hh' THEN 'hour'
