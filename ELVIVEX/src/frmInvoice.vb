@@ -216,21 +216,23 @@ Public Class frmInvoice
         Dim blnOK As Boolean
         Dim strInv_n As String
         Dim strSQL As String
+        ' The parameter, the invoice and the order quantities are written in one transaction, so
+        ' either all of them are stored or, on rollback, none. The read locks the counter until
+        ' then, so two bookings can't take the same number.
+        basDataAccess.BeginTransaction()
         'neue Rechnungsnummer ermitteln
-        strInv_n = basDataAccess.GetWert("select Value from T_Parameter where PrgValue = 'InvN'")
+        strInv_n = basDataAccess.GetWert("select Value from T_Parameter with (updlock) where PrgValue = 'InvN'")
         ' The part after the first "/" is added to 1 as a number and appended to the prefix, so
         ' "AB/57" becomes "AB/58" and "AB/007" becomes "AB/8". Without a "/" the whole value is
         ' incremented: "57" becomes "58".
         strInv_n = strInv_n.Substring(0, strInv_n.IndexOf("/") + 1) & strInv_n.Substring(strInv_n.IndexOf("/") + 1) + 1
         'Check, if Invoice number already exists
         If basDataAccess.GetWert("Select count(*) from T_Invoice where Invoice_n = '" & strInv_n & "' ") > 0 Then
+            basDataAccess.RollbackTransaction()
             MsgBox("Die Rechnungsnummer: " & strInv_n & " wurde bereits vergeben. Bitte prüfen Sie die aktuelle Rechnungsnummer unter Tools->Parameter")
             Exit Sub
         End If
 
-        ' The parameter, the invoice and the order quantities are written in one transaction, so
-        ' either all of them are stored or, on rollback, none.
-        basDataAccess.BeginTransaction()
         'Invoice Parameter Update
         basDataAccess.ExecuteSQL("update T_Parameter set Value = '" & strInv_n & "' where PrgValue = 'InvN'", 30)
         'Invoice update
