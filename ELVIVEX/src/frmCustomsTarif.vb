@@ -51,7 +51,7 @@ Partial Public Class frmCustomsTarif
             If blvorhanden = True Then
                 ' Keeping the new ID means a second save from the same form updates this record
                 ' instead of inserting a duplicate.
-                intID = CInt(GetWert("SELECT IDENT_CURRENT('T_CustomsTarif')"))
+                intID = CInt(GetWert("SELECT @@IDENTITY"))
             End If
         End If
 

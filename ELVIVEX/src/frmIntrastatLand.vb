@@ -21,7 +21,7 @@ Public Class frmIntrastatLand
             ExecuteSQL(sql, 30)
         Else
             sql = "insert into T_Intrastat_Land (Country,Land,[2-Code],[3-Code],IntrJN) Values(" & TxtToDB(txtCountry.Text) & "," & TxtToDB(txtLand.Text) & "," & TxtToDB(txt2Code.Text) & "," & TxtToDB(txt3Code.Text) & "," & ChkToDB(chkIntrJN.Checked) & ")"
-            ExecuteSQL(sql, 30)
+            If ExecuteSQL(sql, 30) Then intID = CInt(GetWert("SELECT @@IDENTITY"))
         End If
         ' frmListe must be a frmStammdaten or this cast throws; the dialog stays open after
         ' saving.

@@ -66,7 +66,7 @@ Public Class frmInvoiceDet
             If SaveData Then
                 ' Storing the new ID makes a second SaveData on this form update the row instead
                 ' of inserting another.
-                intID = CInt(GetWert("SELECT IDENT_CURRENT('T_Invoice_Det')"))
+                intID = CInt(GetWert("SELECT @@IDENTITY"))
             End If
         End If
 

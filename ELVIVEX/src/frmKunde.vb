@@ -208,7 +208,7 @@ Partial Public Class frmKunde
         End If
         If intID = 0 Then
             If Not ExecuteSQLPar("insert into T_Adresse (Name,Main_ID,Create_d) values(?,NULLIF(?,0),getdate())", txtName.Text, intMainID) Then Return False
-            intID = GetWert("SELECT IDENT_CURRENT('T_Adresse')")
+            intID = GetWert("SELECT @@IDENTITY")
             txtCreate_d.Text = Today
         End If
         Return ExecuteSQLPar("Update T_Adresse set Anre_ID=NULLIF(?,0),Name=?,Name2=?,Vorname=?,Titel=?,Abteilung=?,Funktion=?,Strasse=?,PLZ=?,Ort=?,Land=?," _

@@ -81,7 +81,7 @@ Public Class frmMailing
             strSQL = strSQL & TxtToDB(txtAnhang.Text) & ") "
             SaveData = ExecuteSQL(strSQL, 30)
             If SaveData Then
-                intID = GetWert("SELECT IDENT_CURRENT('T_Mailing')")
+                intID = GetWert("SELECT @@IDENTITY")
             End If
             blnKopie = False
         End If

@@ -133,7 +133,7 @@ Public Class frmMaschine
             If blnAus = True Then
                 ' Once intID is set, a later Save updates this row instead of inserting another.
                 ' The New buttons that demand "Save first" also start working.
-                intID = GetWert("SELECT IDENT_CURRENT('T_Machine')")
+                intID = GetWert("SELECT @@IDENTITY")
             End If
 
         End If

@@ -87,7 +87,7 @@ Public Class frmMitarbeiter
             If blnResult Then
                 ' After a successful insert the new row's ID goes into intID, so the next save
                 ' from this form updates that row instead of inserting a second one.
-                intID = CInt(GetWert("SELECT IDENT_CURRENT('T_Mitarbeiter')"))
+                intID = CInt(GetWert("SELECT @@IDENTITY"))
             End If
         End If
         Return blnResult

@@ -46,7 +46,7 @@ Public Class frmNotiz
             cmdCommand.Parameters.Add("p8", OleDb.OleDbType.Integer).Value = IIf(intProjID <> 0, intProjID, DBNull.Value)
         End If
         cmdCommand.ExecuteNonQuery()
-        If intID = 0 Then intID = CInt(GetWert("SELECT IDENT_CURRENT('T_Notiz')"))
+        If intID = 0 Then intID = CInt(GetWert("SELECT @@IDENTITY"))
 
         If frmListe IsNot Nothing Then
             frmListe.FillNotiz()

@@ -187,7 +187,7 @@ Public Class frmOrderDet
             strSql = strSql & NumToDB(txtBereitsBerechnet.Text) & ") "
 
             blnReturn = ExecuteSQL(strSql, 30)
-            If blnReturn Then intID = GetWert("SELECT IDENT_CURRENT('T_Order_Det')")
+            If blnReturn Then intID = GetWert("SELECT @@IDENTITY")
         End If
 
         If blnReturn Then

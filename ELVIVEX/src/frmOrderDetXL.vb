@@ -104,7 +104,7 @@ Public Class frmOrderDetXL
             If blnOK Then
                 ' Storing the new identity lets a second Save on the same open form run the update
                 ' branch instead of inserting again.
-                intID = GetWert("SELECT IDENT_CURRENT('T_Order_Det_XL')")
+                intID = GetWert("SELECT @@IDENTITY")
             End If
         End If
         Return blnOK

@@ -207,7 +207,7 @@ Public Class frmProjekt
             If SaveData = True Then
                 ' From here on intID holds the new row's ID, so later saves from this form update
                 ' that row instead of inserting another.
-                intID = basDataAccess.GetWert("SELECT IDENT_CURRENT('T_Projekt')")
+                intID = basDataAccess.GetWert("SELECT @@IDENTITY")
             End If
         End If
     End Function

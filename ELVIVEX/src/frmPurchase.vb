@@ -291,7 +291,7 @@ Public Class frmPurchase
             SaveData = ExecuteSQL(strSQL, 30)
 
             If SaveData Then
-                intID = CInt(GetWert("SELECT IDENT_CURRENT('T_Purch')"))
+                intID = CInt(GetWert("SELECT @@IDENTITY"))
 
             End If
         End If

@@ -152,7 +152,7 @@ Partial Public Class frmPurchaseDet
             If SaveData = True Then
                 ' The new row's identity is kept, so a second save from this dialog updates that
                 ' row instead of inserting another.
-                intID = basDataAccess.GetWert("SELECT IDENT_CURRENT('T_Purch_Det')")
+                intID = basDataAccess.GetWert("SELECT @@IDENTITY")
             End If
         End If
 

@@ -98,7 +98,7 @@ Public Class frmPurchaseDetXL
             SaveData = basDataAccess.ExecuteSQL(sql, 30)
             ' Stores the new identity in intID, so a second Save on this form runs the update
             ' branch instead of inserting again.
-            If SaveData Then intID = basDataAccess.GetWert("SELECT IDENT_CURRENT('T_Purch_Det_XL')")
+            If SaveData Then intID = basDataAccess.GetWert("SELECT @@IDENTITY")
         End If
         ' Runs after both branches, whatever the save result. frmListe must be a frmPurchase, or
         ' CType throws.

@@ -49,7 +49,7 @@ Public Class frmQuoteDet
             If SaveData = True Then
                 ' Once inserted, intID holds the new row's ID, so a second Save on this form
                 ' updates that row instead of inserting another.
-                intID = GetWert("SELECT IDENT_CURRENT('T_Quote_Det')")
+                intID = GetWert("SELECT @@IDENTITY")
             End If
         End If
 

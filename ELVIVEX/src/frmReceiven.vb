@@ -284,7 +284,7 @@ Public Class frmReceiven
                 blnOK = ExecuteSQL(strSQL, 30)
                 ' This ID links every detail row written below and the receipt note opened at the
                 ' end.
-                intNewID = basDataAccess.GetWert("select IDENT_CURRENT('T_Rec')")
+                intNewID = basDataAccess.GetWert("SELECT @@IDENTITY")
                 ' update T_Purch_Det und T_Warehouse_Part
                 For i As Integer = 0 To DirectCast(Me.grdListe.DataSource, System.Data.DataSet).Tables(0).Rows.Count - 1
                     ' Column 3 is Qty_Rec as loaded into the grid. Rows with 0 are skipped.
@@ -397,7 +397,7 @@ Public Class frmReceiven
                 strSQL &= "from T_Rec"
 
                 blnOK = ExecuteSQL(strSQL, 30)
-                intNewID = basDataAccess.GetWert("select IDENT_CURRENT('T_Rec')")
+                intNewID = basDataAccess.GetWert("SELECT @@IDENTITY")
 
                 ' update T_Purch_Det und insert T_warehouse_loan
                 Dim strLoan_n As String
@@ -498,7 +498,7 @@ Public Class frmReceiven
                 strSQL &= "from T_Rec"
 
                 blnOK = blnOK And ExecuteSQL(strSQL, 30)
-                intNewID = basDataAccess.GetWert("select IDENT_CURRENT('T_Rec')")
+                intNewID = basDataAccess.GetWert("SELECT @@IDENTITY")
                 'update T_Deli_Rep_Det mit Verweis auf T_Rec
                 For i As Integer = 0 To DirectCast(Me.grdListe.DataSource, System.Data.DataSet).Tables(0).Rows.Count - 1
                     ' Only lines marked received (column 8) and not yet booked (column 9) are

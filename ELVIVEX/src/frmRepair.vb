@@ -286,7 +286,7 @@ Public Class frmRepair
                 blnReturn = basDataAccess.ExecuteSQL(strSQL, 30)
 
                 'Deli ID holen
-                lngDeli_ID = basDataAccess.GetWert("SELECT IDENT_CURRENT('T_Deli')")
+                lngDeli_ID = basDataAccess.GetWert("SELECT @@IDENTITY")
 
                 'Insert Det Positions
                 For i As Integer = 0 To CType(grdListe.DataSource, DataSet).Tables(0).Rows.Count - 1
@@ -297,7 +297,7 @@ Public Class frmRepair
 
                         strSQL = "insert into T_Deli_Rep_Det (Deli_ID, Item_n, ItemDesc, SN, Bin, Qty, Price, Ref_n, Ref_Type, Activity, Problem, CustValue, ProdLine, Part_n, Netweight, CountryOrigin, Custtarif_n) "
                         ' Each line item is tied to its header through lngDeli_ID, which is read
-                        ' just before this loop as the current identity value of T_Deli.
+                        ' just before this loop as the identity of the T_Deli row just inserted.
                         strSQL = strSQL & "select " & lngDeli_ID & ", "
                         strSQL = strSQL & "T_Warehouse_Rep.Item_n, "
                         strSQL = strSQL & "T_Warehouse_Rep.ItemDesc, "
@@ -443,7 +443,7 @@ Public Class frmRepair
                 blnReturn = basDataAccess.ExecuteSQL(strSQL, 30)
 
                 'Deli ID holen
-                lngDeli_ID = basDataAccess.GetWert("SELECT IDENT_CURRENT('T_Deli')")
+                lngDeli_ID = basDataAccess.GetWert("SELECT @@IDENTITY")
 
                 'Insert Det Positions
                 For i As Integer = 0 To CType(grdListe.DataSource, DataSet).Tables(0).Rows.Count - 1

@@ -219,9 +219,9 @@ Public Class frmSO
                 SQL = SQL & BriteVan.basGlobaleFunktionen.TxtToDB(Me.txtReportRemark.Text) & ")"
 
                 SaveData = basDataAccess.ExecuteSQL(SQL, 30)
-                ' The new order's ID is taken from IDENT_CURRENT. From then on, component,
+                ' The new order's ID is taken from @@IDENTITY. From then on, component,
                 ' per-diem and loaner lines attach to this order.
-                If SaveData Then intID = basDataAccess.GetWert("SELECT IDENT_CURRENT('T_Order')")
+                If SaveData Then intID = basDataAccess.GetWert("SELECT @@IDENTITY")
             End If
 
         Else

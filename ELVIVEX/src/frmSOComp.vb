@@ -183,7 +183,7 @@ Public Class frmSOComp
             Erfolg = basDataAccess.ExecuteSQL(strSQL, 30)
             ' After an insert the new key is stored in intID, so later saves from this screen
             ' update this row instead of inserting another one.
-            If Erfolg = True Then intID = basDataAccess.GetWert("SELECT IDENT_CURRENT('T_Order_Det_work')")
+            If Erfolg = True Then intID = basDataAccess.GetWert("SELECT @@IDENTITY")
 
         End If
 

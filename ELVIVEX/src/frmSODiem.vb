@@ -35,7 +35,7 @@ Public Class frmSODiem
             SaveData = ExecuteSQL(strSQLString, 30)
             ' Keeping the new ID makes a second Save in this dialog update the row instead of
             ' inserting another.
-            If SaveData Then intID = CInt(GetWert("SELECT IDENT_CURRENT('T_Order_Det_W_Diem')"))
+            If SaveData Then intID = CInt(GetWert("SELECT @@IDENTITY"))
         End If
     End Function
 

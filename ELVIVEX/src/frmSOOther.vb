@@ -55,7 +55,7 @@ Public Class frmSOOther
             If SaveData Then
 				' Keeps the new row's identity in intID, so a second save from this open form
 				' updates that row instead of inserting another one.
-				Me.intID = GetWert("SELECT IDENT_CURRENT('T_Order_Det_W_Cost')")
+				Me.intID = GetWert("SELECT @@IDENTITY")
             End If
         End If
 

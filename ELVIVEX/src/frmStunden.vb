@@ -109,7 +109,7 @@ Public Class frmStunden
                     txt = txt & basGlobaleFunktionen.TxtToDB(txtBis.Text) & ", "
                     txt = txt & basGlobaleFunktionen.NumToDB(txtPause.Text) & ") "
                     blnResult = basDataAccess.ExecuteSQL(txt, 30)
-                    If blnResult Then intID = basDataAccess.GetWert("SELECT IDENT_CURRENT('T_TagesStunden')")
+                    If blnResult Then intID = basDataAccess.GetWert("SELECT @@IDENTITY")
                 End If
             End If
         End If

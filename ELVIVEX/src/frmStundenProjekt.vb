@@ -114,7 +114,7 @@ Public Class frmStundenProjekt
             cmdCommand.Parameters.Add("p12", OleDb.OleDbType.VarWChar).Value = If(txtAc, CObj(DBNull.Value))
         End If
         cmdCommand.ExecuteNonQuery()
-        If intID = 0 Then intID = CInt(GetWert("SELECT IDENT_CURRENT('T_ProjektStunden')"))
+        If intID = 0 Then intID = CInt(GetWert("SELECT @@IDENTITY"))
         Return True
     End Function
 

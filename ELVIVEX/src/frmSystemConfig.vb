@@ -38,7 +38,7 @@ Public Class frmSystemConfig
             If blnBack Then
                 ' Reads back the new ID so a second save updates this row instead of inserting
                 ' another.
-                intID = GetWert("SELECT IDENT_CURRENT('T_Machine_SystemConf')")
+                intID = GetWert("SELECT @@IDENTITY")
             End If
         End If
         Return blnBack

@@ -29,7 +29,7 @@ Public Class frmSystemPriceList
             If SaveData Then
                 ' Store the new key only after a successful insert, so a second save updates this
                 ' row instead of inserting it again.
-                intID = GetWert("SELECT IDENT_CURRENT('T_SystemPriceList')")
+                intID = GetWert("SELECT @@IDENTITY")
             End If
         End If
     End Function

@@ -41,7 +41,7 @@ Public Class frmVendor
             If ExecuteSQL(strSQL, 30) Then
                 ' Keeping the new identity in intID makes the next Save on this form update this
                 ' row instead of inserting another one.
-                intID = GetWert("SELECT IDENT_CURRENT('T_Vendor')")
+                intID = GetWert("SELECT @@IDENTITY")
                 Return True
             Else
                 Return False

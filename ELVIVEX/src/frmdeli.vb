@@ -92,7 +92,7 @@ Public Class frmDeli
             If SaveData Then
                 ' Reads back the identity of the new row so the print queries, which select by
                 ' intID, find it.
-                intID = basDataAccess.GetWert("SELECT IDENT_CURRENT('T_Deli')")
+                intID = basDataAccess.GetWert("SELECT @@IDENTITY")
             End If
 
         End If
