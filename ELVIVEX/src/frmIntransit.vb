@@ -163,8 +163,8 @@ Public Class frmIntransit
             strSQL &= TxtToDB(txtPrintRem.Text) & ") "
             blnReturn = basDataAccess.ExecuteSQL(strSQL, 30)
             If blnReturn Then
-                ' IDENT_CURRENT returns the last identity generated for T_Intra in any session.
-                intID = CInt(basDataAccess.GetWert("SELECT IDENT_CURRENT('T_Intra')"))
+                ' @@IDENTITY returns the ID of the T_Intra row just inserted.
+                intID = CInt(basDataAccess.GetWert("SELECT @@IDENTITY"))
             End If
         End If
         ' frmListe can be Nothing when this form was not opened from the part list. The refresh
@@ -202,7 +202,7 @@ Public Class frmIntransit
             strSQL &= "where T_Intra.ID = " & intID
             blnReturn = basDataAccess.ExecuteSQL(strSQL, 30)
 
-            lngDeliID = basDataAccess.GetWert("SELECT IDENT_CURRENT('T_Deli')")
+            lngDeliID = basDataAccess.GetWert("SELECT @@IDENTITY")
             For lngZ As Integer = 0 To CType(grdListe.DataSource, DataSet).Tables(0).Rows.Count - 1
                 ' Column 6 is QtyShip. Lines with nothing to ship are skipped.
                 If grdListe.Item(lngZ, 6) <> 0 Then
@@ -374,7 +374,7 @@ Public Class frmIntransit
             strInsert &= "where T_Intra.ID = " & intID
             blnReturn = basDataAccess.ExecuteSQL(strInsert, 30)
 
-            lngPurch_ID = basDataAccess.GetWert("SELECT IDENT_CURRENT('T_Purch')")
+            lngPurch_ID = basDataAccess.GetWert("SELECT @@IDENTITY")
 
             strInsert = "insert into T_Purch_Det (Purch_ID,Wrhs_ID,Qty,Item_n,ItemDesc,Order_n,Order_type,Qty_Rec,Qty_Rec_Tot,Cost,Cost_Purch,Pos,Sales_Memo,Rec_Rem,Discount,Machine_n)"
             ' Every line gets Pos 1 and CostFC as both cost values. The discount comes from the
@@ -388,14 +388,14 @@ Public Class frmIntransit
             blnReturn = blnReturn And basDataAccess.ExecuteSQL(strInsert, 30)
             If blnReturn Then
                 basDataAccess.CommitTransaction()
+                Dim objForm As New frmPurchase
+                objForm.MdiParent = Me.MdiParent
+                objForm.intID = lngPurch_ID
+                objForm.strType = "PCU"
+                objForm.Show()
             Else
                 basDataAccess.RollbackTransaction()
             End If
-            Dim objForm As New frmPurchase
-            objForm.MdiParent = Me.MdiParent
-            objForm.intID = lngPurch_ID
-            objForm.strType = "PCU"
-            objForm.Show()
         ElseIf var_Answer = MsgBoxResult.No Then
             basDataAccess.BeginTransaction()
             strSQL = "insert into T_PurchCustOrd (Vend_ID, Part_ID, Wrhs_ID, Qty, Ref_n, Ref_type,Machine_n) "

@@ -462,7 +462,7 @@ Partial Public Class frmOrder
         strSQL &= "where T_Order.ID = " & intID
         blnOK = ExecuteSQL(strSQL, 30)
 
-        intInvoiceID = CInt(GetWert("SELECT IDENT_CURRENT('T_Invoice')"))
+        intInvoiceID = CInt(GetWert("SELECT @@IDENTITY"))
 
         '*** Invoice Detail ***
         strSQL = "insert into T_Invoice_Det (Invo_ID, ODet_ID, Activity, Qty, Item_n, ItemDesc, Price, Pos, Customtarifnr) "
@@ -497,13 +497,12 @@ Partial Public Class frmOrder
 
         If blnOK Then
             CommitTransaction()
+            frmBuffer.MdiParent = Me.MdiParent
+            frmBuffer.intID = intInvoiceID
+            frmBuffer.Show()
         Else
             RollbackTransaction()
         End If
-
-        frmBuffer.MdiParent = Me.MdiParent
-        frmBuffer.intID = intInvoiceID
-        frmBuffer.Show()
 
     End Sub
 

@@ -58,7 +58,7 @@ Partial Public Class frmOrder
 
         ' The detail rows below use this value as Cred_ID, so it has to be read after the header
         ' insert.
-        newID = basDataAccess.GetWert("SELECT IDENT_CURRENT('T_Credit')")
+        newID = basDataAccess.GetWert("SELECT @@IDENTITY")
 
         tmpSQL = "insert into T_Credit_Det (Cred_ID, ODet_ID, Activity, Qty, Item_n, ItemDesc, Price, Pos, Customtarifnr) "
         tmpSQL = tmpSQL & "select " & newID & ", "
@@ -87,14 +87,13 @@ Partial Public Class frmOrder
 
         If bln Then
             basDataAccess.CommitTransaction()
+            frmCreditNote = New frmCredit
+            frmCreditNote.MdiParent = Me.MdiParent
+            frmCreditNote.intID = newID
+            frmCreditNote.Show()
         Else
             basDataAccess.RollbackTransaction()
         End If
-
-        frmCreditNote = New frmCredit
-        frmCreditNote.MdiParent = Me.MdiParent
-        frmCreditNote.intID = newID
-        frmCreditNote.Show()
 
     End Sub
 
@@ -121,7 +120,7 @@ Partial Public Class frmOrder
         bln = basDataAccess.ExecuteSQL(tmpSQL)
 
         ' newID becomes Orde_ID for all three detail copies below.
-        newID = basDataAccess.GetWert("SELECT IDENT_CURRENT('T_Order')")
+        newID = basDataAccess.GetWert("SELECT @@IDENTITY")
 
         tmpSQL = "insert into T_Order_Det (Orde_ID, Work_ID, Part_ID, Wrhs_ID, ItemDesc, Price_Type, Price, sales_memo, Pos, QtyOrder, QtyShiped, QtyBackOrd, QtyShipTot, NextPurch, ESt_Ship_d, Ship_d, Order_d, Comment, Activity, Return_d, Purch_d,Book, Invoice, Cost, QtyInvoiceTot, QtyPurchased, QtyCreditTot, BereitsBerechnet) "
         ' Invoiced, credited, shipped and purchased totals are copied unchanged, so the duplicate
@@ -277,7 +276,7 @@ Partial Public Class frmOrder
                         ' being inserted twice.
                         updateSQL = updateSQL & "where T_Order_Det_Other.CopiedToOrder = 0 And ID = " & CInt(Me.grdDiem.Item(i, 0))
                         bln = ExecuteSQL(updateSQL)
-                        lngOPDet = GetWert("SELECT IDENT_CURRENT('T_Order_Det')")
+                        lngOPDet = GetWert("SELECT @@IDENTITY")
                     Else
                         updateSQL = "update T_Order_Det set QtyOrder = QtyOrder + " & NumToDB(Me.grdDiem.Item(i, 5)) & " where ID = " & lngOPDet
                         bln = ExecuteSQL(updateSQL)
@@ -289,7 +288,7 @@ Partial Public Class frmOrder
                     updateSQL = updateSQL & "from T_Order_Det_Other "
                     updateSQL = updateSQL & "where T_Order_Det_Other.CopiedToOrder = 0 And ID = " & CInt(Me.grdDiem.Item(i, 0))
                     bln = ExecuteSQL(updateSQL)
-                    newDetID = GetWert("SELECT IDENT_CURRENT('T_Order_Det')")
+                    newDetID = GetWert("SELECT @@IDENTITY")
                 End If
                 ' bln carries over between rows, so it is reset to False after use. Otherwise a
                 ' later row that matched neither branch would be renumbered and flagged.
@@ -375,7 +374,7 @@ Partial Public Class frmOrder
             tmpSQL = tmpSQL & " and  T_Vendor.ID = " & VendorID
             tmpSQL = tmpSQL & " and  T_Vendor.Currency = T_Currency.Currency "
             bn = basDataAccess.ExecuteSQL(tmpSQL)
-            PurchID = basDataAccess.GetWert("SELECT IDENT_CURRENT('T_Purch')")
+            PurchID = basDataAccess.GetWert("SELECT @@IDENTITY")
 
             tmpSQL = "insert into T_Purch_Det (Purch_ID,Wrhs_ID,Qty,Item_n,ItemDesc,Order_n,Order_type,Qty_Rec,Qty_Rec_Tot,Cost,Cost_Purch,Pos,Sales_Memo,Rec_Rem,Discount,Machine_n)"
             ' Cost and Cost_Purch both start at CostFC. Discount comes from each part's own
@@ -404,13 +403,17 @@ Partial Public Class frmOrder
             tmpSQL = tmpSQL & "where ID in " & "(" & grdListe.strGetSelID(0) & ")"
             bn = bn And basDataAccess.ExecuteSQL(tmpSQL)
 
-            If bn Then basDataAccess.CommitTransaction() Else basDataAccess.RollbackTransaction()
-            'Frmauftrag aufrufen   
-            frmPurch = New frmPurchase
-            frmPurch.MdiParent = Me.MdiParent
-            frmPurch.intID = PurchID
-            frmPurch.strType = "PCU"
-            frmPurch.Show()
+            If bn Then
+                basDataAccess.CommitTransaction()
+                'Frmauftrag aufrufen   
+                frmPurch = New frmPurchase
+                frmPurch.MdiParent = Me.MdiParent
+                frmPurch.intID = PurchID
+                frmPurch.strType = "PCU"
+                frmPurch.Show()
+            Else
+                basDataAccess.RollbackTransaction()
+            End If
         ElseIf msgRes = MsgBoxResult.No Then
             basDataAccess.BeginTransaction()
             tmpSQL = "insert into T_PurchCustOrd (Vend_ID, Part_ID, Wrhs_ID, Qty, Ref_n, Ref_type,Machine_n) "

@@ -119,9 +119,9 @@ Partial Public Class frmOrder
         strInsert = strInsert & "from T_Order "
         strInsert = strInsert & "where T_Order.ID = " & Me.intID
         blnAdded = ExecuteSQL(strInsert)
-        ' IDENT_CURRENT returns the last identity value generated for T_Purch; it becomes the
+        ' @@IDENTITY returns the ID of the T_Purch row just inserted; it becomes the
         ' Purch_ID of the detail row and the ID the purchase form opens.
-        intID = GetWert("SELECT IDENT_CURRENT('T_Purch')")
+        intID = GetWert("SELECT @@IDENTITY")
 
         'Insert all Loaner
         strInsert = "insert into T_Purch_Det_XL (Purch_ID,Order_n,Pos,Loan_n,Part_n,ItemDesc,ProdLine,SN,Bin,Sales_Memo,Rec_Rem,Booked,Rec) "
@@ -138,14 +138,14 @@ Partial Public Class frmOrder
 
         If blnAdded Then
             CommitTransaction()
+            frmPurch = New frmPurchase
+            frmPurch.MdiParent = Me.MdiParent
+            frmPurch.intID = intID
+            frmPurch.strType = "PXL"
+            frmPurch.Show()
         Else
             RollbackTransaction()
         End If
-        frmPurch = New frmPurchase
-        frmPurch.MdiParent = Me.MdiParent
-        frmPurch.intID = intID
-        frmPurch.strType = "PXL"
-        frmPurch.Show()
     End Sub
 
     Private Sub btnChangeAllQuantity_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnChangeAllQuantity.Click

@@ -122,7 +122,7 @@ Public Class frmOrderDetWork
             strSQL = strSQL & TxtToDB(txtPORef.Text) & ") "
             SaveData = ExecuteSQL(strSQL, 30)
             If SaveData Then
-                intID = GetWert("SELECT IDENT_CURRENT('T_Order_Det_Work')")
+                intID = GetWert("SELECT @@IDENTITY")
             End If
         End If
         strwert = GetWert("Select max(Priority_WD) from T_Order_Det_work where Orde_ID=" & intOrderID)
@@ -518,7 +518,7 @@ Public Class frmOrderDetWork
         strSQL = strSQL & "INNER JOIN T_Machine ON (T_Machine.ID = T_Order.Mach_ID) "
         strSQL = strSQL & "where Ref_n = '" & Replace(strOrdn, "'", "''") & "' and Item_n = '" & Replace(txtPart_n.Text, "'", "''") & "'"
         fg = ExecuteSQL(strSQL, 30)
-        lngID = GetWert("SELECT IDENT_CURRENT('T_DELI')")
+        lngID = GetWert("SELECT @@IDENTITY")
 
         strSQL = "insert into T_DELI_ToCust_Det ( Deli_ID,Pos,Item_n,ItemDesc,SN,Bin,Qty,Price,Netweight,CountryOrigin,Custtarif_n) Select "
         strSQL = strSQL & NumToDB(lngID) & ", "
@@ -667,6 +667,10 @@ Public Class frmOrderDetWork
     End Sub
 
     Private Sub btnTimeLoeschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTimeLoeschen.Click
+        If grdTime.CurrentRowIndex < 0 Then
+            Beep()
+            Exit Sub
+        End If
         If MsgBox("Do you really want to delete this line?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
         ExecuteSQL("Delete from T_ProjektStunden where ID = " & grdTime.Item(grdTime.CurrentRowIndex, 0), 30)
         FillTime()
