@@ -242,6 +242,7 @@ Module basDataAccess
 
             MessageBox.Show(myException.Message & "   SQL: " & strSQLDetail)
             frmMainForm.Close()
+            Return dasGrid
         End Try
 
         'den Relationscode definieren -  die Tabellen verknüpfen
@@ -268,6 +269,7 @@ Module basDataAccess
 
             MessageBox.Show(myException.Message & "   SQL: " & strSQLMaster)
             frmMainForm.Close()
+            Return dasGrid
         End Try
 
         'das Detaila einlesen 
@@ -279,6 +281,7 @@ Module basDataAccess
 
             MessageBox.Show(myException.Message & "   SQL: " & strSQLDetail1)
             frmMainForm.Close()
+            Return dasGrid
         End Try
         'den Relationscode definieren -  die Tabellen verknüpfen
         colMaster = dasGrid.Tables("Master").Columns(strMasterCol1)
@@ -296,6 +299,7 @@ Module basDataAccess
 
             MessageBox.Show(myException.Message & "   SQL: " & strSQLDetail2)
             frmMainForm.Close()
+            Return dasGrid
         End Try
         'den Relationscode definieren -  die Tabellen verknüpfen
         colMaster = dasGrid.Tables("Master").Columns(strMasterCol2)
@@ -313,6 +317,7 @@ Module basDataAccess
 
             MessageBox.Show(myException.Message & "   SQL: " & strSQLDetail3)
             frmMainForm.Close()
+            Return dasGrid
         End Try
         'den Relationscode definieren -  die Tabellen verknüpfen
         colMaster = dasGrid.Tables("Master").Columns(strMasterCol3)
@@ -596,11 +601,11 @@ Module basDataAccess
         dtrAnrede = dtaAnrede.Tables(0).Rows(0)
 
         If blnShort Then
-            strZusatz = Replace(dtrAnrede.Item("Zusatz"), "<Titel>", "")
+            strZusatz = Replace(mvs(dtrAnrede.Item("Zusatz")), "<Titel>", "")
         Else
-            strZusatz = Replace(dtrAnrede.Item("Zusatz"), "<Titel>", mvs(dtrAnrede.Item("Titel")))
+            strZusatz = Replace(mvs(dtrAnrede.Item("Zusatz")), "<Titel>", mvs(dtrAnrede.Item("Titel")))
         End If
-        strZusatz = Replace(strZusatz, "<Name>", dtrAnrede.Item("Name"))
+        strZusatz = Replace(strZusatz, "<Name>", mvs(dtrAnrede.Item("Name")))
         strZusatz = Replace(strZusatz, "<Vorname>", mvs(dtrAnrede.Item("Vorname")))
         Return strZusatz
     End Function

@@ -59,9 +59,9 @@ Public Class frmCountList
         'Add where expressions 
         Dim strWhere As String = "where  1=1 AND T_Warehouse_Part.Qty > 0 "
 
-        ' Tests Text, not SelectedValue, so a combo cleared to index -1 drops the warehouse
-        ' filter.
-        If cboWarehouse.Text <> "" Then
+        ' Tests the selected item, so a combo cleared to index -1, or holding typed text that
+        ' matches no warehouse, drops the warehouse filter.
+        If cboWarehouse.SelectedIndex >= 0 Then
             strWhere = strWhere & "and T_Warehouse_Part.Wrhs_ID =" & cboWarehouse.SelectedValue & " "
         End If
         If txtPart_n.Text <> "" Then

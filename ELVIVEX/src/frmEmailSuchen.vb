@@ -50,9 +50,10 @@ Public Class frmEmailSuchen
     End Sub
 
     Private Sub grdKunde_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdKunde.DoubleClick
-        ' Unlike Use, this returns OK without checking that the grid holds rows.
-        Me.DialogResult = DialogResult.OK
-        Me.Close()
+        If grdKunde.VisibleRowCount > 0 Then
+            Me.DialogResult = DialogResult.OK
+            Me.Close()
+        End If
     End Sub
 
     Private Sub grdKunde_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles grdKunde.Paint

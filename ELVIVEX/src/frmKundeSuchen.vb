@@ -167,7 +167,9 @@ Public Class frmKundeSuchen
         If Me.Cursor Is Cursors.Hand Then
             Exit Sub
         End If
-        KundeBearbeiten()
+        If btnBearbeiten.Enabled Then
+            KundeBearbeiten()
+        End If
     End Sub
 
     Private Sub grdKunde_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles grdKunde.Paint

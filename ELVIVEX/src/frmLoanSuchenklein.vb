@@ -63,13 +63,17 @@ Public Class frmLoanSuchenklein
     End Sub
 
     Private Sub btnSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelect.Click
-        Me.DialogResult = DialogResult.OK
-        Me.Close()
+        If Me.grdListe.VisibleRowCount > 0 Then
+            Me.DialogResult = DialogResult.OK
+            Me.Close()
+        End If
     End Sub
 
     Private Sub grdListe_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdListe.DoubleClick
-        Me.DialogResult = DialogResult.OK
-        Me.Close()
+        If Me.grdListe.VisibleRowCount > 0 Then
+            Me.DialogResult = DialogResult.OK
+            Me.Close()
+        End If
     End Sub
 
     Private Sub grdListe_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles grdListe.Paint

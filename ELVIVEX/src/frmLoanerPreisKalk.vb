@@ -363,6 +363,7 @@ Public Class frmLoanerPreisKalk
         Dim txtSql As String
         Dim i As Integer
 
+        blnSql = False
         If (grdListe.CurrentRowIndex >= 0) Then
             If (MsgBox("Do you really want to set the Recalc-Funktion for all selected parts", MsgBoxStyle.Question Or MsgBoxStyle.YesNo, "Selected Recalc") = MsgBoxResult.No) Then
                 Exit Sub
@@ -400,6 +401,7 @@ Public Class frmLoanerPreisKalk
         Dim txtSql As String
         Dim i As Integer
 
+        blnSql = False
         If (grdListe.CurrentRowIndex >= 0) Then
             If (MsgBox("Do you really want to deselect the Recalc-Funktion for all selected parts", MsgBoxStyle.Question Or MsgBoxStyle.YesNo, "Deselect Recalc") = MsgBoxResult.No) Then
                 Exit Sub
@@ -554,6 +556,7 @@ Public Class frmLoanerPreisKalk
         Dim txtSql As String
         Dim i As Integer
 
+        blnSql = False
         If (grdListe.CurrentRowIndex >= 0) Then
             If (MsgBox("Do you really want to set the Calculation-Factor for all selected parts", MsgBoxStyle.Question Or MsgBoxStyle.YesNo, "Set Calculation Factor") = MsgBoxResult.No) Then
                 Exit Sub

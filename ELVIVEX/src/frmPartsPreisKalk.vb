@@ -34,6 +34,7 @@ Public Class frmPartsPreisKalk
         Dim intNum As Integer
         Dim txtSql As String
         intNum = grdListe.CurrentRowIndex
+        If intNum < 0 Then Exit Sub
         ' The grid is read-only, so toggling the Selected flag is done in code. The flag changes
         ' in both the grid and T_PART.ListP_c.
         If grdListe.Item(intNum, 3) = False Then
@@ -253,6 +254,7 @@ Public Class frmPartsPreisKalk
 
     Private Sub btnSetRecalc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSetRecalc.Click
         Me.Cursor = Cursors.WaitCursor
+        blnSql = False
         If grdListe.CurrentRowIndex >= 0 Then
             If MsgBox("Do you really want to set the Recalc-Funktion for all parts", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Selected Recalc") = MsgBoxResult.No Then Me.Cursor = Cursors.Default : Exit Sub
             Dim txtSql As String
@@ -276,6 +278,7 @@ Public Class frmPartsPreisKalk
 
     Private Sub btnDeselectRec_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDeselectRec.Click
         Me.Cursor = Cursors.WaitCursor
+        blnSql = False
         If grdListe.CurrentRowIndex >= 0 Then
             If MsgBox("Do you really want to deselect the Recalc-Funktion for all parts", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Deselect Recalc") = MsgBoxResult.No Then Me.Cursor = Cursors.Default : Exit Sub
             Dim txtSql As String
@@ -299,6 +302,7 @@ Public Class frmPartsPreisKalk
 
     Private Sub btnSetFaktor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSetFaktor.Click
         Me.Cursor = Cursors.WaitCursor
+        blnSql = False
         If grdListe.CurrentRowIndex >= 0 Then
             If MsgBox("Do you really want to set the Calculation-Factor for all selected parts", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Set Calculation Factor") = MsgBoxResult.No Then Me.Cursor = Cursors.Default : Exit Sub
             Dim txtSql As String

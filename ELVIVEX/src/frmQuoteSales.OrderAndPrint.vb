@@ -114,8 +114,8 @@ Partial Public Class frmQuoteSales
         strquote = strGetNewNum()
         BeginTransaction()
         '---------------------------------------------
-        strSQL = "insert into T_Quote ( QUOTE_n,Adre_ID,Machine_n,Activity,Order_type,Contact,PO,Problem,Termin_d,Datein_d,PRIORITY,Currency,ExRate,DeliTime,Shipping,Prices,Payment,Validity,others,Discount,VAT_Num,Tax,Status,Quote_ad,ContrType,ContStart_d,ContEnd_d,Print_Rem,SalesDok,SYSTEM) "
-        strSQL = strSQL & "SELECT " & "'" & Replace(strquote, "'", "''") & "',Adre_ID,Machine_n,Activity,Order_type,Contact,PO,Problem,Termin_d,GETDATE(),PRIORITY,Currency,ExRate,DeliTime,Shipping,Prices,Payment,Validity,others,Discount,VAT_Num,Tax,Status,Quote_ad,ContrType,ContStart_d,ContEnd_d,Print_Rem,SalesDok,SYSTEM "
+        strSQL = "insert into T_Quote ( QUOTE_n,Adre_ID,Machine_n,Activity,Order_type,Contact,PO,Problem,Termin_d,Datein_d,PRIORITY,Currency,ExRate,DeliTime,Shipping,Prices,Payment,Warranty,Validity,others,Discount,VAT_Num,Tax,Status,Quote_ad,ContrType,ContStart_d,ContEnd_d,Print_Rem,SalesDok,SYSTEM) "
+        strSQL = strSQL & "SELECT " & "'" & Replace(strquote, "'", "''") & "',Adre_ID,Machine_n,Activity,Order_type,Contact,PO,Problem,Termin_d,GETDATE(),PRIORITY,Currency,ExRate,DeliTime,Shipping,Prices,Payment,Warranty,Validity,others,Discount,VAT_Num,Tax,Status,Quote_ad,ContrType,ContStart_d,ContEnd_d,Print_Rem,SalesDok,SYSTEM "
         strSQL = strSQL & "FROM T_Quote "
         ' intID here is the form field, the quote currently open, not a new ID.
         strSQL = strSQL & "WHERE T_Quote.ID = " & intID

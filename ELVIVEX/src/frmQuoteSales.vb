@@ -129,6 +129,10 @@ Partial Public Class frmQuoteSales
             btnQuoNeu.Enabled = False
             btnQuoBearbeiten.Enabled = False
             btnQuoDetLoeschen.Enabled = False
+            btnPrintQuoteLogo.Enabled = False
+            btnPrintSCQLogo.Enabled = False
+            btnPrintSalesQuote.Enabled = False
+            btnPrintSalesQuoteLogo.Enabled = False
         End If
     End Sub
 

@@ -49,6 +49,7 @@ Public Class frmStammdatenSelect
     Private Sub btnLoeschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLoeschen.Click
         Dim strSQL As String
         If MsgBox("Do you really want to delete this line?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
+        If grdStamm.CurrentRowIndex < 0 Then Exit Sub
         ' The row is chosen by the hidden ID in column 0 of the current row, not by the visible
         ' values.
         strSQL = "Delete from T_MasterData where ID = " & CInt(grdStamm.Item(grdStamm.CurrentRowIndex, 0))

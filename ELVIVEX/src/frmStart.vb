@@ -163,8 +163,6 @@ Public Class frmStart
     ' Only OK switches the database. On Cancel the children are already closed and OpenDB is not
     ' called.
     If frmDB.ShowDialog() = Windows.Forms.DialogResult.OK Then
-      ' SelectedItem is Nothing when no entry is selected, and that Nothing is passed to OpenDB
-      ' unchanged.
       OpenDB(frmA, CType(frmDB.lstDB.SelectedItem, String))
       ' Rights are read again for the newly opened client, on the main form rather than on this
       ' page.

@@ -39,13 +39,17 @@ Public Class frmSystemConfigSuchenKlein
     End Sub
 
     Private Sub btnSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelect.Click
-        Me.DialogResult = DialogResult.OK
-        Me.Close()
+        If grdListe.VisibleRowCount > 0 Then
+            Me.DialogResult = DialogResult.OK
+            Me.Close()
+        End If
     End Sub
 
     Private Sub grdListe_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdListe.DoubleClick
-        Me.DialogResult = DialogResult.OK
-        Me.Close()
+        If grdListe.VisibleRowCount > 0 Then
+            Me.DialogResult = DialogResult.OK
+            Me.Close()
+        End If
     End Sub
 
     Private Sub grdListe_Paint(sender As Object, e As PaintEventArgs) Handles grdListe.Paint

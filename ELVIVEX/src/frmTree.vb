@@ -85,6 +85,7 @@ Public Class frmTree
 
         AdreNode = CType(trvBaum.GetNodeAt(trvBaum.PointToClient(MousePosition)), AdressNode)
         If AdreNode Is Nothing Then Exit Sub
+        If Not Me.btnBearbeiten.Enabled Then Exit Sub
 
         frmKunde = New frmKunde
         frmKunde.MdiParent = Me.MdiParent
