@@ -108,6 +108,20 @@ Public Class JobsAdminTests
     End Sub
 
     <Fact>
+    Public Sub Duplikate_SearchedByFormOfAddressOnly()
+        Dim intFirma As Integer = CInt(basDataAccess.GetWert("select ID from T_MasterData where GLong = 'Firma'"))
+        Dim strName As String = "Dup " & Guid.NewGuid.ToString("N").Substring(0, 8)
+        Dim intA As Integer = intEinfuegen("T_Adresse", "Name,Anre_ID,Inaktiv", strName & " A", intFirma, 0)
+        Dim intB As Integer = intEinfuegen("T_Adresse", "Name,Anre_ID,Inaktiv", strName & " B", intFirma, 0)
+        Dim frm As New frmDuplikateSuchen With {.MdiParent = frmParent}
+        frm.Show()
+        frm.chkName.Checked = False                  ' ticked when the form opens
+        frm.chkAnrede.Checked = True
+        Assert.Equal("", strMeldungen(Sub() frm.btnSuchen.PerformClick()))
+        Assert.Equal({intA, intB}, Zeilen(frm.grdKunde).Where(Function(r) r("Name").ToString().StartsWith(strName)).Select(Function(r) CInt(r("ID"))).OrderBy(Function(i) i))
+    End Sub
+
+    <Fact>
     Public Sub Dokument_NewOnAnAddressIsFoundBySearch()
         Dim strText As String = "Offer " & Guid.NewGuid.ToString("N").Substring(0, 8)
         Dim intAdre As Integer = intEinfuegen("T_Adresse", "Name,Inaktiv", "Doc Ltd", 0)

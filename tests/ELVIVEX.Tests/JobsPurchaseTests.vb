@@ -91,6 +91,8 @@ Public Class JobsPurchaseTests
         intEinfuegen("T_Deli_Det", "Deli_ID, Pos, Item_n, QtyShiped, Price, ISInaktiv", intDeli, 1, "IS-1", 2, 150, 0)
         intEinfuegen("T_Part", "Part_n, ItemDesc, Custtarif_n, Netweight, CustValDesc", "IS-2", "Ventil", "84818000", 1.2, "Ventile")
         intEinfuegen("T_Deli_Det", "Deli_ID, Pos, Item_n, QtyShiped, Price, ISInaktiv", intDeli, 2, "IS-2", 1, 40, 0)
+        intEinfuegen("T_Part", "Part_n, ItemDesc, Netweight, CustValDesc", "IS-3", "Dichtung", 2, "Dichtungen")     ' no tariff number yet
+        intEinfuegen("T_Deli_Det", "Deli_ID, Pos, Item_n, QtyShiped, Price, ISInaktiv", intDeli, 3, "IS-3", 4, 12, 0)
         Dim frm As New frmIntrastat With {.MdiParent = frmParent}
         frm.Show()
         frm.btnSuchen.PerformClick()
@@ -106,6 +108,7 @@ Public Class JobsPurchaseTests
         Dim strZeilen() As String = IO.File.ReadAllLines(strCsv).Where(Function(z) z <> "").ToArray()
         Assert.Equal(Enumerable.Range(1, strZeilen.Length).Select(Function(i) i & ";"), strZeilen.Select(Function(z) z.Substring(0, z.IndexOf(";") + 1)))
         Assert.Contains(strZeilen, Function(z) z.Contains(";FR;11;84818000;Ventile;1;1;40;0;"))
+        Assert.Contains(strZeilen, Function(z) z.Contains(";FR;11;;Dichtungen;2;4;12;0;"))
         frm.btnCheck.PerformClick()
         Assert.Empty(CType(frm.grdListe.DataSource, DataSet).Tables(0).Select("Item_n='IS-1'"))
     End Sub

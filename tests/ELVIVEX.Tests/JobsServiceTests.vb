@@ -84,6 +84,8 @@ Public Class JobsServiceTests
         intEinfuegen("T_Warehouse_Part", "Part_ID, Wrhs_ID, Qty", intPart, 1, 4)
         intEinfuegen("T_Warehouse_Part", "Part_ID, Wrhs_ID, Qty", intPart, 1, 3)
         intEinfuegen("T_Part", "Part_n, ItemDesc, Vend_ID", "PT-21-OHNE", "ohne Bestand", 1)
+        Dim intRec As Integer = intEinfuegen("T_Rec", "Rec_d, ExRate", Today, 1)
+        intEinfuegen("T_Rec_Det", "Rec_ID, Part_n, Qty, Cost", intRec, "PT-21", 3, 100)     ' 3 of the 7 on stock received
         Dim frmS As New frmPartSuchen With {.MdiParent = frmParent}
         frmS.Show()
         frmS.txtPart_n.Text = "PT-21"
@@ -91,6 +93,9 @@ Public Class JobsServiceTests
         Assert.Equal({"7", "0"}, Zeilen(frmS.grdListe).Select(Function(r) CStr(r("OnStock"))))
         frmS.btnBearbeiten.PerformClick()
         Dim frm As frmPart = Child(Of frmPart)(frmParent)
+        Zeige(frm.btnRecalcAve)
+        frm.btnRecalcAve.PerformClick()
+        Assert.Equal(100.0, CDbl(frm.txtAveCost.Text))          ' the average over the received pieces only
         frm.txtItemDesc.Text = "Pumpe neu"
         Zeige(frm.btnSpeichern)
         Assert.Equal("", strMeldungen(Sub() frm.btnSpeichern.PerformClick()))
@@ -159,6 +164,14 @@ Public Class JobsServiceTests
         Assert.Equal("Main", frmP.cboWarehouse.Text)
         frmP.btnSpeichern.PerformClick()
         Assert.Equal("1", basDataAccess.GetWert("select Wrhs_ID from T_Warehouse_Part where ID=" & intWP))
+    End Sub
+
+    <Fact>
+    Public Sub Zaehlliste_NachLeerenOhneLagerGedruckt()
+        Dim frm As New frmCountList With {.MdiParent = frmParent}
+        frm.Show()
+        frm.btnClear.PerformClick()
+        Assert.Equal("Keine Suchergebnisse!", strMeldungen(Sub() frm.btnPrint.PerformClick()))
     End Sub
 
     <Fact>

@@ -69,6 +69,16 @@ Public Class MailTests
     End Sub
 
     <Fact>
+    Public Sub SendMailSMTP_CcOfOneMailDoesNotGoWithTheNextMail()
+        Assert.True(basGlobaleFunktionen.SendMailSMTP(lstLog, "vertrieb@firma.test", "Vertrieb", "kunde@kunde.test", "Ihr Angebot", "Angebot", "", "chef@firma.test"))
+        Assert.True(basGlobaleFunktionen.SendMailSMTP(lstLog, "vertrieb@firma.test", "Vertrieb", "kunde2@kunde.test", "Ihre Rechnung", "Rechnung"))
+
+        Dim strMail As String = Mails().Single(Function(strM) strM.Contains("Subject: Ihre Rechnung"))
+        Assert.Contains("X-RcptTo: kunde2@kunde.test" & vbLf, strMail)
+        Assert.DoesNotContain("chef@firma.test", strMail)
+    End Sub
+
+    <Fact>
     Public Sub Mailing_EachAddressGetsItsMailWithBothAttachments()
         Dim objMailing As New clsMail
         objMailing.Connect(lstLog)
