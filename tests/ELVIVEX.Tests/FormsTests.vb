@@ -80,6 +80,27 @@ Public Class FormsTests
     End Sub
 
     <Fact>
+    Public Sub ReminderExportedToOutlook_FallsOnItsFollowUpDate()
+        OpenDB()
+        Dim strNotiz As String = "follow up " & Guid.NewGuid.ToString("N").Substring(0, 8)
+        Dim datWiedervorlage As Date = Today.AddDays(-1)
+        Dim intAdre As Integer = NewID("insert into T_Adresse (Name) values ('Reminder Export Ltd')", "T_Adresse")
+        basDataAccess.ExecuteSQL("update T_Notiz set Erledigt=1")
+        basDataAccess.ExecuteSQL("insert into T_Notiz (User_ID,UVon_ID,Datum_d,Wiedervorlage_d,Notiz,Adre_ID,Erledigt) values (" & basGlobaleFunktionen.intGetUserID() & "," & basGlobaleFunktionen.intGetUserID() & "," & basGlobaleFunktionen.TxtToDB(Today.AddDays(-10)) & "," & basGlobaleFunktionen.TxtToDB(datWiedervorlage) & ",'" & strNotiz & "'," & intAdre & ",0)")
+        ' Export to Outlook is offered to a user who sends single mails via MAPI.
+        basDataAccess.ExecuteSQL("update T_User set MEinzel='MAPI' where ID=" & basGlobaleFunktionen.intGetUserID())
+        Try
+            Dim frm As New frmWiedervorlage With {.MdiParent = frmParent}
+            frm.Show()
+            frm.btnExportOutlook.PerformClick()
+        Finally
+            basDataAccess.ExecuteSQL("update T_User set MEinzel=NULL where ID=" & basGlobaleFunktionen.intGetUserID())   ' as seeded
+        End Try
+        Dim strZeile As String = IO.File.ReadAllLines(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Outlook.log")).Last(Function(z) z.EndsWith(": " & strNotiz))
+        Assert.Contains("Display appointment " & CStr(datWiedervorlage) & " - " & CStr(datWiedervorlage) & " all day", strZeile)
+    End Sub
+
+    <Fact>
     Public Sub ListPrice_ChangesThroughChangeDialog()
         OpenDB()
         Dim intPart As Integer = NewID("insert into T_Part (Part_n,ItemDesc,CostFC,Factor,Listprice,ListP_c) values ('LP-1','List price part',100,1.5,10,0)", "T_Part")

@@ -171,6 +171,20 @@ Public Class JobsAdminTests
     End Sub
 
     <Fact>
+    Public Sub Stammdaten_MasterTypeEditedKeepsSortAndZusatz()
+        Dim strTyp As String = "MT " & Guid.NewGuid.ToString("N").Substring(0, 8)
+        Dim intTyp As Integer = intEinfuegen("T_MasterType", "PrgType, GType, Sort, Zusatz", "MT4", strTyp, "9", "Z9")
+        frmParent.mnuStammMaTy.PerformClick()
+        Dim frm As frmStammdaten = Child(Of frmStammdaten)(frmParent)
+        frm.grdStamm.CurrentRowIndex = Zeilen(frm.grdStamm).ToList().FindIndex(Function(r) r("Type") = strTyp)
+        frm.btnBearbeiten.PerformClick()
+        Dim frmE As frmStammEingabe = Child(Of frmStammEingabe)(frmParent)
+        frmE.txtEingabe.Text = strTyp & " neu"
+        Assert.Equal("", strMeldungen(Sub() frmE.btnSpeichern.PerformClick()))
+        Assert.Equal(strTyp & " neu|9|Z9", GetWert("select GType || '|' || Sort || '|' || Zusatz from T_MasterType where ID=" & intTyp))
+    End Sub
+
+    <Fact>
     Public Sub UserGruppe_GrantedRightAndItsNewUserAreSaved()
         Dim strGruppe As String = "Group " & Guid.NewGuid.ToString("N").Substring(0, 8)
         frmParent.mnuStammUsGr.PerformClick()
@@ -190,6 +204,10 @@ Public Class JobsAdminTests
         frmU.cboUsGr.SelectedValue = frmG.intID
         frmU.btnSpeichern.PerformClick()
         Assert.Equal(CStr(frmG.intID), GetWert("select UsGr_ID from T_User where SysName='" & frmU.txtSysname.Text & "'"))
+        ' A second Save of the still open form updates the new user instead of adding another.
+        frmU.txtUserLong.Text = "Zweimal Gespeichert"
+        frmU.btnSpeichern.PerformClick()
+        Assert.Equal("1|Zweimal Gespeichert", GetWert("select count(*) || '|' || max(UserLong) from T_User where SysName='" & frmU.txtSysname.Text & "'"))
     End Sub
 
     <Fact>

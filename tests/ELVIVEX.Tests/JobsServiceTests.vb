@@ -159,6 +159,11 @@ Public Class JobsServiceTests
         frm.btnSpeichern.PerformClick()
         Assert.Equal(7, CInt(Zeilen(frmS.grdDokument).Single()("Qty")))
         Assert.Equal("3 A-1 Main", basDataAccess.GetWert("select Qty || ' ' || Bin || ' ' || Warehs from T_Warehouse_Scrap where Part_n='WH-24'"))
+        ' The dialog stays open after a save: a second entry starts from the stock left by the first.
+        frm.txtScrap.Text = "2"
+        frm.btnSpeichern.PerformClick()
+        Assert.Equal(5, CInt(Zeilen(frmS.grdDokument).Single()("Qty")))
+        Assert.Equal("5", basDataAccess.GetWert("select sum(Qty) from T_Warehouse_Scrap where Part_n='WH-24'"))
         frmS.btnBearbeiten.PerformClick()
         Dim frmP As frmWarehousePart = Child(Of frmWarehousePart)(frmParent)
         Assert.Equal("Main", frmP.cboWarehouse.Text)

@@ -169,6 +169,21 @@ Public Class JobsStockTests
         Assert.Contains("TypeText Angebotsteil", strWord)
     End Sub
     <Fact>
+    Public Sub Angebot_OhneZeilen_WirdGefundenUndGeloescht()
+        Child(Of frmStart)(frmHaupt).lnkQuote.PerformClick()
+        Application.DoEvents()
+        Dim frmS As frmQuoteSuchen = Child(Of frmQuoteSuchen)(frmHaupt)
+        ' A quote saved before any line was added; it carries the activity the search filters on.
+        Dim strNr As String = "Q-LEER-" & Guid.NewGuid.ToString("N").Substring(0, 8)
+        Dim intQuote As Integer = intEinfuegen("T_Quote", "Quote_n, Order_type, Activity, Status, Datein_d", strNr, "Q", frmS.cboAct.Text, "OPEN", Today)
+        frmS.txtQuote_n.Text = strNr
+        frmS.btnSuchen.PerformClick()
+        Assert.Equal("Treffer: 1", frmS.lblTreffer.Text)
+        Assert.Equal("Do you really want to delete this line? ", strMeldungen(Sub() frmS.btnLoeschen.PerformClick(), DialogResult.Yes))
+        Assert.Equal("0", basDataAccess.GetWert("select count(*) from T_Quote where ID=" & intQuote))
+    End Sub
+
+    <Fact>
     Public Sub Helpdesk_NeuerAnrufWirdAuftrag()
         Dim intAdre As Integer = intEinfuegen("T_Adresse", "Name, Inaktiv", "Hotline Kunde", 0)
         Dim intMach As Integer = intEinfuegen("T_Machine", "Machine_n, Adre_ID, Discount", "HD-100", intAdre, 1)
