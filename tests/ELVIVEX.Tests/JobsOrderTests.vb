@@ -127,6 +127,61 @@ Public Class JobsOrderTests
     End Sub
 
     <Fact>
+    Public Sub MachineStatus_OlderEntryEdited_KeepsMachineStatus()
+        Dim intMach As Integer = intMaschine("M-STAT-22", intEinfuegen("T_Adresse", "Name", "Status Customer 22"))
+        Dim intOrder As Integer = intEinfuegen("T_Order", "Order_n,Order_type,Mach_ID,Status", "W-STAT-22", "W", intMach, "OPEN")
+        intEinfuegen("T_Machine_UpDown", "Mach_ID,Status_d,SysStatus", intMach, #3/1/2025 8:00:00 AM#, "running")
+        intEinfuegen("T_Machine_UpDown", "Mach_ID,Status_d,SysStatus", intMach, #3/4/2025 10:30:00 AM#, "running")
+        ExecuteMitParametern("update T_Machine set Status_d=?, SysStatus=? where ID=?", #3/4/2025 10:30:00 AM#, "running", intMach)
+        Dim frmO As New frmOrder With {.MdiParent = frmParent, .intID = intOrder}
+        frmO.Show()
+        frmO.grdUpDown.CurrentRowIndex = 1                            ' the older entry: the newest comes first
+        OnDialog(Of frmMachineStatus)(Sub(d)
+                                          d.txtOrder_n.Text = "W-STAT-22"
+                                          d.btnSpeichern.PerformClick()
+                                      End Sub)
+        frmO.btnEditStatus.PerformClick()
+        Assert.StartsWith("01.03.2025", basDataAccess.GetWert("select Status_d from T_Machine_UpDown where Order_n='W-STAT-22'"))
+        Assert.StartsWith("04.03.2025", basDataAccess.GetWert("select Status_d from T_Machine where ID=" & intMach))
+    End Sub
+
+    <Fact>
+    Public Sub OrderLine_BookBackToWarehouseWithoutBin_IsSaved()
+        Dim intMach As Integer = intMaschine("M-BB-24", intEinfuegen("T_Adresse", "Name", "Book Back Customer"))
+        Dim intPart As Integer = intEinfuegen("T_Part", "Part_n,ItemDesc,Book", "BB-24", "Booked back part", 1)
+        Dim intBack As Integer = intEinfuegen("T_Warehouse", "Warehouse", "Back-24")      ' no T_Warehouse_Part row for the part
+        Dim intOrder As Integer = intEinfuegen("T_Order", "Order_n,Order_type,Activity,Mach_ID,Status,Discount,ExRate", "A-BB-24", "A", "C", intMach, "OPEN", 1, 1)
+        Dim intDet As Integer = intEinfuegen("T_Order_Det", "Orde_ID,Part_ID,Wrhs_ID,ItemDesc,Pos,QtyOrder,QtyShiped,QtyShipTot,Book,Price,Activity", intOrder, intPart, intLager(), "Booked back part", 1, 2, 0, 2, 1, 10, "C")
+        Dim frmO As New frmOrder With {.MdiParent = frmParent, .intID = intOrder}
+        frmO.Show()
+        frmO.TabControl1.SelectedTab = frmO.pagOrderDet
+        frmO.btnOrdBearbeiten.PerformClick()
+        Dim frmD As frmOrderDet = Child(Of frmOrderDet)(frmParent)
+        frmD.txtQtyBackToStock.Text = "1"
+        frmD.cboWhBa.SelectedValue = intBack
+        OnDialog(Of Form)(Sub(d)                                        ' the InputBox asking for the bin
+                              d.Controls.OfType(Of TextBox)().First().Text = "B-24"
+                              d.AcceptButton.PerformClick()
+                          End Sub)
+        frmD.btnSpeichern.PerformClick()                              ' not in strMeldungen: it would close the InputBox
+        Assert.Equal("B-24", basDataAccess.GetWert("select Bin from T_Warehouse_Part where Part_ID=" & intPart & " and Wrhs_ID=" & intBack))
+        Assert.Equal("1", basDataAccess.GetWert("select QtyBackToStock from T_Order_Det where ID=" & intDet))
+    End Sub
+
+    <Fact>
+    Public Sub LoanerDelivery_LoanerWithoutPartRow_GoesOnTheNote()
+        Dim intMach As Integer = intMaschine("M-XL-25", intEinfuegen("T_Adresse", "Name", "Loaner Customer"))
+        Dim intOrder As Integer = intEinfuegen("T_Order", "Order_n,Order_type,Activity,Mach_ID,Status,Discount,ExRate", "A-XL-25", "A", "C", intMach, "OPEN", 1, 1)
+        intEinfuegen("T_Warehouse_Loan", "Loan_n,SN,Bin,Place", "L-XL-25", "SN-XL-25", "B3", "Home")
+        intEinfuegen("T_Order_Det_XL", "Orde_ID,Loan_n,Part_n,ItemDesc,SN,Price,Book,Booked,Activity", intOrder, "L-XL-25", "XL-NOPART-25", "Loaner unit", "SN-XL-25", 50, 1, 0, "C")
+        Dim frmO As New frmOrder With {.MdiParent = frmParent, .intID = intOrder}
+        frmO.Show()
+        frmO.TabControl1.SelectedTab = frmO.pagLoanderDet
+        strMeldungen(Sub() frmO.btnDeliXL.PerformClick(), DialogResult.Yes)
+        Assert.Equal("1", basDataAccess.GetWert("select count(*) from T_Deli_XL_Det where Loan_n='L-XL-25'"))
+    End Sub
+
+    <Fact>
     Public Sub ServiceOrder_FoundWithComponentAndCompleted()
         Dim intMach As Integer = intMaschine("M-SO-34", intEinfuegen("T_Adresse", "Name", "Service Customer"))
         Dim intPart As Integer = intEinfuegen("T_Part", "Part_n,ItemDesc", "SP-34", "Service part")

@@ -103,6 +103,18 @@ Public Class JobsSalesTests
     End Sub
 
     <Fact>
+    Public Sub KundeSuchen_NachNotiztext()
+        Dim strFirma As String = "Notizkunde " & Guid.NewGuid.ToString("N").Substring(0, 8)
+        Dim intFirma As Integer = intEinfuegen("T_Adresse", "Name, Inaktiv", strFirma, 0)
+        intEinfuegen("T_Notiz", "Adre_ID, Notiz, Datum_d", intFirma, "Rückruf zu " & strFirma, Today)
+        Dim frm As New frmKundeSuchen With {.MdiParent = frmParent}
+        frm.Show()
+        frm.txtNotiz.Text = strFirma
+        Assert.Equal("", strMeldungen(Sub() frm.btnSuchen.PerformClick()))
+        Assert.Equal({strFirma & " "}, tblZeilen(frm.grdKunde).Select(Function(r) r("Name").ToString))
+    End Sub
+
+    <Fact>
     Public Sub Projekt_NeuMitMitarbeiter_WirdGefundenUndWiederGeoeffnet()
         Dim strProjekt As String = "Linie " & Guid.NewGuid.ToString("N").Substring(0, 8)
         Dim intAdre As Integer = intEinfuegen("T_Adresse", "Name, Inaktiv", "Projektkunde AG", 0)

@@ -117,6 +117,22 @@ Public Class JobsStockTests
         Assert.Matches("Master: .*Loan_n=L-700;.*SN=SN-700;.*Part_n=LG-7", strBericht("LoanerLabel"))
     End Sub
     <Fact>
+    Public Sub Leihgeraet_MitGetippterTeilenummerGespeichert()
+        Dim intPart As Integer = intEinfuegen("T_Part", "Part_n, ItemDesc", "LG-21", "Leihdrucker")
+        Child(Of frmStart)(frmHaupt).lnkLoans.PerformClick()
+        Child(Of frmLoanSuchen)(frmHaupt).btnNew.PerformClick()
+        Dim frmL As frmLoan = Child(Of frmLoan)(frmHaupt)
+        OnDialog(Of frmPartNo)(Sub(d)
+                                   d.txtPart_n.Text = "L-821"
+                                   d.btnOK.PerformClick()
+                               End Sub)
+        frmL.btnLoan_n.PerformClick()
+        frmL.txtPart_n.Text = "LG-21"                                ' typed, not picked with the Item button
+        Assert.Equal("", strMeldungen(Sub() frmL.btnSpeichern.PerformClick()))
+        Assert.Equal(CStr(intPart), basDataAccess.GetWert("select Part_ID from T_Warehouse_Loan where Loan_n='L-821'"))
+    End Sub
+
+    <Fact>
     Public Sub Angebot_NeuMitZeileUndTextbausteinDannAlsTeileangebotInWord()
         intEinfuegen("T_Adresse", "Name, Inaktiv", "Angebotskunde AG", 0)
         intEinfuegen("T_Part", "Part_n, ItemDesc", "AG-0", "frmQuoteDet refuses part ID 1")
@@ -227,10 +243,14 @@ Public Class JobsStockTests
         Dim intPart As Integer = intEinfuegen("T_Part", "Part_n, ItemDesc", "AB-P", "Filter")
         Dim intOrder As Integer = intEinfuegen("T_Order", "Order_n, Order_type, Activity, Mach_ID, Adre_ID, ExRate, Discount, Currency", "A-AB1", "A", "P", intMach, intAdre, 1, 1, "EUR")
         intEinfuegen("T_Order_Det", "Orde_ID, Part_ID, ItemDesc, Price, QtyOrder, Pos", intOrder, intPart, "Filter", 25, 2, 1)
+        For Each strLoan As String In {"L-AB1", "L-AB2"}                ' two loaner lines alike in part, text and price
+            intEinfuegen("T_Order_Det_XL", "Orde_ID, Loan_n, Part_n, ItemDesc, Price, Book, Booked", intOrder, strLoan, "AB-L", "Leihfilter", 80, 1, 0)
+        Next
         Dim frmO As New frmOrder With {.MdiParent = frmHaupt, .intID = intOrder}
         frmO.Show()
         Application.DoEvents()
         Assert.Equal("Do you really want to create a new Order Acknowledgement ?", strMeldungen(Sub() frmO.btnAck.PerformClick(), DialogResult.Yes))
+        Assert.Equal("3", basDataAccess.GetWert("select count(*) from T_Order_Ack_Det d inner join T_Order_Ack a on a.ID=d.OrdA_ID where a.Order_n='A-AB1'"))
         frmHaupt.mnuOrderAck.PerformClick()
         Dim frmS As frmOrderAckSuchen = Child(Of frmOrderAckSuchen)(frmHaupt)
         frmS.txtOrder_n.Text = "A-AB1"
