@@ -246,4 +246,23 @@ Public Class JobsOrderTests
         frmL.btnSuchen.PerformClick()
         Assert.Equal("Treffer: 1", frmL.lblTreffer.Text)
     End Sub
+
+    <Fact>
+    Public Sub LoanerLine_LoanerWithoutSerialAndPlace_FillsItsPart()
+        Dim intOrder As Integer = intEinfuegen("T_Order", "Order_n,Order_type,Activity,Mach_ID,Status", "A-XL-51", "A", "C", intMaschine("M-XL-51", intEinfuegen("T_Adresse", "Name", "Loaner Customer")), "OPEN")
+        intEinfuegen("T_Warehouse_Loan", "Loan_n,Part_ID,ItemDesc", "XL-51", intEinfuegen("T_Part", "Part_n", "XLP-51"), "Loaner unit")    ' no SN, no place
+        Dim frmO As New frmOrder With {.MdiParent = frmParent, .intID = intOrder}
+        frmO.Show()
+        frmO.TabControl1.SelectedTab = frmO.pagLoanderDet
+        frmO.btnXLNeu.PerformClick()
+        Dim frmXL As frmOrderDetXL = Child(Of frmOrderDetXL)(frmParent)
+        frmXL.txtLoan_n.Text = "XL-51"
+        Try
+            ' Leaving the field raises Validating, which fills the line from the loaner.
+            Assert.Equal("", strMeldungen(Sub() GetType(Control).GetMethod("OnValidating", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frmXL.txtLoan_n, {New ComponentModel.CancelEventArgs})))
+            Assert.Equal("XLP-51|Loaner unit||", String.Join("|", frmXL.txtPart_n.Text, frmXL.txtItemDesc.Text, frmXL.txtSN.Text, frmXL.txtPlace.Text))
+        Finally
+            frmXL.txtLoan_n.Text = ""       ' closing validates the field again: a failed fill must not keep the form open
+        End Try
+    End Sub
 End Class

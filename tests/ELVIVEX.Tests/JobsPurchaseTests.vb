@@ -263,4 +263,24 @@ Public Class JobsPurchaseTests
         Assert.Equal("", strMeldungen(Sub() frm.btnSpeichern.PerformClick()))
         Assert.Equal("ZOLL-45|123.4500|Spedition X", basDataAccess.GetWert("select Customs_n || '|' || Customs_ProfInvVal || '|' || Forwader from T_Rec_Det where ID=" & intRecDet))
     End Sub
+
+    <Fact>
+    Public Sub Bestellvorschlag_AlleWaehlenNurFuerDenLieferantenUndGleicheBedarfeAlsZweiZeilen()
+        Dim intVend As Integer = intEinfuegen("T_Vendor", "Vendor_n, Adre_ID, Currency, Wrhs_ID", "KB-Vend", intEinfuegen("T_Adresse", "Name", "Lieferant KB"), "EUR", 1)
+        Dim intPart As Integer = intEinfuegen("T_Part", "Part_n, ItemDesc, Vend_ID", "KB-1", "Dichtsatz", intVend)
+        intEinfuegen("T_Warehouse_Part", "Part_ID, Wrhs_ID, Qty, Min, Max", intPart, 1, 1, 2, 4)    ' a proposal lists the vendor
+        Dim intVendB As Integer = intEinfuegen("T_Vendor", "Vendor_n, Adre_ID, Currency, Wrhs_ID", "SA-VendB", intEinfuegen("T_Adresse", "Name", "Lieferant SA-B"), "EUR", 1)
+        intEinfuegen("T_Warehouse_Part", "Part_ID, Wrhs_ID, Qty, Min, Max", intEinfuegen("T_Part", "Part_n, Vend_ID", "SA-B1", intVendB), 1, 1, 3, 6)    ' another vendor's proposal
+        ' Two lines of one customer order ask for the same part in the same quantity.
+        intEinfuegen("T_PurchCustOrd", "Part_ID, Wrhs_ID, Vend_ID, Qty, Ref_n, Ref_type", intPart, 1, intVend, 2, "A-KB", "A")
+        intEinfuegen("T_PurchCustOrd", "Part_ID, Wrhs_ID, Vend_ID, Qty, Ref_n, Ref_type", intPart, 1, intVend, 2, "A-KB", "A")
+        Dim frm As New frmPurchMinMax With {.MdiParent = frmParent}
+        frm.Show()
+        Assert.Equal("", strMeldungen(Sub() frm.cboVend.SelectedValue = intVend))
+        Assert.Equal("", strMeldungen(Sub() frm.btnSelectAll.PerformClick()))
+        Assert.Equal("0", basDataAccess.GetWert("select count(*) from T_PurchMinMax where Sel=1 and Vend_ID=" & intVendB))    ' else ordered with B
+        frm.txtPurch_n.Text = "PO-KB"
+        Assert.Equal("", strMeldungen(Sub() frm.btnPurchase.PerformClick()))
+        Assert.Equal("2|4", basDataAccess.GetWert("select count(*) || '|' || sum(Qty) from T_Purch_Det where Order_n='A-KB'"))
+    End Sub
 End Class

@@ -91,6 +91,12 @@ Public Class JobsServiceTests
         frmS.txtPart_n.Text = "PT-21"
         Assert.Equal("", strMeldungen(Sub() frmS.btnSuchen.PerformClick()))
         Assert.Equal({"7", "0"}, Zeilen(frmS.grdListe).Select(Function(r) CStr(r("OnStock"))))
+        ' Loaners matching the detail text filter the parts without multiplying their stock.
+        intEinfuegen("T_Warehouse_Loan", "Loan_n, Part_ID, DescDetail", "PL-21A", intPart, "Kratzer links")
+        intEinfuegen("T_Warehouse_Loan", "Loan_n, Part_ID, DescDetail", "PL-21B", intPart, "Kratzer rechts")
+        frmS.txtDescDetail.Text = "Kratzer"
+        Assert.Equal("", strMeldungen(Sub() frmS.btnSuchen.PerformClick()))
+        Assert.Equal({"7"}, Zeilen(frmS.grdListe).Select(Function(r) CStr(r("OnStock"))))
         frmS.btnBearbeiten.PerformClick()
         Dim frm As frmPart = Child(Of frmPart)(frmParent)
         Zeige(frm.btnRecalcAve)

@@ -264,4 +264,21 @@ Public Class JobsStockTests
         Assert.Matches("Detail: .*Item_n=AB-P;.*Qty=2", strText)
         Assert.True(CBool(basDataAccess.GetWert("select Printed from T_Order_Ack where Order_n='A-AB1'")))
     End Sub
+
+    <Fact>
+    Public Sub Angebot_VertragskonfigurationMitDezimalpreisKommtAnsEnde()
+        Dim intAdre As Integer = intEinfuegen("T_Adresse", "Name, Inaktiv", "Vertragskunde KG", 0)
+        Dim intMach As Integer = intEinfuegen("T_Machine", "Machine_n, Adre_ID, Discount", "CC-100", intAdre, 1)
+        Dim intVertrag As Integer = intEinfuegen("T_Part", "Part_n, ItemDesc, ContractPrice", "CC-1", "Wartungsvertrag", 12.5D)
+        intEinfuegen("T_Machine_ContractConf", "Mach_ID, Part_ID", intMach, intVertrag)
+        Dim intQuote As Integer = intEinfuegen("T_Quote", "Quote_n, Adre_ID, Machine_n, Activity, Discount, ExRate, Currency", "Q-CC100", intAdre, "CC-100", "S", 1, 1, "EUR")
+        intEinfuegen("T_Quote_Det", "Quot_ID, Pos, ItemDesc, Qty, Price, Markup, Price_Type", intQuote, 1, "Anfahrt", 1, 30, 1, "S")
+        Dim frmQ As New frmQuote With {.MdiParent = frmHaupt, .intID = intQuote}    ' as frmQuoteSuchen opens a quote
+        frmQ.Show()
+        Application.DoEvents()
+        frmQ.TabControl1.SelectedTab = frmQ.TabPage2
+        Assert.Equal("", strMeldungen(Sub() frmQ.btnCopyContrConf.PerformClick()))
+        ' The decimal price goes in whole under the decimal comma, and the copy follows the existing line.
+        Assert.Equal("12.5000|2", basDataAccess.GetWert("select Price || '|' || Pos from T_Quote_Det where Quot_ID=" & intQuote & " and Part_ID=" & intVertrag))
+    End Sub
 End Class
