@@ -48,20 +48,20 @@ Public Class frmAfterLoginVersion
 
     End Sub
 
-    Private Function CompareVersion(ByVal a As String, ByVal b As String) As Integer
-        Dim pa() As String = a.Split("."c)
-        Dim pb() As String = b.Split("."c)
-        For i As Integer = 0 To Math.Max(pa.Length, pb.Length) - 1
-            Dim sa As String = "0"
-            Dim sb As String = "0"
-            If i < pa.Length Then sa = pa(i)
-            If i < pb.Length Then sb = pb(i)
-            Dim na, nb As Integer
-            If Integer.TryParse(sa, na) AndAlso Integer.TryParse(sb, nb) Then
-                If na <> nb Then Return na.CompareTo(nb)
+    Private Function CompareVersion(ByVal strVersionA As String, ByVal strVersionB As String) As Integer
+        Dim strTeileA() As String = strVersionA.Split("."c)
+        Dim strTeileB() As String = strVersionB.Split("."c)
+        For i As Integer = 0 To Math.Max(strTeileA.Length, strTeileB.Length) - 1
+            Dim strTeilA As String = "0"
+            Dim strTeilB As String = "0"
+            If i < strTeileA.Length Then strTeilA = strTeileA(i)
+            If i < strTeileB.Length Then strTeilB = strTeileB(i)
+            Dim intTeilA, intTeilB As Integer
+            If Integer.TryParse(strTeilA, intTeilA) AndAlso Integer.TryParse(strTeilB, intTeilB) Then
+                If intTeilA <> intTeilB Then Return intTeilA.CompareTo(intTeilB)
             Else
-                Dim c As Integer = String.CompareOrdinal(sa, sb)
-                If c <> 0 Then Return c
+                Dim intVergleich As Integer = String.CompareOrdinal(strTeilA, strTeilB)
+                If intVergleich <> 0 Then Return intVergleich
             End If
         Next
         Return 0
