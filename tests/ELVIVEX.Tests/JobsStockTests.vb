@@ -115,21 +115,11 @@ Public Class JobsStockTests
         Assert.Equal("Leihmonitor", frmW.txtItemDesc.Text)
         Assert.Equal("", strMeldungen(Sub() frmW.btnPrintLabel.PerformClick()))
         Assert.Matches("Master: .*Loan_n=L-700;.*SN=SN-700;.*Part_n=LG-7", strBericht("LoanerLabel"))
-    End Sub
-    <Fact>
-    Public Sub Leihgeraet_MitGetippterTeilenummerGespeichert()
+        ' A part number typed over the picked one, without the Item button, is the part saved.
         Dim intPart As Integer = intEinfuegen("T_Part", "Part_n, ItemDesc", "LG-21", "Leihdrucker")
-        Child(Of frmStart)(frmHaupt).lnkLoans.PerformClick()
-        Child(Of frmLoanSuchen)(frmHaupt).btnNew.PerformClick()
-        Dim frmL As frmLoan = Child(Of frmLoan)(frmHaupt)
-        OnDialog(Of frmPartNo)(Sub(d)
-                                   d.txtPart_n.Text = "L-821"
-                                   d.btnOK.PerformClick()
-                               End Sub)
-        frmL.btnLoan_n.PerformClick()
-        frmL.txtPart_n.Text = "LG-21"                                ' typed, not picked with the Item button
-        Assert.Equal("", strMeldungen(Sub() frmL.btnSpeichern.PerformClick()))
-        Assert.Equal(CStr(intPart), basDataAccess.GetWert("select Part_ID from T_Warehouse_Loan where Loan_n='L-821'"))
+        frmW.txtPart_n.Text = "LG-21"
+        Assert.Equal("", strMeldungen(Sub() frmW.btnSpeichern.PerformClick()))
+        Assert.Equal(CStr(intPart), basDataAccess.GetWert("select Part_ID from T_Warehouse_Loan where Loan_n='L-700'"))
     End Sub
 
     <Fact>
