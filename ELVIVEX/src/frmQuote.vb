@@ -707,7 +707,7 @@ Public Class frmQuote
     End Sub
 
     Private Sub btnCopyContrConf_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCopyContrConf.Click
-        Dim intContPos As Integer = 1
+        Dim intContPos As Integer
         Dim Daten As DataSet
         Dim Zeile As DataRow
         Dim strSQL As String
