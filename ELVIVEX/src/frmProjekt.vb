@@ -154,10 +154,11 @@ Public Class frmProjekt
     ''' <summary>
     ''' Writes the form to T_Projekt and returns the result of ExecuteSQL. intID = 0 inserts a new
     ''' row; any other value updates that row. Callers that must not go on after a failed save check
-    ''' the result.
+    ''' the result. Without ProjRW nothing is written and the stored project stands (True).
     ''' </summary>
     Function SaveData() As Boolean
         Dim SQL As String
+        If Not basDataAccess.blnGetRecht("ProjRW") Then Return True
         If intID <> 0 Then
             SQL = "Update T_Projekt set "
             SQL += "Adre_ID=" & basGlobaleFunktionen.NumToDB(intAdreID) & ", "
@@ -285,7 +286,7 @@ Public Class frmProjekt
             basDataAccess.ExecuteSQL(SQLDel, 30)
             ' Only the local row is removed. The sum field keeps its value until the next
             ' LoadGrid.
-            CType(grdSpesen.DataSource, DataSet).Tables(0).Rows(grdSpesen.CurrentCell.RowNumber).Delete()
+            CType(grdSpesen.BindingContext(grdSpesen.DataSource, grdSpesen.DataMember).Current, DataRowView).Delete()
         Else
             Beep()
         End If
@@ -349,7 +350,7 @@ Public Class frmProjekt
         If grdMitarbeiter(grdMitarbeiter.CurrentRowIndex, 0) > 0 Then
             SQLDel = "Delete from T_ProjektMitarbeiter where ID=" & grdMitarbeiter(grdMitarbeiter.CurrentRowIndex, 0)
             basDataAccess.ExecuteSQL(SQLDel, 30)
-            CType(grdMitarbeiter.DataSource, DataSet).Tables(0).Rows(grdMitarbeiter.CurrentCell.RowNumber).Delete()
+            CType(grdMitarbeiter.BindingContext(grdMitarbeiter.DataSource, grdMitarbeiter.DataMember).Current, DataRowView).Delete()
         Else
             Beep()
         End If

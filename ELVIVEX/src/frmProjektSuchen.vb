@@ -76,7 +76,7 @@ Public Class frmProjektSuchen
             Dim strSQL As String
             strSQL = "Delete from T_Projekt where ID=" & Me.grdProjekt.Item(Me.grdProjekt.CurrentRowIndex, 0)
             ExecuteSQL(strSQL, 30)
-            CType(Me.grdProjekt.DataSource, DataSet).Tables(0).Rows(Me.grdProjekt.CurrentCell.RowNumber).Delete()
+            CType(Me.grdProjekt.BindingContext(Me.grdProjekt.DataSource, Me.grdProjekt.DataMember).Current, DataRowView).Delete()
         Else
             Beep()
         End If

@@ -281,7 +281,7 @@ Public Class frmStunden
         If grdSpesen.Item(grdSpesen.CurrentRowIndex, 0) > 0 Then
             txt = "Delete from T_Spesen where ID=" & grdSpesen.Item(grdSpesen.CurrentRowIndex, 0)
             basDataAccess.ExecuteSQL(txt, 30)
-            CType(grdSpesen.DataSource, DataSet).Tables(0).Rows(grdSpesen.CurrentCell.RowNumber).Delete()
+            CType(grdSpesen.BindingContext(grdSpesen.DataSource, grdSpesen.DataMember).Current, DataRowView).Delete()
             txtSummeSpesen.Text = basDataAccess.GetWert("Select sum(Betrag) from T_Spesen inner join T_ProjektStunden on T_ProjektStunden.ID=T_Spesen.PrSt_ID where User_ID=" & cboUser.SelectedValue & " and Tag=" & basGlobaleFunktionen.TxtToDB(txtTag.Text))
         Else
             Beep()
@@ -304,7 +304,7 @@ Public Class frmStunden
         If grdStunden.Item(grdStunden.CurrentRowIndex, 0) > 0 Then
             txt = "Delete from T_ProjektStunden where ID=" & grdStunden.Item(grdStunden.CurrentRowIndex, 0)
             basDataAccess.ExecuteSQL(txt, 30)
-            CType(grdStunden.DataSource, DataSet).Tables(0).Rows(grdStunden.CurrentCell.RowNumber).Delete()
+            CType(grdStunden.BindingContext(grdStunden.DataSource, grdStunden.DataMember).Current, DataRowView).Delete()
             txtSumme.Text = basDataAccess.GetWert("Select sum(Stunden) from T_ProjektStunden where User_ID=" & cboUser.SelectedValue & " and Tag=" & basGlobaleFunktionen.TxtToDB(txtTag.Text))
         Else
             Beep()

@@ -144,9 +144,39 @@ Public Class JobsSalesTests
         frmS.txtProjekt.Text = strProjekt
         frmS.btnSuchen.PerformClick()
         Assert.Equal({"Projektkunde AG 1234,5"}, tblZeilen(frmS.grdProjekt).Select(Function(r) r("Customer") & " " & CDbl(r("Budget"))))
+        Dim intStd As Integer = intEinfuegen("T_ProjektStunden", "Type, User_ID, Proj_ID, Tag, Stunden", "Sales", basGlobaleFunktionen.intGetUserID(), frm.intID, Today, 1)
+        intEinfuegen("T_Spesen", "PrSt_ID, Beschreibung, Betrag", intStd, "Taxi", 20)
+        intEinfuegen("T_Spesen", "PrSt_ID, Beschreibung, Betrag", intStd, "Hotel", 90)
         frmS.btnBearbeiten.PerformClick()
         Dim frmWieder As frmProjekt = Child(Of frmProjekt)(frmParent)
         Assert.Equal(strProjekt & " 01.03.2024 Projektkunde AG", frmWieder.txtProjekt.Text & " " & frmWieder.txtEO_d.Text & " " & frmWieder.btnKunde.Text)
+
+        ' Without the write right Won stores nothing; two lines deleted one after the other at one place both go.
+        ExecuteMitParametern("update T_Rechte set Inaktiv=1 where Kurz=?", "ProjRW")
+        Try
+            frmWieder.btnWon.PerformClick()
+        Finally
+            ExecuteMitParametern("update T_Rechte set Inaktiv=0 where Kurz=?", "ProjRW")
+        End Try
+        Assert.Equal("0", basDataAccess.GetWert("select Inaktiv from T_Projekt where ID=" & frm.intID))
+        For Each grd As BriteVan.clsDatagrid In {frmWieder.grdMitarbeiter, frmWieder.grdSpesen}
+            Karte(grd.Parent)
+            Dim btnLoeschen As Button = If(grd Is frmWieder.grdSpesen, frmWieder.btnSpesenLoeschen, frmWieder.btnMALoeschen)
+            strMeldungen(Sub() btnLoeschen.PerformClick(), DialogResult.Yes)
+            strMeldungen(Sub() btnLoeschen.PerformClick(), DialogResult.Yes)
+            Assert.Equal(0, grd.BindingContext(grd.DataSource, grd.DataMember).Count)
+        Next
+        Assert.Equal("0 0", basDataAccess.GetWert("select count(*) from T_ProjektMitarbeiter where Proj_ID=" & frm.intID) & " " & basDataAccess.GetWert("select count(*) from T_Spesen where PrSt_ID=" & intStd))
+
+        ' A list sorted by a column header deletes the project chosen in it.
+        intEinfuegen("T_Projekt", "Adre_ID, Projekt, Inaktiv", intAdre, strProjekt & " B", 0)
+        frmS.btnSuchen.PerformClick()
+        Dim dvwProjekte As DataView = CType(frmS.grdProjekt.BindingContext(frmS.grdProjekt.DataSource, frmS.grdProjekt.DataMember), CurrencyManager).List
+        dvwProjekte.Sort = "Projekt DESC"
+        frmS.grdProjekt.CurrentRowIndex = 0
+        strMeldungen(Sub() frmS.btnLoeschen.PerformClick(), DialogResult.Yes)
+        Assert.Equal({strProjekt}, dvwProjekte.Cast(Of DataRowView).Select(Function(r) r("Projekt").ToString))
+        Assert.Equal("0", basDataAccess.GetWert("select count(*) from T_Projekt where Projekt=" & basGlobaleFunktionen.TxtToDB(strProjekt & " B")))
     End Sub
 
     <Fact>
