@@ -48,6 +48,7 @@ Public Class frmStunden
             cboUser.Enabled = False
             If (cboUser.SelectedValue <> basGlobaleFunktionen.intGetUserID()) Then
                 btnSpeichern.Enabled = False
+                blnSaveErlaubt = False
             End If
         End If
     End Sub
@@ -86,7 +87,7 @@ Public Class frmStunden
     Public Function SaveData() As Boolean
         Dim txt As String
         Dim blnResult As Boolean
-        If blnSaveErlaubt = False Then Return True 'nur gültig, wenn noch kein Datum eingegeben wurde
+        If blnSaveErlaubt = False Then Return True 'nur gültig, wenn noch kein Datum eingegeben wurde oder das Recht fehlt
         blnResult = True
         If blnDirty Then
             If txtZeit.Text = "" Then
@@ -222,6 +223,7 @@ Public Class frmStunden
         Else
             btnSpeichern.Enabled = False
         End If
+        SetBenutzerrechte()
     End Sub
 
     Private Sub txtVon_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtVon.Validated

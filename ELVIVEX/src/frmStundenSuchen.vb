@@ -176,11 +176,10 @@ Public Class frmStundenSuchen
         If MsgBox("Wollen Sie wirklich den Eintrag löschen.", MsgBoxStyle.YesNo) = MsgBoxResult.No Then
             Exit Sub
         End If
-        ' The ID is always deleted from T_ProjektStunden, whichever option is shown. An ID of 0 or
-        ' less only beeps.
+        ' The ID is deleted from the table of the option shown. An ID of 0 or less only beeps.
         If grdStunden(grdStunden.CurrentRowIndex, 0) > 0 Then
             Dim strSQL As String
-            strSQL = "Delete from T_ProjektStunden where ID=" & grdStunden(grdStunden.CurrentRowIndex, 0)
+            strSQL = "Delete from " & IIf(optArbeit.Checked, "T_TagesStunden", IIf(optProjekt.Checked, "T_ProjektStunden", "T_Spesen")) & " where ID=" & grdStunden(grdStunden.CurrentRowIndex, 0)
             ExecuteSQL(strSQL, 30)
             'Refresh Grid
             LoadGrid()
@@ -336,12 +335,13 @@ Public Class frmStundenSuchen
 
     Private Sub btnCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCopy.Click
         Dim tblrow As DataRow
-        If grdStunden(grdStunden.CurrentRowIndex, 0) > 0 Then
+        ' Only project hours are copied; with the other options the ID is not a T_ProjektStunden row.
+        If optProjekt.Checked And grdStunden(grdStunden.CurrentRowIndex, 0) > 0 Then
 
             ' Rows(0) throws if the entry no longer exists.
             tblrow = GetDataSet("Select Tag from T_ProjektStunden where ID=" & grdStunden(grdStunden.CurrentRowIndex, 0)).Tables(0).Rows(0)
             ' Copies every listed column of the same row and moves only Tag to the next working
-            ' day. The new row goes into T_ProjektStunden whichever option is shown.
+            ' day.
             ExecuteSQL("INSERT INTO [T_ProjektStunden]([Type] ,[User_ID] ,[Proj_ID] ,[WOrd_ID] ,[SysC_ID] ,[Activity] ,[Tag],[Beschreibung],[Von] ,[Bis] ,[Stunden] ,[Booked] ,[Typ_ID])" & "Select [Type] ,[User_ID] ,[Proj_ID] ,[WOrd_ID] ,[SysC_ID] ,[Activity] ," & TxtToDB(AddWorkDays(CDate(tblrow.Item("Tag")), 1)) & ",[Beschreibung],[Von] ,[Bis] ,[Stunden] ,[Booked] ,[Typ_ID] from T_ProjektStunden where ID=" & grdStunden(grdStunden.CurrentRowIndex, 0), 30)
 
             LoadGrid()

@@ -208,6 +208,27 @@ Public Class JobsSalesTests
         Dim dicZeile = MiniExcelLibs.MiniExcel.Query(strMappe, useHeaderRow:=True).Cast(Of IDictionary(Of String, Object)).Single()
         Assert.Equal(#3/27/2024#, dicZeile("Tag"))
         Assert.Equal("01.01.1900 17:30:00 9", dicZeile("Ende") & " " & dicZeile("Arbeitszeit"))
+
+        ' Without the right for all users (StunA) another user's day is shown but not saved, not even by leaving it.
+        Dim strID As String = CStr(frmS.grdStunden(0, 0))
+        ExecuteMitParametern("update T_Rechte set Inaktiv=1 where Kurz=?", "StunA")
+        Try
+            frmS.btnBearbeiten.PerformClick()
+            Dim frmFremd As frmStunden = Child(Of frmStunden)(frmParent)
+            Verlassen(frmFremd.txtBis, "1800")
+            Assert.False(frmFremd.btnSpeichern.Enabled)
+            frmFremd.txtTag.Value = #3/28/2024#
+        Finally
+            ExecuteMitParametern("update T_Rechte set Inaktiv=0 where Kurz=?", "StunA")
+        End Try
+        Assert.Equal("17:30", basDataAccess.GetWert("select substring(convert(nvarchar(10),Bis,108),0,6) from T_TagesStunden where ID=" & strID))
+
+        ' Copy is for project hours only; Delete removes the working time shown.
+        Dim strProjektStunden As String = basDataAccess.GetWert("select count(*) from T_ProjektStunden")
+        frmS.btnCopy.PerformClick()
+        Assert.Equal(strProjektStunden, basDataAccess.GetWert("select count(*) from T_ProjektStunden"))
+        strMeldungen(Sub() frmS.btnLoeschen.PerformClick(), DialogResult.Yes)
+        Assert.Equal("0", basDataAccess.GetWert("select count(*) from T_TagesStunden where ID=" & strID))
     End Sub
 
     <Fact>
