@@ -129,6 +129,8 @@ Public Class clsDataGridView
                     ' Line breaks inside a value are removed so each record stays on one line.
                     sColValue = Replace(sColValue, vbCr, "")
                     sColValue = Replace(sColValue, vbLf, "")
+                    ' A quote inside the value is doubled, so it does not end the quoted field.
+                    sColValue = Replace(sColValue, """", """""")
                 End If
                 sValue += """" & sColValue & """"
                 If ii <> DetailsTable.Columns.Count - 1 Then

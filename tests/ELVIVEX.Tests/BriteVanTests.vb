@@ -23,6 +23,18 @@ Public Class BriteVanTests
     End Sub
 
     <Fact>
+    Public Sub ExportCsv_QuoteInAValueStaysInsideItsField()
+        Dim dtTable As DataTable = dtGetTable()
+        dtTable.Rows(0)("Purch_n") = "Rohr 3"" lang"
+        Dim strDatei As String = IO.Path.GetTempFileName()
+        BriteVan.clsDataGridView.Export(dtTable, BriteVan.clsDataGridView.ExportFormat.CSV, strDatei)
+        Using prs As New Microsoft.VisualBasic.FileIO.TextFieldParser(strDatei) With {.Delimiters = {";"}, .HasFieldsEnclosedInQuotes = True}
+            prs.ReadFields()
+            Assert.Equal({"4", "PST", "Rohr 3"" lang"}, prs.ReadFields())
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ComboDrawsColumnsByIndexAndHidesWidthZero()
         Using cbo As New BriteVan.clsComboBox
             cbo.DisplayMember = "Purch_n"
