@@ -592,7 +592,9 @@ verboten:
         blnWartung = False
         ' Auslesen der Wartungszeit
 
-        If Date.Parse(strGetParameter("DBWa"), de) <= Now() Then
+        ' An empty or unreadable date is no maintenance (an error inside the If would go on in its body).
+        Dim datWartung As Date
+        If Date.TryParse(strGetParameter("DBWa"), de, Globalization.DateTimeStyles.None, datWartung) AndAlso datWartung <= Now() Then
             blnWartung = True
             Exit Function
         End If
