@@ -34,6 +34,7 @@ Friend Module basTAPI
         ' The converted number is what gets dialed, while the text as typed goes in as the called
         ' party's name.
         lonRet = tapiRequestMakeCall(strParsed, strAppName, strNumber, strComment)
+        Return lonRet = TAPIERR_CONNECTED
 
     End Function
 
@@ -71,7 +72,7 @@ Friend Module basTAPI
 
         ' Handle short listing of phone numbers, ones without + at the first spot
         If Left(strIn, 1) <> "+" Then
-            strIn = strGetParameter("TLan") + " " + strGetParameter("TOrt") + " " + strIn
+            strIn = strGetParameter("TLan") + " " + Mid(strGetParameter("TOrt"), 2) + strIn
         End If
 
         ' Handle numbers nationally

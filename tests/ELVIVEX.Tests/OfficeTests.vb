@@ -81,8 +81,9 @@ Public Class OfficeTests
     Public Sub DialNumber_RecordsTheParsedNumber()
         OpenDB()
         Dim strNummer As String = "030/" & New Random().Next(100000, 999999)
-        basTAPI.blnDialNumber(strNummer)
+        Assert.True(basTAPI.blnDialNumber(strNummer))
         Assert.True(blnProtokolliert("Tapi.log", vbTab & basTAPI.strParseNumber(strNummer) & vbTab))
+        Assert.Equal(basTAPI.strParseNumber(strNummer), basTAPI.strParseNumber(strNummer.Substring(4)))    ' without the local area code
     End Sub
 
     <Fact>
