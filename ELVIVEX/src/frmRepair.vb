@@ -257,9 +257,9 @@ Public Class frmRepair
                 'Begin Transaction
                 basDataAccess.BeginTransaction()
 
-                ' Writes the shipment header for the supplier chosen in cboVendor. The inner join
-                ' on T_Currency means a supplier whose currency has no row there gets no header.
-                ' The address text is cut to 250 characters here.
+                ' Writes the shipment header for the supplier chosen in cboVendor. The outer join
+                ' on T_Currency writes the header without an exchange rate when the supplier's
+                ' currency has no row there. The address text is cut to 250 characters here.
                 strSQL = "insert into T_Deli (Adre_ID, Land_ID, Deli_n, Type, REF_n, REF_Type, Date_d,Machine_n, Contact, ShipAdress, Currency, ExRate, ShipWith) "
                 strSQL = strSQL & "select T_Vendor.Adre_ID, "
                 strSQL = strSQL & "T_Vendor.Land_ID, "
@@ -275,7 +275,7 @@ Public Class frmRepair
                 strSQL = strSQL & "T_Currency.ExRate, "
                 strSQL = strSQL & "4 "
                 strSQL = strSQL & "from T_Vendor "
-                strSQL = strSQL & "inner join T_Currency on T_Vendor.Currency = T_Currency.Currency "
+                strSQL = strSQL & "left outer join T_Currency on T_Vendor.Currency = T_Currency.Currency "
                 ' The delivery number is the highest existing Deli_n plus one, worked out inside
                 ' the same insert. If T_Deli has no rows, Deli_n is 1.
                 strSQL = strSQL & "cross join (select isnull(max(Deli_n), 0) + 1 as Deli_n from T_Deli) as Deli "
@@ -437,7 +437,7 @@ Public Class frmRepair
                 strSQL = strSQL & "T_Currency.ExRate, "
                 strSQL = strSQL & "4 "
                 strSQL = strSQL & "from T_Vendor "
-                strSQL = strSQL & "inner join T_Currency on T_Vendor.Currency = T_Currency.Currency "
+                strSQL = strSQL & "left outer join T_Currency on T_Vendor.Currency = T_Currency.Currency "
                 strSQL = strSQL & "cross join (select isnull(max(Deli_n), 0) + 1 as Deli_n from T_Deli) as Deli "
                 strSQL = strSQL & "where T_Vendor.ID = " & cboVendor.SelectedValue
                 blnReturn = basDataAccess.ExecuteSQL(strSQL, 30)

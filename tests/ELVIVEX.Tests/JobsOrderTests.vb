@@ -240,6 +240,13 @@ Public Class JobsOrderTests
         frmR.btnSelAll.PerformClick()
         strMeldungen(Sub() frmR.btnGenerateDelivery.PerformClick(), DialogResult.Yes)
         Assert.Equal("Rep", basDataAccess.GetWert("select Type from T_Deli inner join T_Deli_Rep_Det on T_Deli.ID=Deli_ID where Item_n='R-36'"))
+        ' A vendor without a currency still gets its own shipment.
+        ExecuteMitParametern("update T_Vendor set Currency=NULL where Vendor_n='Service'")
+        ExecuteMitParametern("insert into T_Warehouse_Rep (Item_n,Part_n,ItemDesc,SN,Place,Qty,Ref_n,Ref_Type,Problem) values (?,?,?,?,?,?,?,?,?)", "R-37", "RP-36", "Unit to repair", "SN-R37", "Rep Shelf", 1, "W-37", "W", "dead")
+        frmR.btnCustOwnUnits.PerformClick()
+        frmR.btnSelAll.PerformClick()
+        strMeldungen(Sub() frmR.btnGenerateDelivery.PerformClick(), DialogResult.Yes)
+        Assert.Equal("2", basDataAccess.GetWert("select count(distinct Deli_ID) from T_Deli_Rep_Det inner join T_Deli on T_Deli.ID=Deli_ID where Item_n in ('R-36','R-37')"))
         Dim frmL As New frmOEMRepairList With {.MdiParent = frmParent}
         frmL.Show()
         frmL.txtItem_n.Text = "R-36"
