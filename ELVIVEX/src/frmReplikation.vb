@@ -41,6 +41,9 @@ Public Class frmReplikation
         Try
             mobjRMO = New MergePullSubscription()
             Me.Cursor = Cursors.WaitCursor
+            ' The Status handler lets clicks through (DoEvents): no second start or cancel until the end.
+            Button1.Enabled = False
+            btnAbbrechen.Enabled = False
 
             ' Provide the subscription name and publisher name 
             ' as well as the database name.
@@ -77,17 +80,14 @@ Public Class frmReplikation
             Me.Close()
         Catch ex As Exception
             MsgBox("Error while synchronizing:" & ex.Message)
-            ' The original error is kept as InnerException, so the caller still receives the
-            ' failure.
-            Throw New ApplicationException("The subscription could not be " & _
-                "synchronized. Verify that the subscription has " & _
-                "been defined correctly.", ex)
         Finally
             connSub.Disconnect()
             Me.Cursor = Cursors.Default
-            ' This Finally block runs after success, after the error message and before the
-            ' rethrow propagates. A stored version that differs from the installed one opens the
-            ' version dialog, and Cancel closes the main window.
+            Button1.Enabled = True
+            btnAbbrechen.Enabled = True
+            ' This Finally block runs after success and after the error message. A stored version
+            ' that differs from the installed one opens the version dialog, and Cancel closes the
+            ' main window.
             If strGetParameter("Vers") <> AppSettingsManager.strGetVersion Then
                 Dim frmVers As New frmAfterLoginVersion
                 If frmVers.ShowDialog() = Windows.Forms.DialogResult.Cancel Then

@@ -102,8 +102,16 @@ Public Class ReportTests
         OpenDB()
         Dim frm As New frmReplikation
         frm.Show()
+        frm.BeginInvoke(Sub() frm.Button1.PerformClick())        ' a second click while the first runs
         Assert.Equal("Synchronize done", strMeldungen(Sub() frm.Button1.PerformClick()))
         Assert.Equal(100, frm.prgStatus.Value)
         Assert.Equal("Merge of ELVIVEX completed", frm.lblStatus.Text)
+
+        ' A subscription that isn't defined is reported, and the form stays usable.
+        Dim frmFehler As New frmReplikation
+        frmFehler.Show()
+        frmFehler.txtPublication.Text = ""
+        Assert.StartsWith("Error while synchronizing:", strMeldungen(Sub() frmFehler.Button1.PerformClick()))
+        Assert.True(frmFehler.Button1.Enabled)
     End Sub
 End Class
