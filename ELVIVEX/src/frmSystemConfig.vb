@@ -9,9 +9,9 @@ Public Class frmSystemConfig
         Dim blnBack As Boolean
         Dim strSQL As String
 
-        ' Only other rows of this machine count, and the prompt appears only when exactly one of
-        ' them holds level 1.
-        If CDbl(GetWert("Select count(*) from T_Machine_SystemConf where ID <> " & intID & " and Mach_ID=" & NumToDB(intMachID) & " and Level='1'")) = 1 Then
+        ' Only a row saved as level 1 asks, only other rows of this machine count, and the prompt
+        ' appears only when exactly one of them holds level 1.
+        If cboLevel.Text = "1" AndAlso CDbl(GetWert("Select count(*) from T_Machine_SystemConf where ID <> " & intID & " and Mach_ID=" & NumToDB(intMachID) & " and Level='1'")) = 1 Then
             ' Return Nothing yields False here, so nothing is written and the dialog stays open.
             If MsgBox("Es gibt bereits ein Teil mit Level System. Soll das überschrieben werden?", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Return Nothing
             ' Demotes every level-1 row of this machine to level 2 before this row is written.
@@ -87,6 +87,7 @@ Public Class frmSystemConfig
             e.Cancel = True
         Else
             txtItemDesc.Text = dsP.Tables(0).Rows(0)("ItemDesc")
+            intPartID = dsP.Tables(0).Rows(0)("ID")
         End If
     End Sub
 

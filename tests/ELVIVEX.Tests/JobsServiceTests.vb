@@ -49,6 +49,21 @@ Public Class JobsServiceTests
         frm.btnChangeStatus.PerformClick()
         Assert.Single(Zeilen(frm.grdUpDown))
         Assert.Equal("W-19", basDataAccess.GetWert("select Order_n from T_Machine_UpDown where Mach_ID=" & frm.intID))
+
+        ' System parts typed by number; a part of another level leaves the machine's level-1 part alone.
+        ExecuteMitParametern("insert into T_MasterData (Type_ID, GShort, GLong, Aktiv) select ID, ?, ?, 1 from T_MasterType where PrgType = ?", "2", "Level 2", "SysL")
+        For Each strTeil As String In {"SC-1", "SC-2"}
+            intEinfuegen("T_Part", "Part_n, ItemDesc", strTeil, "Steuerung " & strTeil)
+            Zeige(frm.btnSysNew)
+            frm.btnSysNew.PerformClick()
+            Dim frmSys As frmSystemConfig = Child(Of frmSystemConfig)(frmParent)
+            frmSys.txtPart_n.Text = strTeil
+            GetType(Control).GetMethod("OnValidating", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frmSys.txtPart_n, {New ComponentModel.CancelEventArgs})
+            frmSys.cboLevel.SelectedValue = Right(strTeil, 1)
+            Assert.Equal("", strMeldungen(Sub() frmSys.btnSpeichern.PerformClick(), DialogResult.Yes))
+            frmSys.Close()
+        Next
+        Assert.Equal({"SC-1 1", "SC-2 2"}, Zeilen(frm.grdSysConf).Select(Function(r) r("Part_n") & " " & r("Level")))
         frm.Close()
         frmS.txtMachine_n.Text = "M-4719"
         frmS.btnSuchen.PerformClick()
