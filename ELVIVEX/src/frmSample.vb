@@ -124,16 +124,17 @@ Public Class frmSample
 
             'neue Kopie
             If blnCopy Then
-                ' The last two characters of the number must be digits, or this conversion throws.
                 ' For "X_07" the copy starts at "X_08" and counts up until no row uses it; past 99
-                ' the suffix grows to three digits.
-                Dim intSub As Integer = txtSample_n.Text.Substring(txtSample_n.Text.Length - 2)
+                ' the suffix grows to three digits. A number that does not end in two digits keeps
+                ' all of it and gets the suffix: "X" becomes "X01".
+                Dim intStamm As Integer = IIf(txtSample_n.Text Like "*##", txtSample_n.Text.Length - 2, txtSample_n.Text.Length)
+                Dim intSub As Integer = Val(txtSample_n.Text.Substring(intStamm))
                 intSub = intSub + 1
-                Dim strSub As String = txtSample_n.Text.Substring(0, txtSample_n.Text.Length - 2) & Format(intSub, "00")
+                Dim strSub As String = txtSample_n.Text.Substring(0, intStamm) & Format(intSub, "00")
                 'Wert in db suchen
                 While GetWert("Select count(*) from T_Sample where Sample_n=" & TxtToDB(strSub)) <> 0
                     intSub = intSub + 1
-                    strSub = txtSample_n.Text.Substring(0, txtSample_n.Text.Length - 2) & Format(intSub, "00")
+                    strSub = txtSample_n.Text.Substring(0, intStamm) & Format(intSub, "00")
                 End While
                 txtSample_n.Text = strSub
                 txtCreate_d.Text = Now

@@ -83,6 +83,14 @@ Public Class JobsStockTests
                                   End Sub)
         frmS.btnChangeLoc.PerformClick()
         Assert.Equal(CStr(Today), basDataAccess.GetWert("select Scrap_d from T_Sample where Sample_n=" & basGlobaleFunktionen.TxtToDB(strNr)))
+        ' The copy of a number typed without two digits at its end gets the suffix.
+        ExecuteMitParametern("update T_Sample set Sample_n=? where Sample_n=?", strNr & "A", strNr)
+        frmS.chkOpen.Checked = False
+        frmS.txtSample_n.Text = strNr & "A"
+        frmS.btnSuchen.PerformClick()
+        frmS.btnCopy.PerformClick()
+        Application.DoEvents()
+        Assert.Equal(strNr & "A01", Child(Of frmSample)(frmHaupt).txtSample_n.Text)
     End Sub
 
     <Fact>
