@@ -115,9 +115,7 @@ Public Class frmCredit
             strSQL &= NumToDB(Me.txtTax.Text) & ") "
 
             If basDataAccess.ExecuteSQL(strSQL, 30) = True Then
-                ' IDENT_CURRENT returns the last identity made for T_Credit by any session, not
-                ' only this connection.
-                Me.intID = basDataAccess.GetWert("SELECT IDENT_CURRENT('T_Credit')")
+                Me.intID = basDataAccess.GetWert("SELECT @@IDENTITY")
 
                 Return True
             Else

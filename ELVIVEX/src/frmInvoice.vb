@@ -147,7 +147,7 @@ Public Class frmInvoice
             Ok = basDataAccess.ExecuteSQL(strSQL, 30)
             If Ok Then
                 ' Setting intID here makes the next save an update instead of another insert.
-                intID = basDataAccess.GetWert("SELECT IDENT_CURRENT('T_Invoice')")
+                intID = basDataAccess.GetWert("SELECT @@IDENTITY")
             End If
         End If
         Return Ok
