@@ -22,13 +22,7 @@ Public Class StartTests
                                               OnDialog(Of frmReplikation)(Sub(r)
                                                                               ' the synchronisation brings the server's version
                                                                               ExecuteMitParametern("update T_Parameter set Value=? where PrgValue='Vers'", AppSettingsManager.strGetVersion)
-                                                                              strMeldung = strMeldungen(Sub()
-                                                                                                            Try
-                                                                                                                r.Button1.PerformClick()
-                                                                                                            Catch ex As ApplicationException
-                                                                                                                r.Close()
-                                                                                                            End Try
-                                                                                                        End Sub)
+                                                                              strMeldung = strMeldungen(Sub() r.Button1.PerformClick())
                                                                           End Sub)
                                               d.btnSynchro.PerformClick()
                                           End Sub)
