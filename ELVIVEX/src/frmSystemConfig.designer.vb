@@ -92,6 +92,7 @@ Partial Class frmSystemConfig
         '
         'btnAbbrechen
         '
+        Me.btnAbbrechen.CausesValidation = False
         Me.btnAbbrechen.ImeMode = System.Windows.Forms.ImeMode.NoControl
         Me.btnAbbrechen.Location = New System.Drawing.Point(320, 288)
         Me.btnAbbrechen.Name = "btnAbbrechen"
@@ -100,6 +101,7 @@ Partial Class frmSystemConfig
         '
         'btnItem
         '
+        Me.btnItem.CausesValidation = False
         Me.btnItem.ImeMode = System.Windows.Forms.ImeMode.NoControl
         Me.btnItem.Location = New System.Drawing.Point(8, 16)
         Me.btnItem.Name = "btnItem"

@@ -45,6 +45,8 @@ Public Class frmSystemConfig
     End Function
 
     Private Sub btnAbbrechen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAbbrechen.Click
+        ' Closing checks the part field again; a dialog left without saving needs no valid part.
+        txtPart_n.CausesValidation = False
         Me.Close()
     End Sub
 
@@ -83,7 +85,8 @@ Public Class frmSystemConfig
         dsP = GetDataSet("Select * from T_Part where Part_n='" & Replace(txtPart_n.Text, "'", "''") & "'")
         If dsP.Tables(0).Rows.Count = 0 Then
             MsgBox("Part: " & txtPart_n.Text & " not found")
-            ' Keeps focus in the field until an existing part number is typed.
+            ' Keeps focus in the field until an existing part number is typed; only Item and Cancel
+            ' may take it before that.
             e.Cancel = True
         Else
             txtItemDesc.Text = dsP.Tables(0).Rows(0)("ItemDesc")

@@ -63,6 +63,18 @@ Public Class JobsServiceTests
             Assert.Equal("", strMeldungen(Sub() frmSys.btnSpeichern.PerformClick(), DialogResult.Yes))
             frmSys.Close()
         Next
+        ' From an empty part field the part search and Cancel can be reached.
+        frm.btnSysNew.PerformClick()
+        Dim frmLeer As frmSystemConfig = Child(Of frmSystemConfig)(frmParent)
+        frmLeer.txtPart_n.Focus()
+        Dim strMeldung As String = strMeldungen(Sub()
+                                                    frmLeer.btnItem.Focus()
+                                                    frmLeer.btnAbbrechen.Focus()
+                                                    frmLeer.btnAbbrechen.PerformClick()
+                                                End Sub)
+        If Not frmLeer.IsDisposed Then frmLeer.txtPart_n.Text = "SC-1"       ' a dialog left open would ask again when the run ends
+        Assert.Equal("", strMeldung)
+        Assert.True(frmLeer.IsDisposed)
         Assert.Equal({"SC-1 1", "SC-2 2"}, Zeilen(frm.grdSysConf).Select(Function(r) r("Part_n") & " " & r("Level")))
         frm.Close()
         frmS.txtMachine_n.Text = "M-4719"
