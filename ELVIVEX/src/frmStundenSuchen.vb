@@ -177,7 +177,7 @@ Public Class frmStundenSuchen
             Exit Sub
         End If
         ' The ID is deleted from the table of the option shown. An ID of 0 or less only beeps.
-        If grdStunden(grdStunden.CurrentRowIndex, 0) > 0 Then
+        If grdStunden.CurrentRowIndex >= 0 AndAlso mvn(grdStunden(grdStunden.CurrentRowIndex, 0)) > 0 Then
             Dim strSQL As String
             strSQL = "Delete from " & IIf(optArbeit.Checked, "T_TagesStunden", IIf(optProjekt.Checked, "T_ProjektStunden", "T_Spesen")) & " where ID=" & grdStunden(grdStunden.CurrentRowIndex, 0)
             ExecuteSQL(strSQL, 30)
@@ -190,7 +190,7 @@ Public Class frmStundenSuchen
     'Edit Item
     Private Sub btnBearbeiten_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBearbeiten.Click
         ' With no rows there is no current ID to pass, so it only beeps.
-        If CType(grdStunden.DataSource, DataSet).Tables(0).Rows.Count > 0 Then
+        If grdStunden.DataSource IsNot Nothing AndAlso CType(grdStunden.DataSource, DataSet).Tables(0).Rows.Count > 0 Then
             'depending on Option different forms are called
             If optArbeit.Checked = True Then
                 'Form to edit Working time
@@ -336,7 +336,7 @@ Public Class frmStundenSuchen
     Private Sub btnCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCopy.Click
         Dim tblrow As DataRow
         ' Only project hours are copied; with the other options the ID is not a T_ProjektStunden row.
-        If optProjekt.Checked And grdStunden(grdStunden.CurrentRowIndex, 0) > 0 Then
+        If optProjekt.Checked AndAlso grdStunden.CurrentRowIndex >= 0 AndAlso mvn(grdStunden(grdStunden.CurrentRowIndex, 0)) > 0 Then
 
             ' Rows(0) throws if the entry no longer exists.
             tblrow = GetDataSet("Select Tag from T_ProjektStunden where ID=" & grdStunden(grdStunden.CurrentRowIndex, 0)).Tables(0).Rows(0)

@@ -127,6 +127,7 @@ Public Class JobsSalesTests
         frm.txtFestpreis.Text = "1234,5"
         frm.txtEO_d.Text = "01.03.2024"
         frm.btnSpeichern.PerformClick()
+        strMeldungen(Sub() frm.btnStdLoeschen.PerformClick(), DialogResult.Yes)      ' no hours yet: only a beep
         OnDialog(Of frmProjektMA)(Sub(d)
                                       d.cboUser.SelectedValue = basGlobaleFunktionen.intGetUserID()
                                       d.txtStundensatz.Text = "95"
@@ -141,6 +142,8 @@ Public Class JobsSalesTests
 
         Dim frmS As New frmProjektSuchen With {.MdiParent = frmParent}
         frmS.Show()
+        strMeldungen(Sub() frmS.btnLoeschen.PerformClick(), DialogResult.Yes)        ' before a search Delete and Edit only beep
+        frmS.btnBearbeiten.PerformClick()
         frmS.txtProjekt.Text = strProjekt
         frmS.btnSuchen.PerformClick()
         Assert.Equal({"Projektkunde AG 1234,5"}, tblZeilen(frmS.grdProjekt).Select(Function(r) r("Customer") & " " & CDbl(r("Budget"))))
@@ -164,6 +167,7 @@ Public Class JobsSalesTests
             Dim btnLoeschen As Button = If(grd Is frmWieder.grdSpesen, frmWieder.btnSpesenLoeschen, frmWieder.btnMALoeschen)
             strMeldungen(Sub() btnLoeschen.PerformClick(), DialogResult.Yes)
             strMeldungen(Sub() btnLoeschen.PerformClick(), DialogResult.Yes)
+            strMeldungen(Sub() btnLoeschen.PerformClick(), DialogResult.Yes)          ' the list is empty now: only a beep
             Assert.Equal(0, grd.BindingContext(grd.DataSource, grd.DataMember).Count)
         Next
         Assert.Equal("0 0", basDataAccess.GetWert("select count(*) from T_ProjektMitarbeiter where Proj_ID=" & frm.intID) & " " & basDataAccess.GetWert("select count(*) from T_Spesen where PrSt_ID=" & intStd))
@@ -192,10 +196,16 @@ Public Class JobsSalesTests
         Verlassen(frm.txtPause, "0,5")
         Assert.Equal("9", frm.txtZeit.Text)
         frm.btnSpeichern.PerformClick()
+        strMeldungen(Sub() frm.btnStdLoeschen.PerformClick(), DialogResult.Yes)      ' no project hours or expenses that day: only beeps
+        Karte(frm.grdSpesen.Parent)
+        strMeldungen(Sub() frm.btnSpesenLoeschen.PerformClick(), DialogResult.Yes)
         frm.Close()
 
         Dim frmS As New frmStundenSuchen With {.MdiParent = frmParent}
         frmS.Show()
+        frmS.btnBearbeiten.PerformClick()                                             ' before a search Edit, Delete and Copy only beep
+        strMeldungen(Sub() frmS.btnLoeschen.PerformClick(), DialogResult.Yes)
+        frmS.btnCopy.PerformClick()
         frmS.optArbeit.Checked = True
         frmS.cboUser.SelectedValue = intUser
         frmS.txtVon.Text = "27.03.2024"
