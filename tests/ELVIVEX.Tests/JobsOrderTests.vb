@@ -112,9 +112,11 @@ Public Class JobsOrderTests
     Public Sub MachineStatus_EditedFromOrder_KeepsItsDate()
         Dim intMach As Integer = intMaschine("M-STAT-30", intEinfuegen("T_Adresse", "Name", "Status Customer"))
         Dim intOrder As Integer = intEinfuegen("T_Order", "Order_n,Order_type,Mach_ID,Status", "W-STAT-30", "W", intMach, "OPEN")
-        intEinfuegen("T_Machine_UpDown", "Mach_ID,Status_d,SysStatus", intMach, #3/4/2025 10:30:00 AM#, "running")
         Dim frmO As New frmOrder With {.MdiParent = frmParent, .intID = intOrder}
         frmO.Show()
+        frmO.btnEditStatus.PerformClick()                            ' no status yet: only a beep
+        intEinfuegen("T_Machine_UpDown", "Mach_ID,Status_d,SysStatus", intMach, #3/4/2025 10:30:00 AM#, "running")
+        frmO.FillUpDown()
         Dim strDatum As String = Nothing
         OnDialog(Of frmMachineStatus)(Sub(d)
                                           strDatum = d.txtStatus_d.Text
