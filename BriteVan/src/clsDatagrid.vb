@@ -27,6 +27,20 @@ Public Class clsDatagrid
     End Sub
 
     ''' <summary>
+    ''' Mono's DataGrid reports row 0 for an empty list, whose cells read DBNull; .NET reports -1, and the forms'
+    ''' row checks (CurrentRowIndex &lt; 0 only beeps) rest on that.
+    ''' </summary>
+    Public Shadows Property CurrentRowIndex() As Integer
+        Get
+            If ListManager Is Nothing OrElse ListManager.Count = 0 Then Return -1
+            Return MyBase.CurrentRowIndex
+        End Get
+        Set(ByVal value As Integer)
+            MyBase.CurrentRowIndex = value
+        End Set
+    End Property
+
+    ''' <summary>
     ''' Values of column intCol of the selected rows, joined by commas for an SQL IN list, e.g.
     ''' "4,9"; no selected row gives "".
     ''' </summary>

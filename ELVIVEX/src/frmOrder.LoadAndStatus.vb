@@ -472,7 +472,7 @@ Partial Public Class frmOrder
     Private Sub btnEditStatus_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnEditStatus.Click
         Dim frmStatus As frmMachineStatus
 
-        If grdUpDown.CurrentRowIndex < 0 OrElse mvn(grdUpDown.Item(grdUpDown.CurrentRowIndex, 0)) = 0 Then
+        If grdUpDown.CurrentRowIndex < 0 Then
             Beep()
             Exit Sub
         End If

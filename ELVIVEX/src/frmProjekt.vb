@@ -256,7 +256,7 @@ Public Class frmProjekt
         Dim SQLDel As String
         If MsgBox("Wollen Sie wirklich den Eintrag löschen. Das löscht auch alle angehängten Spesen.", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
         ' Acts only when the selected row has an ID above 0.
-        If grdStunden.CurrentRowIndex >= 0 AndAlso mvn(grdStunden(grdStunden.CurrentRowIndex, 0)) > 0 Then
+        If grdStunden.CurrentRowIndex >= 0 AndAlso grdStunden(grdStunden.CurrentRowIndex, 0) > 0 Then
             SQLDel = "Delete from T_ProjektStunden where ID=" & grdStunden(grdStunden.CurrentRowIndex, 0)
             basDataAccess.ExecuteSQL(SQLDel, 30)
             LoadGrid()
@@ -281,7 +281,7 @@ Public Class frmProjekt
     Private Sub btnSpesenLoeschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSpesenLoeschen.Click
         Dim SQLDel As String
         If MsgBox("Wollen Sie wirklich den Eintrag löschen.", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
-        If grdSpesen.CurrentRowIndex >= 0 AndAlso mvn(grdSpesen(grdSpesen.CurrentRowIndex, 0)) > 0 Then
+        If grdSpesen.CurrentRowIndex >= 0 AndAlso grdSpesen(grdSpesen.CurrentRowIndex, 0) > 0 Then
             SQLDel = "Delete from T_Spesen where ID=" & grdSpesen(grdSpesen.CurrentRowIndex, 0)
             basDataAccess.ExecuteSQL(SQLDel, 30)
             ' Only the local row is removed. The sum field keeps its value until the next
@@ -347,7 +347,7 @@ Public Class frmProjekt
     Private Sub btnMALoeschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMALoeschen.Click
         Dim SQLDel As String
         If MsgBox("Wollen Sie wirklich den Eintrag löschen.", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
-        If grdMitarbeiter.CurrentRowIndex >= 0 AndAlso mvn(grdMitarbeiter(grdMitarbeiter.CurrentRowIndex, 0)) > 0 Then
+        If grdMitarbeiter.CurrentRowIndex >= 0 AndAlso grdMitarbeiter(grdMitarbeiter.CurrentRowIndex, 0) > 0 Then
             SQLDel = "Delete from T_ProjektMitarbeiter where ID=" & grdMitarbeiter(grdMitarbeiter.CurrentRowIndex, 0)
             basDataAccess.ExecuteSQL(SQLDel, 30)
             CType(grdMitarbeiter.BindingContext(grdMitarbeiter.DataSource, grdMitarbeiter.DataMember).Current, DataRowView).Delete()

@@ -72,7 +72,7 @@ Public Class frmProjektSuchen
     Private Sub btnLoeschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLoeschen.Click
 
         If MsgBox("Wollen Sie wirklich den Eintrag löschen. Das geht nur wenn keine Stunden darauf gebucht sind.", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
-        If Me.grdProjekt.CurrentRowIndex >= 0 AndAlso mvn(Me.grdProjekt.Item(Me.grdProjekt.CurrentRowIndex, 0)) > 0 Then
+        If Me.grdProjekt.CurrentRowIndex >= 0 AndAlso Me.grdProjekt.Item(Me.grdProjekt.CurrentRowIndex, 0) > 0 Then
             Dim strSQL As String
             strSQL = "Delete from T_Projekt where ID=" & Me.grdProjekt.Item(Me.grdProjekt.CurrentRowIndex, 0)
             ExecuteSQL(strSQL, 30)

@@ -280,7 +280,7 @@ Public Class frmStunden
     Private Sub btnSpesenLoeschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSpesenLoeschen.Click
         Dim txt As String
         If MsgBox("Wollen Sie wirklich den Eintrag löschen.", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
-        If grdSpesen.CurrentRowIndex >= 0 AndAlso mvn(grdSpesen.Item(grdSpesen.CurrentRowIndex, 0)) > 0 Then
+        If grdSpesen.CurrentRowIndex >= 0 AndAlso grdSpesen.Item(grdSpesen.CurrentRowIndex, 0) > 0 Then
             txt = "Delete from T_Spesen where ID=" & grdSpesen.Item(grdSpesen.CurrentRowIndex, 0)
             basDataAccess.ExecuteSQL(txt, 30)
             CType(grdSpesen.BindingContext(grdSpesen.DataSource, grdSpesen.DataMember).Current, DataRowView).Delete()
@@ -303,7 +303,7 @@ Public Class frmStunden
     Private Sub btnStdLoeschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStdLoeschen.Click
         Dim txt As String
         If MsgBox("Wollen Sie wirklich den Eintrag löschen.", MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
-        If grdStunden.CurrentRowIndex >= 0 AndAlso mvn(grdStunden.Item(grdStunden.CurrentRowIndex, 0)) > 0 Then
+        If grdStunden.CurrentRowIndex >= 0 AndAlso grdStunden.Item(grdStunden.CurrentRowIndex, 0) > 0 Then
             txt = "Delete from T_ProjektStunden where ID=" & grdStunden.Item(grdStunden.CurrentRowIndex, 0)
             basDataAccess.ExecuteSQL(txt, 30)
             CType(grdStunden.BindingContext(grdStunden.DataSource, grdStunden.DataMember).Current, DataRowView).Delete()

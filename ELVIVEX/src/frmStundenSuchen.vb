@@ -177,7 +177,7 @@ Public Class frmStundenSuchen
             Exit Sub
         End If
         ' The ID is deleted from the table of the option shown. An ID of 0 or less only beeps.
-        If grdStunden.CurrentRowIndex >= 0 AndAlso mvn(grdStunden(grdStunden.CurrentRowIndex, 0)) > 0 Then
+        If grdStunden.CurrentRowIndex >= 0 AndAlso grdStunden(grdStunden.CurrentRowIndex, 0) > 0 Then
             Dim strSQL As String
             strSQL = "Delete from " & IIf(optArbeit.Checked, "T_TagesStunden", IIf(optProjekt.Checked, "T_ProjektStunden", "T_Spesen")) & " where ID=" & grdStunden(grdStunden.CurrentRowIndex, 0)
             ExecuteSQL(strSQL, 30)
@@ -336,7 +336,7 @@ Public Class frmStundenSuchen
     Private Sub btnCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCopy.Click
         Dim tblrow As DataRow
         ' Only project hours are copied; with the other options the ID is not a T_ProjektStunden row.
-        If optProjekt.Checked AndAlso grdStunden.CurrentRowIndex >= 0 AndAlso mvn(grdStunden(grdStunden.CurrentRowIndex, 0)) > 0 Then
+        If optProjekt.Checked AndAlso grdStunden.CurrentRowIndex >= 0 AndAlso grdStunden(grdStunden.CurrentRowIndex, 0) > 0 Then
 
             ' Rows(0) throws if the entry no longer exists.
             tblrow = GetDataSet("Select Tag from T_ProjektStunden where ID=" & grdStunden(grdStunden.CurrentRowIndex, 0)).Tables(0).Rows(0)
